@@ -1,0 +1,50 @@
+Partial Class FM_KYM03
+    Inherits PCBank.FBWCommon.BaseForm
+
+    Public WithEvents otxt_WakuMeisai As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents oscs_ToolButton_13 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_11 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_10 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_9 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_8 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_7 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_6 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_5 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_4 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_3 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_2 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_1 As System.Windows.Forms.Button
+    Public WithEvents oscs_ToolButton_0 As System.Windows.Forms.Button
+    Public WithEvents olbl_BranchKJ As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_BankKJ As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_siteibi As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_furikomi As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_9 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_0 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_meisai_Sum As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_shubetu As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_12 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_3 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Image1_4 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_3 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_2 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_1 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_0 As System.Windows.Forms.PictureBox
+    Public WithEvents Label11 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label10 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Kouza_no As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_16 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_14 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_13 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_tesuryo As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_1 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_2 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_7 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_8 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_10 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_11 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label4 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label5_0 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_19 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_20 As PCBank.FBWCommon.Controls.ftrLabel
+End Class

@@ -1,0 +1,59 @@
+Partial Friend Class FM_SIM03
+    Inherits PCBank.FBWCommon.BaseForm
+#Region "Windows フォーム デザイナで生成されたコード "
+
+    Public WithEvents otxt_Sitei As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents otxt_SityoCd As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents ocsc_toolButton_12 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_10 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_9 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_8 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_7 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_6 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_5 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_4 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_3 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_2 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_1 As System.Windows.Forms.Button
+    Public WithEvents ocsc_toolButton_0 As System.Windows.Forms.Button
+    Public WithEvents otxt_WakuMeisai As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents Image1_4 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_3 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_2 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_1 As System.Windows.Forms.PictureBox
+    Public WithEvents Image1_0 As System.Windows.Forms.PictureBox
+    Public WithEvents Label6 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Kensu As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label5 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label46 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Gou_Zei As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label44 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label43 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Gou_Ken As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label41 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label40 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_taisyoku_Zei As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label38 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label18 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label17 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label16 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label13 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label7 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Taisyoku_Ken As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label3 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label4 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label15 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label14 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label12 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label1 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label11 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label10 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Kouza_no As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_16 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_14 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_13 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_filenaiyou As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_nofuymd As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents otxt_Ken As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+#End Region
+End Class

@@ -1,0 +1,49 @@
+Partial Class FM_SIS01
+    Inherits PCBank.FBWCommon.BaseForm
+
+    Public WithEvents otxt_jyusyo_kanji As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents otxt_jyusyo_kana As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents ocmd_Kouza As System.Windows.Forms.Button
+    Public WithEvents otxt_FileJoho As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents otxt_Sakuseisya As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents otxt_Kigen_1 As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents otxt_Kigen_2 As PCBank.FBWCommon.Controls.ftrTextBox
+    Public WithEvents ocsc_ToolButton_3 As System.Windows.Forms.Button
+    Public WithEvents ocsc_ToolButton_1 As System.Windows.Forms.Button
+    Public WithEvents ocsc_ToolButton_0 As System.Windows.Forms.Button
+    Public WithEvents olbl_MargeTitle_1 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_MargeTitle_0 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Memo As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label11 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_DD As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label4 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_0 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label9 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label14 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label8 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label7 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label5 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label3 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label6 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label1 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Itakusya As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Kouza_no As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Kamoku As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Bank As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_Branch As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents olbl_MM As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_1 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_2 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_3 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_7 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_8 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_9 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_10 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_11 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_12 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_16 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Label2_17 As PCBank.FBWCommon.Controls.ftrLabel
+    Public WithEvents Line1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Public WithEvents Line2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Public WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+End Class
