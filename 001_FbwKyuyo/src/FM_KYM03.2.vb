@@ -300,7 +300,7 @@ Partial Friend Class FM_KYM03
         olbl_shubetu.Text = Microsoft.VisualBasic.Left(CStr(vmo_RS_Head.Fields("種別名").Value), 2)
 
         '取込日付
-        olbl_siteibi.Text = VB6.Format(Month(CDate(vmo_RS_Head.Fields("取組日").Value)), "@@") & "/" & VB6.Format(Day(CDate(vmo_RS_Head.Fields("取組日").Value)), "@@")
+        olbl_siteibi.Text = VB6.Format(Month(CDate(vmo_RS_Head.Fields("取組日").Value)), "@@") & "/" & VB6.Format(DateAndTime.Day(CDate(vmo_RS_Head.Fields("取組日").Value)), "@@")
 
         Dim li_Date2 As String
         Dim li_Date3 As String

@@ -61,7 +61,7 @@ Partial Friend Class FM_KYM04
         olbl_CompanyCD.Text = vmo_RS_Head.Fields("依頼人コード").Value
         ' "@@" right-aligns each part in two characters, padded with spaces, so month 3 day 5
         ' shows as " 3/ 5".
-        olbl_FurikomiBi.Text = VB6.Format(Month(vmo_RS_Head.Fields("取組日").Value), "@@") & "/" & VB6.Format(Day(vmo_RS_Head.Fields("取組日").Value), "@@")
+        olbl_FurikomiBi.Text = VB6.Format(Month(vmo_RS_Head.Fields("取組日").Value), "@@") & "/" & VB6.Format(DateAndTime.Day(vmo_RS_Head.Fields("取組日").Value), "@@")
         ' For example, 1234567 shows as "1,234,567" and 0 shows as "0".
         olbl_Kensu.Text = VB6.Format(vmo_RS_Head.Fields("データ送信件数").Value, "###,##0")
         olbl_FurikomiGaku.Text = VB6.Format(vmo_RS_Head.Fields("合計金額").Value, "###,##0")

@@ -90,7 +90,7 @@ Friend Class FM_KYS01
         'Month
         olbl_Month.Text = Month(CDate(vmo_RS_Head.Fields("作成日").Value))
         'Day
-        olbl_Day.Text = Day(CDate(vmo_RS_Head.Fields("作成日").Value))
+        olbl_Day.Text = DateAndTime.Day(CDate(vmo_RS_Head.Fields("作成日").Value))
 
         '仕向銀行名
         olbl_Bank.Text = IIf(vgu_Com_K.vgs_BankNmKanji = "", vgu_Com_K.vgs_BankNmKana, vgu_Com_K.vgs_BankNmKanji)
@@ -114,7 +114,7 @@ Friend Class FM_KYS01
         '取組月
         otxt_Month.Text = Month(CDate(vmo_RS_Head.Fields("取組日").Value))
         '取組日
-        otxt_Day.Text = Day(CDate(vmo_RS_Head.Fields("取組日").Value))
+        otxt_Day.Text = DateAndTime.Day(CDate(vmo_RS_Head.Fields("取組日").Value))
 
         pnss_DispDataSub()
 
@@ -528,7 +528,7 @@ Friend Class FM_KYS01
         'Month
         Me.olbl_Month.Text = Month(Now)
         'Day
-        Me.olbl_Day.Text = Day(Now)
+        Me.olbl_Day.Text = DateAndTime.Day(Now)
 
         Me.olbl_Bank.Text = ""
         Me.olbl_Bankcode.Text = ""
@@ -754,7 +754,7 @@ Friend Class FM_KYS01
 
         vls_Year = CStr(Year(Today))
         vls_month = CStr(Month(Today))
-        vls_Day = CStr(Day(Today))
+        vls_Day = CStr(DateAndTime.Day(Today))
 
         vms_fechaent = pffs_Calendar(vls_Year, vls_month, vls_Day)
         If PCBank.FBWCommon.FMZ_0002.Instance.ButtonResult = 1 Then

@@ -117,7 +117,7 @@ Partial Friend Class FM_KYS04
         olbl_FurikomiBi.Text = VB6.Format(Month(vmo_RS_Syosai.Fields("取組日").Value), "@@") & "/" & VB6.Format(DateAndTime.Day(vmo_RS_Syosai.Fields("取組日").Value), "@@")
         ' The month and day are shown without padding, for example 3 and 5.
         olbl_Month.Text = Month(vmo_RS_Syosai.Fields("作成日").Value)
-        olbl_Day.Text = Day(vmo_RS_Syosai.Fields("作成日").Value)
+        olbl_Day.Text = DateAndTime.Day(vmo_RS_Syosai.Fields("作成日").Value)
         If IsDBNull(vmo_RS_Syosai.Fields("作成者").Value) = True Then
             olbl_Sakuseisya.Text = ""
         Else

@@ -35,7 +35,7 @@ Public Class AR_TU002
             ' "@@" pads to two characters with a leading space and "00" pads with a zero, so month
             ' 3 prints as " 3" and minute 7 as "07".
             Dim printdate As String = VB6.Format(Year(Now_Renamed), "0") & "年" & VB6.Format(Month(Now_Renamed), "@@") & "月" _
-                                        & VB6.Format(Day(Now_Renamed), "@@") & "日 " _
+                                        & VB6.Format(DateAndTime.Day(Now_Renamed), "@@") & "日 " _
                                         & VB6.Format(Hour(Now_Renamed), "@@") & ":" _
                                         & VB6.Format(Minute(Now_Renamed), "00")
             olbl_PrintDate.Text = printdate

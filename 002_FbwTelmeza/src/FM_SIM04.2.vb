@@ -107,7 +107,7 @@ Partial Friend Class FM_SIM04
         ' 作成日 must convert to a date. Month and day are shown unpadded, so July 5 shows as 7 and
         ' 5.
         olbl_MM.Text = Month(CDate(vmo_RS_Head.Fields("作成日").Value))
-        olbl_DD.Text = Day(CDate(vmo_RS_Head.Fields("作成日").Value))
+        olbl_DD.Text = DateAndTime.Day(CDate(vmo_RS_Head.Fields("作成日").Value))
 
         olbl_Filenaiyo.Text = vmo_RS_Head.Fields("ファイル内容").Value & ""
         olbl_Sakuseisya.Text = vmo_RS_Head.Fields("作成者").Value & ""

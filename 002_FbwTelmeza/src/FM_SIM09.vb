@@ -1116,12 +1116,12 @@ FileRead_Err:
         With RirekiInfo
             ' The record's deadline is yymmdd. Its yy is ignored and replaced with the current
             ' year, using only characters 3-4 as the month and the last two as the day.
-            .FurikomiDate = CDate(Year(Now) & "/" & Mid(CStr(vls_NofuKigen), 3, 2) & "/" & CStr(Right(vls_NofuKigen, 2)))
+            .FurikomiDate = CDate(Year(Now) & "/" & Mid(CStr(vls_NofuKigen), 3, 2) & "/" & CStr(Strings.Right(vls_NofuKigen, 2)))
             .TotalCount = Val(vvu_Hokoku.GoukeiKen)
             .TotalValue = CDec(Val(vvu_Hokoku.GoukeiKin))
             ' Val drops leading zeros from the account number, so "00123456" is logged as
             ' "123456". Only the last 3 characters of the branch code are kept.
-            .OtherInfo = CStr(vvu_Hokoku.GinkoCode) & "," & CStr(Right(vvu_Hokoku.SitenCode, 3)) & "," & cdz_GSM.pffs_GetYokinNaiyo(Val(vvu_Hokoku.YokinSyu)) & "," & CStr(Val(vvu_Hokoku.KozaNo)) & "," & ocob_Kaisya.Text
+            .OtherInfo = CStr(vvu_Hokoku.GinkoCode) & "," & CStr(Strings.Right(vvu_Hokoku.SitenCode, 3)) & "," & cdz_GSM.pffs_GetYokinNaiyo(Val(vvu_Hokoku.YokinSyu)) & "," & CStr(Val(vvu_Hokoku.KozaNo)) & "," & ocob_Kaisya.Text
         End With
         pffs_SyoninInsert = True
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")

@@ -447,7 +447,7 @@ Friend Class FM_SIM10
             ' OtherInfo joins the bank code, the last 3 characters of the branch code, the deposit
             ' type text, the account number and the company code. Val drops the account number's
             ' leading zeros, e.g. "0001234" is logged as 1234.
-            .OtherInfo = CStr(vmo_Ichiran.Fields("銀行コード").Value & "," & Right(vmo_Ichiran.Fields("支店コード").Value, 3) & "," & vmo_Ichiran.Fields("預金種目").Value & "," & Val(vmo_Ichiran.Fields("口座番号").Value) & "," & vmo_Ichiran.Fields("会社コード").Value)
+            .OtherInfo = CStr(vmo_Ichiran.Fields("銀行コード").Value & "," & Strings.Right(vmo_Ichiran.Fields("支店コード").Value, 3) & "," & vmo_Ichiran.Fields("預金種目").Value & "," & Val(vmo_Ichiran.Fields("口座番号").Value) & "," & vmo_Ichiran.Fields("会社コード").Value)
 
         End With
         '承認または承認取り消しの処理
@@ -812,7 +812,7 @@ Friend Class FM_SIM10
                         '合計口数
                         .AddNew() 'ID等の変数にセットする
                         '' 2008.08.28 追加 Ver 1.25
-                        .Fields("番号").Value = Right("00" & CStr(vms_Cnt), 2)
+                        .Fields("番号").Value = Strings.Right("00" & CStr(vms_Cnt), 2)
                         ' 番号 above keeps the last two digits of the counter: 3 gives "03" and 100
                         ' gives "00", so numbers repeat after 99 rows. Counts and amounts are
                         ' stored as "#,##0" text, e.g. 1234567 becomes "1,234,567".
@@ -833,15 +833,15 @@ Friend Class FM_SIM10
                         .Fields("会社コード").Value = CStr(svalItakuCode)
                         ' Each 2-byte part is right-aligned to width 2, giving display text such
                         ' as "25/05/31".
-                        sval月 = Right(Space(2) & CStr(VB6.Format(AnsiUtils.AnsiMidB(CStr(svalYouNouhuKigen), 3, 2))), 2)
-                        sval日 = Right(Space(2) & CStr(VB6.Format(AnsiUtils.AnsiMidB(CStr(svalYouNouhuKigen), 5, 2))), 2)
-                        svalYouNouhuKigen = Right(Space(2) & CStr(VB6.Format(AnsiUtils.AnsiMidB(CStr(svalYouNouhuKigen), 1, 2))), 2)
+                        sval月 = Strings.Right(Space(2) & CStr(VB6.Format(AnsiUtils.AnsiMidB(CStr(svalYouNouhuKigen), 3, 2))), 2)
+                        sval日 = Strings.Right(Space(2) & CStr(VB6.Format(AnsiUtils.AnsiMidB(CStr(svalYouNouhuKigen), 5, 2))), 2)
+                        svalYouNouhuKigen = Strings.Right(Space(2) & CStr(VB6.Format(AnsiUtils.AnsiMidB(CStr(svalYouNouhuKigen), 1, 2))), 2)
                         .Fields("納付期限").Value = svalYouNouhuKigen & "/" & sval月 & "/" & sval日
 
                         ' Month and day carry no leading zero and are padded with a space, e.g.
                         ' May 3 gives " 5/ 3".
-                        svalSoushinBi = Right(Space(2) & CStr(VB6.Format(vmo_rsGoukei.Fields("データ伝送日").Value, "m")), 2)
-                        valSoushinTukiHi = Right(Space(2) & CStr(VB6.Format(vmo_rsGoukei.Fields("データ伝送日").Value, "d")), 2)
+                        svalSoushinBi = Strings.Right(Space(2) & CStr(VB6.Format(vmo_rsGoukei.Fields("データ伝送日").Value, "m")), 2)
+                        valSoushinTukiHi = Strings.Right(Space(2) & CStr(VB6.Format(vmo_rsGoukei.Fields("データ伝送日").Value, "d")), 2)
                         .Fields("送信月日").Value = svalSoushinBi & "/" & valSoushinTukiHi
 
                         .Fields("振込依頼人名").Value = cpySouce(0).Item("依頼人名")

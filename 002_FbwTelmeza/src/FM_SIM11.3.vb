@@ -209,7 +209,7 @@ Partial Class FM_SIM11
 
                 With vml_rs
                     ' Two-digit row number: 1 gives "01" and 12 gives "12", but 100 gives "00".
-                    .Fields("番号").Value = Right("00" & cnt, 2)
+                    .Fields("番号").Value = Strings.Right("00" & cnt, 2)
                     .Fields("会社コード").Value = vmo_rsGouMei.Fields("委託者コード").Value
                     ' Stored as formatted text with separators, so 1234567 becomes "1,234,567".
                     .Fields("合計口数").Value = VB6.Format(vmo_rsGouMei.Fields("合計報告件数").Value, "#,##0")

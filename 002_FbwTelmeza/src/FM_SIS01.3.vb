@@ -482,7 +482,7 @@ Partial Friend Class FM_SIS01
 			Case 3
 				vls_Year = Year(Today)
 				vls_Month = Month(Today)
-				vls_Day = Day(Today)
+				vls_Day = DateAndTime.Day(Today)
 				
 				vld_Date = pffs_Calendar(vls_Year, vls_Month, vls_Day)
 				' Fields change only when the calendar returns result 1. Only month and day are

@@ -52,7 +52,7 @@ Module cdz_AcRp
         ldt_Calc = Now
         ' "@@" pads to two characters with spaces, not zeros, so month 4 shows as " 4" while
         ' minute 5 shows as "05".
-        vro_ArObj.olbl_PrintDate.Value = Support.Format(Year(ldt_Calc), "0") & "/" & Support.Format(Month(ldt_Calc), "@@") & "/" & Support.Format(Day(ldt_Calc), "@@") & " " & Support.Format(Hour(ldt_Calc), "@@") & ":" & Support.Format(Minute(ldt_Calc), "00")
+        vro_ArObj.olbl_PrintDate.Value = Support.Format(Year(ldt_Calc), "0") & "/" & Support.Format(Month(ldt_Calc), "@@") & "/" & Support.Format(DateAndTime.Day(ldt_Calc), "@@") & " " & Support.Format(Hour(ldt_Calc), "@@") & ":" & Support.Format(Minute(ldt_Calc), "00")
 
         ' Cleared here so an error left over from an earlier report does not cancel this one.
         vgs_PrintErr = False
