@@ -1,6 +1,9 @@
 Imports FTRLibrary.PCBank.FBWCommon.DB
 Imports Microsoft.VisualBasic.Compatibility
 Public Class AR_TU002
+    Public Sub New()
+        InitializeComponent()
+    End Sub
     Public Property Tag() As String
 
     Private vms_EndTime As String       '終了時刻編集項目
