@@ -1,4 +1,5 @@
-' SEED (from the member list): bodies to be written.
+' Stand-in for the maker's common library (FTRLibrary): enums, byte-wise strings, files, history, security.
+Imports System.IO
 Imports System.Windows.Forms
 Namespace Global.FTRLibrary
     Public Module mdlEnum
@@ -16,43 +17,6 @@ Namespace Global.FTRLibrary
     End Module
 End Namespace
 Namespace Global.FTRLibrary.PCBank.FBWCommon
-    Public Class BaseForm
-        Inherits System.Windows.Forms.Form
-        Public Sub pfss_Magic(ByVal frm As Form)
-        End Sub
-        Public Sub pfss_Centering(ByVal frm As Form)
-        End Sub
-    End Class
-    Public Class TraceLog
-        Public Shared Sub DebugLog(ByVal userId As String, ByVal msg As String)
-        End Sub
-        Public Shared Sub InfoLog(ByVal userId As String, ByVal msg As String)
-        End Sub
-        Public Shared Sub ErrorLog(ByVal userId As String, ByVal msg As String)
-        End Sub
-        Public Shared Sub ErrorLog(ByVal userId As String, ByVal ex As Exception)
-        End Sub
-        Public Shared Sub ErrorLog(ByVal msg As String)
-        End Sub
-    End Class
-    Public Class MessageService
-        Public Shared Sub MsgInit()
-        End Sub
-        Public Shared Sub MsgEnd()
-        End Sub
-        Public Shared Function GetMsg(ByVal id As Integer, ByVal ParamArray args() As String) As String
-            Return ""
-        End Function
-        Public Shared Function DispMsg(ByVal id As Integer, ByVal ParamArray args() As String) As Integer
-            Return 0
-        End Function
-        Public Shared Function DispMsg(ByVal text As String, ByVal style As Microsoft.VisualBasic.MsgBoxStyle) As Integer
-            Return 0
-        End Function
-        Public Shared Function DispMsg(ByVal text As String, ByVal style As Integer) As Integer
-            Return 0
-        End Function
-    End Class
     ' Byte-wise string functions in Shift_JIS: a full-width character counts two bytes.
     Public Class AnsiUtils
         Private Shared ReadOnly Sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
@@ -84,14 +48,54 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             Return sb.ToString()
         End Function
     End Class
+    ' ファイルをバイト列で読み、Shift_JIS のレコードに切り出す。
     Public Class FileUtils
+        Private Shared ReadOnly Sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
+        ' startPos (1 始まり) から recordByteLen バイト (残りが少なければ残り全部) を文字列にし、読んだバイト数を返す。
         Public Shared Function AnsiInputBytes(ByVal totalSize As Long, ByVal bytes() As Byte, ByVal startPos As Integer, ByVal recordByteLen As Integer, ByRef outText As String) As Integer
-            Return 0
+            Dim from As Integer = startPos - 1
+            Dim rest As Integer = CInt(Math.Min(totalSize, bytes.Length)) - from
+            If from < 0 OrElse rest <= 0 Then
+                outText = ""
+                Return 0
+            End If
+            Dim n As Integer = If(recordByteLen <= 0 OrElse recordByteLen > rest, rest, recordByteLen)
+            outText = Sjis.GetString(bytes, from, n)
+            Return n
         End Function
-        Public Shared Function FileGetBytes(ByVal fileNo As Integer, ByVal fileName As String, ByVal size As Long) As Byte()
-            Return Nothing
+        ' Binary で開いたファイル番号 fileNo の中身を全部読む。size にはファイルのバイト数が返る。
+        ' VB のファイル番号は開いたアセンブリごとに別なので、呼び出し元アセンブリの番号として開いているストリームを読む
+        ' (そのファイルは共有なしで開かれているので、名前で開き直すことはできない)。
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+        Public Shared Function FileGetBytes(ByVal fileNo As Integer, ByVal fileName As String, ByRef size As Long) As Byte()
+            Dim fs As FileStream = ChannelStream(Reflection.Assembly.GetCallingAssembly(), fileNo)
+            size = fs.Length
+            Dim b(CInt(size) - 1) As Byte
+            Dim pos As Long = fs.Position
+            fs.Position = 0
+            Dim got As Integer = 0
+            Do While got < b.Length
+                Dim n As Integer = fs.Read(b, got, b.Length - got)
+                If n = 0 Then Throw New EndOfStreamException(fileName)
+                got += n
+            Loop
+            fs.Position = pos
+            Return b
+        End Function
+        Private Shared Function ChannelStream(ByVal owner As Reflection.Assembly, ByVal fileNo As Integer) As FileStream
+            Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+            Dim vb As Type = GetType(FileSystem)
+            Dim getStream As Reflection.MethodInfo = vb.GetMethod("GetStream", Flags, Nothing, {GetType(Reflection.Assembly), GetType(Integer)}, Nothing)
+            Dim channel As Object
+            Try
+                channel = getStream.Invoke(Nothing, New Object() {owner, fileNo})
+            Catch ex As Reflection.TargetInvocationException
+                Throw ex.InnerException
+            End Try
+            Return CType(vb.Assembly.GetType("Microsoft.VisualBasic.CompilerServices.VB6File").GetField("m_file", Flags).GetValue(channel), FileStream)
         End Function
     End Class
+    ' 操作履歴: 1 回の呼び出しで LogFolder の Rireki.log にタブ区切りの 1 行を足す。
     Public Class RirekiLog
         Public Structure strRirekiInfo
             Public UseDateTime As Object
@@ -104,98 +108,46 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             Public TotalValue As Object
             Public OtherInfo As String
         End Structure
+        Public Const FileName As String = "Rireki.log"
         Public Shared Sub pfss_RirekiJoho(ByVal info As strRirekiInfo)
+            Try
+                Dim line As String = String.Join(vbTab, Text(info.UseDateTime), info.UserID, info.ProgramID, info.OperateID,
+                                                 info.ResultID, Text(info.FurikomiDate), Text(info.TotalCount), Text(info.TotalValue), info.OtherInfo)
+                TraceLog.AppendLine(FileName, line)
+            Catch ex As Exception
+                TraceLog.ErrorLog(info.UserID, ex)
+            End Try
         End Sub
+        Private Shared Function Text(ByVal v As Object) As String
+            If v Is Nothing OrElse IsDBNull(v) Then Return ""
+            If TypeOf v Is Date Then Return CDate(v).ToString("yyyy/MM/dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+            Return CStr(v)
+        End Function
     End Class
     Public Class CommonUtil
+        ' ログインした利用者 (利用者を渡されないログの記録にも使う)
         Public Shared Property LoginUserId As String
     End Class
     Public Class Security
+        ' 保存された管理者キーの復号。復号の鍵はコードに隠されていて持たないので、値は使えない空文字にする
+        ' (管理者キーの照合はこれでは決して通らない)。
         Public Shared Sub Decrypt(ByRef text As String, ByVal key As String)
+            text = ""
         End Sub
     End Class
     Public Class SystemException
+        ' 例外をログ用の 1 件の文にする。
         Public Shared Function Message(ByVal ex As Exception, ByVal userId As String) As String
-            Return ""
+            If ex Is Nothing Then Return "User=" & userId
+            Return "User=" & userId & " " & ex.GetType().FullName & ": " & ex.Message & vbCrLf & ex.StackTrace
         End Function
     End Class
-    Public Class FMZ_0001
-        Inherits BaseForm
-        Public Sub ShowOpeningScreen()
-        End Sub
-        Public Sub HideOpeningScreen()
-        End Sub
-    End Class
-    Public Class FMZ_0002
-        Inherits BaseForm
-        Public Shared ReadOnly Property Instance As FMZ_0002
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub ShowCalendarInput()
-        End Sub
-        Public Property SelectedDate As Date
-        Public Property ButtonResult As Integer
-    End Class
-    Public Class FMZ_0005
-        Inherits BaseForm
-        Public Sub New(ByVal kind As Integer)
-        End Sub
-        Public Sub ShowSort()
-        End Sub
-        Public Property SortIndex As Integer
-        Public Property ButtonResult As Integer
-    End Class
-    Public Class FMZ_0007
-        Inherits BaseForm
-        Public Sub New()
-        End Sub
-        Public Sub New(ByVal a As Integer, ByVal b As Integer, ByVal c As Object)
-        End Sub
-        Public Shared ReadOnly Property Instance As FMZ_0007
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub ShowSelectBankBranch()
-        End Sub
-        Public Property ButtonResult As Integer
-        Public Property BankCode As String
-        Public Property BankNameKana As String
-        Public Property BankNameKanji As String
-        Public Property BranchCode As String
-        Public Property BranchNameKana As String
-        Public Property BranchNameKanji As String
-    End Class
-    Public Class FMZ_0012
-        Inherits BaseForm
-        Public Enum ButtonResultType
-            OK = 1
-            Cancel = 2
-        End Enum
-        Public Shared ReadOnly Property Instance As FMZ_0012
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub ShowKanriKeyInput()
-        End Sub
-        Public Property KanriKey As String
-        Public Property ButtonResult As ButtonResultType
-    End Class
-End Namespace
-Namespace Global.FTRLibrary.PCBank.FBWCommon.Controls
-    Public Class ftrLabel
-        Inherits System.Windows.Forms.Label
-    End Class
-    Public Class ftrTextBox
-        Inherits System.Windows.Forms.TextBox
-        Public Property DisabledChangeColor As Boolean
-        Public Property Offset As System.Drawing.Point
-    End Class
-    Public Class ftrComboBox
-        Inherits System.Windows.Forms.ComboBox
-        Public Property ComboReadOnly As Boolean
-    End Class
+    Friend Module mdlApp
+        ' 実行中のプログラム名 (ログのファイル名、２重起動防止の印に使う)
+        Friend Function AppName() As String
+            Dim asm As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly()
+            If asm Is Nothing Then Return "FBW"
+            Return asm.GetName().Name
+        End Function
+    End Module
 End Namespace

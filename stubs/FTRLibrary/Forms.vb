@@ -1,0 +1,81 @@
+' Stand-in for the maker's base form and opening screen (FMZ_0001, with the guard against a second start).
+Imports System.Diagnostics
+Imports System.IO
+Namespace Global.FTRLibrary.PCBank.FBWCommon
+    Public Class BaseForm
+        Inherits System.Windows.Forms.Form
+
+        ' 業務画面の共通の初期設定: キーを先に画面が受け取るようにし、画面の中央に置く。
+        Public Sub pfss_Magic(ByVal frm As Form)
+            frm.KeyPreview = True
+            pfss_Centering(frm)
+        End Sub
+
+        ' 画面 (作業領域) の中央に置く。
+        Public Sub pfss_Centering(ByVal frm As Form)
+            Dim area As Rectangle = Screen.FromControl(frm).WorkingArea
+            frm.StartPosition = FormStartPosition.Manual
+            frm.Location = New Point(area.Left + Math.Max(0, (area.Width - frm.Width) \ 2),
+                                     area.Top + Math.Max(0, (area.Height - frm.Height) \ 2))
+        End Sub
+    End Class
+
+    ' 起動画面 (処理中の表示にも使う)。最初の表示で２重起動を調べる。
+    Public Class FMZ_0001
+        Inherits BaseForm
+        ' このプロセスが置いた２重起動防止の印 (実行ファイルの隣の <プログラム名>.ProcOpeningScreen、中身はプロセス ID)
+        Private Shared s_Marker As String
+
+        Public Sub New()
+            Me.FormBorderStyle = FormBorderStyle.FixedSingle
+            Me.ControlBox = False
+            Me.ShowInTaskbar = False
+            Me.StartPosition = FormStartPosition.CenterScreen
+            Me.ClientSize = New Size(360, 100)
+            Me.Text = Application.ProductName
+            Dim lbl As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter,
+                                       .Text = Application.ProductName & vbCrLf & "しばらくお待ちください。"}
+            Me.Controls.Add(lbl)
+        End Sub
+
+        Public Sub ShowOpeningScreen()
+            CheckSecondStart()
+            Me.Show()
+            Me.Refresh()
+        End Sub
+
+        Public Sub HideOpeningScreen()
+            Me.Hide()
+        End Sub
+
+        ' 同じプログラムが既に動いていれば知らせて終わる。動いていなければ印 (プロセス ID と開始時刻) を置き、終了時に消す。
+        Private Shared Sub CheckSecondStart()
+            If s_Marker IsNot Nothing Then Return
+            Dim self As Process = Process.GetCurrentProcess()
+            s_Marker = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, AppName() & ".ProcOpeningScreen")
+            Try
+                If File.Exists(s_Marker) AndAlso IsRunning(File.ReadAllText(s_Marker), self.Id) Then
+                    MessageService.DispMsg(Application.ProductName & " は既に起動しています。", MsgBoxStyle.Exclamation)
+                    Environment.Exit(0)
+                End If
+                File.WriteAllText(s_Marker, self.Id & "," & self.StartTime.Ticks)
+                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub(sender, e) File.Delete(s_Marker)
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                ' 印を置けない場所では調べられない: 起動は続ける。
+                TraceLog.ErrorLog(CommonUtil.LoginUserId, ex)
+            End Try
+        End Sub
+
+        ' 印のプロセスが今も動いているか (番号が他のプロセスに使い回されていれば開始時刻が違う)
+        Private Shared Function IsRunning(ByVal marker As String, ByVal selfId As Integer) As Boolean
+            Dim parts As String() = marker.Trim().Split(","c)
+            Dim pid As Integer, ticks As Long
+            If parts.Length <> 2 OrElse Not Integer.TryParse(parts(0), pid) OrElse Not Long.TryParse(parts(1), ticks) OrElse pid = selfId Then Return False
+            Try
+                Return Math.Abs((Process.GetProcessById(pid).StartTime - New Date(ticks)).TotalSeconds) < 1
+            Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is InvalidOperationException
+                Return False
+            End Try
+        End Function
+    End Class
+End Namespace
