@@ -578,10 +578,10 @@ M_ReadErr:
         cdz_Common.vgo_MainDB.ExecuteNonQuery(cdz_Common.SqlRC1(InsertSQL.ToString), True)
 
 
-        Dim rs As Data.OleDb.OleDbDataReader
+        Dim rs As Data.Common.DbDataReader
 
         '識別ＩＤを取得する
-        Dim com As Data.OleDb.OleDbCommand = cdz_Common.vgo_MainDB.Command
+        Dim com As Data.Common.DbCommand = cdz_Common.vgo_MainDB.Command
 
         ' Runs on the same command right after the header insert, so it returns the AutoNumber of
         ' that header row. Another insert in between would change the value.

@@ -447,7 +447,7 @@ Friend Class FM_KYS06
         vgo_DB_BOX.ExecuteNonQuery(wsql, True)
 
         '転送メモ情報のセット
-        Dim ocm_box As System.Data.OleDb.OleDbCommand = vgo_DB_BOX.Command()
+        Dim ocm_box As System.Data.Common.DbCommand = vgo_DB_BOX.Command()
         cgs_Memo_Jyouhou.宛先 = ocbo_memo(0).Text
         cgs_Memo_Jyouhou.転送者 = ocbo_memo(1).Text
         cgs_Memo_Jyouhou.コメント = ocbo_memo(2).Text
@@ -456,7 +456,7 @@ Friend Class FM_KYS06
         '挿入したレコードのIDを取得する
         ocm_box.CommandText = "SELECT @@IDENTITY As ID"
         '表をとって、ID列に挿入されたレコードのIDが取れる
-        Dim ordr_box As System.Data.OleDb.OleDbDataReader = ocm_box.ExecuteReader()
+        Dim ordr_box As System.Data.Common.DbDataReader = ocm_box.ExecuteReader()
         ordr_box.Read()
 
         ' The new box header ID becomes each detail's ファイル識別番号, so the details point at the box

@@ -353,7 +353,7 @@ Friend Class FM_KYS07
         Dim R_Row As DataGridViewRow
         Dim sel_Rows As DataGridViewSelectedRowCollection
         Dim row_Index As Integer
-        Dim cmmd As System.Data.OleDb.OleDbCommand
+        Dim cmmd As System.Data.Common.DbCommand
         Dim rtn As Boolean = True
 
         ' While this handler is active, a failing probe goes to err_Shori, which sets rtn to False
@@ -475,7 +475,7 @@ Friend Class FM_KYS07
             ' returns the new 振込ＨＴTBL key, and that key replaces FileNo in the detail rows.
             cmmd = vgo_MainDB.Command
             cmmd.CommandText = "SELECT @@IDENTITY As ID"
-            Dim reader As System.Data.OleDb.OleDbDataReader = cmmd.ExecuteReader
+            Dim reader As System.Data.Common.DbDataReader = cmmd.ExecuteReader
             reader.Read()
             Row = reader.Item("ID")
             reader.Close()

@@ -55,7 +55,7 @@ Friend Class FM_SIM06
     ''' </summary>
     Private sbIns As New System.Text.StringBuilder
     Private sbUpd As New System.Text.StringBuilder
-    Private cmd As System.Data.OleDb.OleDbCommand
+    Private cmd As System.Data.Common.DbCommand
 
     '個人事業主納付支払い結果受信ファイル（ヘッダーレコード）
     Private Structure FSENDHD
@@ -584,7 +584,7 @@ ErrorHandle:
         ' identity instead.
         cmd.CommandText = "SELECT @@IDENTITY As ID"
 
-        Dim rs_reader As System.Data.OleDb.OleDbDataReader
+        Dim rs_reader As System.Data.Common.DbDataReader
         rs_reader = cmd.ExecuteReader
         rs_reader.Read()
 

@@ -344,8 +344,8 @@ Partial Friend Class FM_SIS07
             vgo_DB_BOX.ExecuteNonQuery(als_sql_Head, True)
             'ＢＯＸＤＢに追加したファイルのＩＤを取得
             '２００５／５／６　ダイレクト追加の関係上、書き換え。
-            Dim Hcmd As System.Data.OleDb.OleDbCommand
-            Dim HReader As System.Data.OleDb.OleDbDataReader
+            Dim Hcmd As System.Data.Common.DbCommand
+            Dim HReader As System.Data.Common.DbDataReader
             ' @@IDENTITY gives the last identity made on this connection. So it is read through
             ' vgo_DB_BOX's own command straight after the header insert. Any later insert that
             ' creates an identity would change it.

@@ -396,8 +396,8 @@ Friend Class FM_SIS08 : Inherits BaseForm
         Dim lp_S_Sql As String
         Dim l_ID As Integer
         Dim lp_Code As Boolean
-        Dim vpo_Reader As OleDbDataReader
-        Dim lp_Command As OleDbCommand
+        Dim vpo_Reader As Common.DbDataReader
+        Dim lp_Command As Common.DbCommand
         Dim vpo_IDRS As Recordset
 
 
