@@ -23,7 +23,7 @@ Partial Public Class AR_KY001
     '
     ' 備考：
     '------------------------------------------------------------------------------------------
-    Private Sub AR_KY001_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AR_KY001_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         TraceLog.InfoLog(cdz_Common.vgs_UserID, "開始")
         Try
             ' データの紐付け

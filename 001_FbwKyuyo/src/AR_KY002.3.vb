@@ -18,7 +18,7 @@ Partial Public Class AR_KY002
     ''' Each text box is bound to a column by its exact name. A renamed column in the data source
     ''' leaves the box empty without any error here.
     ''' </summary>
-    Private Sub AR_KY002_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AR_KY002_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         PCBank.FBWCommon.TraceLog.InfoLog(cdz_Common.vgs_UserID, "開始")
         Try
             Me.otxt_FurikomiShubetu.DataField = "種別名"

@@ -5,7 +5,11 @@ Imports PCBank.FBWCommon.TraceLog
 Imports cdz = Fbw_Kyuyo.cdz_Common
 Imports ACRP = Fbw_Kyuyo.cdz_AcRp
 
-Public Class AR_KY005
+Partial Public Class AR_KY005
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     Dim _tag As String
     '-----------------------------------------
