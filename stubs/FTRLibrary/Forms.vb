@@ -44,11 +44,13 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             Me.Refresh()
         End Sub
 
+        ' 起動が済んだら印を消す (呼び出し側の Main のとおり)。
         Public Sub HideOpeningScreen()
             Me.Hide()
+            If s_Marker IsNot Nothing Then File.Delete(s_Marker)
         End Sub
 
-        ' 同じプログラムが既に動いていれば知らせて終わる。動いていなければ印 (プロセス ID と開始時刻) を置き、終了時に消す。
+        ' 同じプログラムが既に動いていれば知らせて終わる。動いていなければ印 (プロセス ID と開始時刻) を置く。HideOpeningScreen か終了時に消す。
         Private Shared Sub CheckSecondStart()
             If s_Marker IsNot Nothing Then Return
             Dim self As Process = Process.GetCurrentProcess()
