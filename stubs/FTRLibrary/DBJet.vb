@@ -202,6 +202,13 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             End If
             r.IsQuery = first < toks.Count AndAlso toks(first).Kind = K.Word AndAlso String.Equals(toks(first).Text, "SELECT", StringComparison.OrdinalIgnoreCase)
             If r.IsQuery Then r.Qualifiers = SelectQualifiers(toks, first)
+            ' UPDATE 表 SET 表.列 = …: SQLite は SET の列に表名を付けられないので、その表の修飾を外す
+            Dim updTarget As String = Nothing
+            If first < toks.Count AndAlso String.Equals(toks(first).Text, "UPDATE", StringComparison.OrdinalIgnoreCase) Then
+                Dim j As Integer = NextSolid(toks, first)
+                If j < toks.Count AndAlso String.Equals(toks(j).Text, "DISTINCTROW", StringComparison.OrdinalIgnoreCase) Then j = NextSolid(toks, j)
+                If j < toks.Count Then updTarget = Fold(toks(j).Text)
+            End If
 
             ' 出力片（空白は " "）
             Dim outp As New List(Of String)
@@ -230,7 +237,9 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                         Dim callNext As Boolean = nxt < toks.Count AndAlso toks(nxt).Kind = K.Op AndAlso toks(nxt).Text = "("
                         Dim f As String = Fold(t.Text)
                         Dim up As String = f.ToUpperInvariant()
-                        If t.Bracketed Then
+                        If updTarget IsNot Nothing AndAlso nxt < toks.Count AndAlso toks(nxt).Text = "." AndAlso String.Equals(f, updTarget, StringComparison.OrdinalIgnoreCase) Then
+                            i = nxt
+                        ElseIf t.Bracketed Then
                             Dim pi As Integer = If(dotted, -1, IndexOfName(paramSet, f))
                             If pi >= 0 Then
                                 outp.Add("@p" & pi)
@@ -266,10 +275,10 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                 Dim ls As Integer = OperandStart(outp, amp)
                 Dim re As Integer = OperandEnd(outp, amp)
                 outp(amp) = "||"
-                outp.Insert(re + 1, ",'')")
-                outp.Insert(amp + 1, "ifnull(")
-                outp.Insert(amp, ",'')")
-                outp.Insert(ls, "ifnull(")
+                outp.InsertRange(re + 1, {",", "''", ")"})
+                outp.InsertRange(amp + 1, {"ifnull", "("})
+                outp.InsertRange(amp, {",", "''", ")"})
+                outp.InsertRange(ls, {"ifnull", "("})
                 amp = outp.IndexOf("&")
             End While
             r.Sql = String.Concat(outp)

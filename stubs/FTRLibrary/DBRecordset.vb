@@ -52,9 +52,10 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                         End If
                     Next
                     ' 同名の列は "表.列"（Jet の名前）
+                    Dim plain As String() = CType(names.Clone(), String())
                     For i As Integer = 0 To n - 1
                         Dim nm As String = names(i)
-                        If Array.FindAll(names, Function(x) String.Equals(JetSql.Fold(x), JetSql.Fold(nm), StringComparison.OrdinalIgnoreCase)).Length > 1 Then
+                        If Array.FindAll(plain, Function(x) String.Equals(JetSql.Fold(x), JetSql.Fold(nm), StringComparison.OrdinalIgnoreCase)).Length > 1 Then
                             Dim q As String = If(info.Qualifiers IsNot Nothing AndAlso i < info.Qualifiers.Count, info.Qualifiers(i), "")
                             If q = "" Then q = _baseTbl(i)
                             If Not String.IsNullOrEmpty(q) Then names(i) = q & "." & nm
