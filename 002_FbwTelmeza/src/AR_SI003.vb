@@ -9,6 +9,9 @@ Imports PCBank.FBWCommon
 Public Class AR_SI003
     Inherits GrapeCity.ActiveReports.SectionReport
     '印字定義体
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     'このドキュメントはデザイン作成用です。メソッド 'dispose' を書き換えないでください。
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
