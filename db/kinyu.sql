@@ -15,6 +15,7 @@ CREATE TABLE 支店TBL (
     支店コード TEXT,              -- 3桁
     支店名カナ TEXT,              -- 半角カナ 15
     支店名漢字 TEXT,              -- 20
+    銀行名カナ TEXT,              -- 登録時の銀行名カナ（CDZ_BANK.pfss_BranchTouroku）
     PRIMARY KEY (銀行コード, 支店コード)
 );
 

@@ -31,7 +31,6 @@ Public Module FileSend
         Dim vli_Service As Integer = CInt(Val(req.ServiceNum))
         Dim vli_File As Integer = 0
         Dim vli_Rtn As Integer
-        Dim vls_Path As String = vgs_Path.TrimEnd("\"c, "/"c)
 
         Try
             ' 受信ファイルはこの通信の結果だけを持つ
@@ -47,8 +46,8 @@ Public Module FileSend
                     FileClose(vli_File)
             End Select
 
-            ' センターはデータフォルダと同じ階層の Center フォルダ
-            BankCenter.Center.Folder = Left(vls_Path, InStrRev(vls_Path.Replace("\", "/"), "/")) & "Center"
+            ' センター（代替）のフォルダは設定 CenterFolder
+            BankCenter.Center.Folder = vgs_CenterPath
             vli_Rtn = BankCenter.Center.Exchange(vli_Service, req.CenterCode1, req.CenterCode2, req.PassWord1, req.PassWord2,
                                                  req.ItakuCode, req.date1, req.date2, req.date3, vll_Send, vll_Recv)
 

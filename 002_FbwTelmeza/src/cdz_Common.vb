@@ -92,8 +92,7 @@ Public Module cdz_Common
         vgs_UserID = pffs_SettingUserID()
         vgs_LogPath = pffs_SettingPath(My.Settings.LogFolder)
         Directory.CreateDirectory(vgs_LogPath)
-        ' TODO: FTRLibrary の TraceLog.LogFolder（FTRLibrary 担当が追加）ができたら次の行を有効にする。
-        ' TraceLog.LogFolder = vgs_LogPath
+        TraceLog.LogFolder = vgs_LogPath
     End Sub
 
     '==============================================================================
@@ -121,6 +120,7 @@ Public Module cdz_Common
         vgs_KinyuDBName = Path.Combine(lvs_Data, My.Settings.KinyuDBName)
         vgs_PrintPath = pffs_SettingPath(My.Settings.PrintFolder)
         vgs_CenterPath = pffs_SettingPath(My.Settings.CenterFolder)
+        GrapeCity.ActiveReports.Document.SectionDocument.PrintFolder = vgs_PrintPath
         vgs_Box_LDBPath = Path.Combine(pffs_SettingPath(My.Settings.BoxFolder), "Box.mdb")
         ' 他の PC のファイルポストはドライブ名（"d:" など）の後にこのパスを付けて開く。
         ' Windows ではドライブ名を除いたパス、ドライブ名のない環境では絶対パスのまま。
@@ -144,7 +144,7 @@ Public Module cdz_Common
             vgo_KinyuDB = Nothing
             TraceLog.ErrorLog(vgs_UserID, "金融機関マスタがありません：" & vgs_KinyuDBName)
         End If
-        ' TODO: 金融機関検索画面 FMZ_0007.KinyuDBPath（FTRLibrary に追加予定）へ vgs_KinyuDBName を渡す。
+        FMZ_0007.KinyuDBPath = vgs_KinyuDBName
         TraceLog.DebugLog(vgs_UserID, "終了")
     End Sub
 
