@@ -12,6 +12,8 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         Public Names As New Dictionary(Of String, String)
         Public Keys As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
         Public Auto As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        ' 表ごとの列（どちらも畳んだ大文字）
+        Public Columns As New Dictionary(Of String, HashSet(Of String))
     End Class
 
     Public Class Database
@@ -66,12 +68,15 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             For Each o As String In objs
                 Dim pks As New List(Of String)
                 Dim intPk As String = Nothing
+                Dim cols As New HashSet(Of String)
+                s.Columns(JetSql.Fold(o).ToUpperInvariant()) = cols
                 Using cmd As New SqliteCommand("PRAGMA table_info([" & o & "])", Conn)
                     Using rd = cmd.ExecuteReader()
                         While rd.Read()
                             Dim col As String = rd.GetString(1)
                             Dim fk As String = JetSql.Fold(col).ToUpperInvariant()
                             If Not s.Names.ContainsKey(fk) Then s.Names(fk) = col
+                            cols.Add(fk)
                             If Convert.ToInt32(rd.GetValue(5)) > 0 Then
                                 pks.Add(col)
                                 If String.Equals(Convert.ToString(rd.GetValue(2)), "INTEGER", StringComparison.OrdinalIgnoreCase) Then intPk = col
@@ -136,7 +141,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                     If TypeOf k Is String Then named.Add(CStr(k))
                 Next
             End If
-            info = JetSql.Translate(jet, Schema.Names, named)
+            info = JetSql.Translate(jet, Schema, named)
             Dim cmd As New SqliteCommand(info.Sql, Conn)
             For n As Integer = 0 To info.ParamNames.Count - 1
                 Dim v As Object = DBNull.Value
@@ -280,7 +285,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         Protected Overrides Property DbTransaction As DbTransaction
 
         Private Sub Prepare0()
-            _inner.CommandText = JetSql.Translate(CommandText, _db.Schema.Names).Sql
+            _inner.CommandText = JetSql.Translate(CommandText, _db.Schema).Sql
         End Sub
 
         Public Overrides Sub Cancel()
@@ -341,7 +346,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         ''' <summary>問合せなら Recordset、更新クエリなら実行して Nothing。</summary>
         Public Function Execute() As Recordset
             Dim sql As String = If(String.IsNullOrEmpty(CommandText), _db.QueryText(_name), CommandText)
-            Dim info As JetSql = JetSql.Translate(sql, _db.Schema.Names)
+            Dim info As JetSql = JetSql.Translate(sql, _db.Schema)
             If info.IsQuery Then
                 Dim rs As New Recordset()
                 rs.Open(_db, sql, New Dictionary(Of Object, Object)(_prm))

@@ -11,7 +11,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         Friend Sub Register()
             If _registered Then Return
             For Each t As Type In {GetType(FnFormat), GetType(FnIIf), GetType(FnIsNull), GetType(FnVal), GetType(FnMid),
-                                   GetType(FnLeft), GetType(FnRight), GetType(FnSpace), GetType(FnCStr), GetType(FnMonth),
+                                   GetType(FnLeft), GetType(FnRight), GetType(FnSpace), GetType(FnCStr), GetType(FnStr), GetType(FnMonth),
                                    GetType(FnDay), GetType(FnYear), GetType(FnHour), GetType(FnMinute), GetType(FnTime),
                                    GetType(FnNow), GetType(FnFirst)}
                 SqliteFunction.RegisterFunction(t)
@@ -197,6 +197,16 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If IsNul(args(0)) Then Return DBNull.Value
             Return CStr(args(0))
+        End Function
+    End Class
+
+    ' Str: 正の数は先頭に空白（Str(1234) → " 1234"）
+    <SqliteFunction(Name:="vb_STR", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class FnStr
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            If IsNul(args(0)) Then Return DBNull.Value
+            Return Conversion.Str(CDec(args(0)))
         End Function
     End Class
 

@@ -2,6 +2,8 @@
 '   DISTINCTROW → なし、DELETE * → DELETE、"文字" → '文字'、#日付# → 'yyyy-MM-dd HH:mm:ss'、& → ||（Null は ''）、
 '   @@IDENTITY → last_insert_rowid()、True/False → -1/0、VB 関数 → vb_xxx（SQLite 関数、JetFunctions）、
 '   PARAMETERS 宣言 → @p0..、識別子は全角英数字を半角に畳み、DB にある綴りへ合わせる。
+'   選択リストの中で前の項の別名を使う（Jet は許す）→ その式（括弧付き）に置き換える（FROM の表の実列名なら置き換えない）。
+'   文字列関数（Mid 等）の結果と数値リテラルの比較 → Jet と同じく数として比べる（CAST(… AS NUMERIC)）。
 Imports System.Globalization
 Imports System.Text
 
@@ -32,11 +34,15 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
 
         ' SQL の中で SQLite 関数（vb_ 接頭辞）に振り替える VB 関数
         Private Shared ReadOnly VbFuncs As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-            "FORMAT", "IIF", "ISNULL", "VAL", "MID", "LEFT", "RIGHT", "SPACE", "CSTR",
+            "FORMAT", "IIF", "ISNULL", "VAL", "MID", "LEFT", "RIGHT", "SPACE", "CSTR", "STR",
             "MONTH", "DAY", "YEAR", "HOUR", "MINUTE", "TIME", "NOW", "FIRST"}
         Private Shared ReadOnly NotFuncWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
             "SELECT", "WHERE", "AND", "OR", "NOT", "ON", "BY", "IN", "AS", "FROM", "WHEN", "THEN", "ELSE",
             "SET", "VALUES", "HAVING", "JOIN", "LIKE", "IS", "CASE"}
+        ' 文字列を返す VB 関数（数値リテラルと比べるときは数へ）
+        Private Shared ReadOnly TextFuncs As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
+            "vb_FORMAT", "vb_MID", "vb_LEFT", "vb_RIGHT", "vb_SPACE", "vb_CSTR", "vb_STR"}
+        Private Shared ReadOnly CompareOps As New HashSet(Of String) From {"=", "<", ">", "<>", "<=", ">=", "!="}
         Private Shared ReadOnly DateFormats As String() = {
             "yyyy/M/d H:mm:ss", "yyyy/M/d H:mm", "yyyy/M/d", "yyyy-M-d H:mm:ss", "yyyy-M-d H:mm", "yyyy-M-d",
             "M/d/yyyy H:mm:ss", "M/d/yyyy h:mm:ss tt", "M/d/yyyy H:mm", "M/d/yyyy"}
@@ -172,7 +178,8 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         End Function
 
         ''' <summary>Jet SQL を SQLite SQL へ。names は DB の表・列名（畳んだ大文字 → 実名）、extraParams は名前で渡されたパラメータ名。</summary>
-        Public Shared Function Translate(ByVal jet As String, ByVal names As Dictionary(Of String, String), Optional ByVal extraParams As IEnumerable(Of String) = Nothing) As JetSql
+        Public Shared Function Translate(ByVal jet As String, ByVal schema As SchemaInfo, Optional ByVal extraParams As IEnumerable(Of String) = Nothing) As JetSql
+            Dim names As Dictionary(Of String, String) = schema.Names
             Dim r As New JetSql
             Dim toks As List(Of Tok) = Tokenize(jet)
             Dim first As Integer = NextSolid(toks, -1)
@@ -202,6 +209,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             End If
             r.IsQuery = first < toks.Count AndAlso toks(first).Kind = K.Word AndAlso String.Equals(toks(first).Text, "SELECT", StringComparison.OrdinalIgnoreCase)
             If r.IsQuery Then r.Qualifiers = SelectQualifiers(toks, first)
+            InlineAliases(toks, schema)
             ' UPDATE 表 SET 表.列 = …: SQLite は SET の列に表名を付けられないので、その表の修飾を外す
             Dim updTarget As String = Nothing
             If first < toks.Count AndAlso String.Equals(toks(first).Text, "UPDATE", StringComparison.OrdinalIgnoreCase) Then
@@ -269,6 +277,8 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                 i += 1
             End While
 
+            NumericCompare(outp)
+
             ' & → ifnull(左,'') || ifnull(右,'')
             Dim amp As Integer = outp.IndexOf("&")
             While amp >= 0
@@ -287,6 +297,111 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                 r.ParamTypes.Add("")
             Next
             Return r
+        End Function
+
+        Private Shared Function IsKw(ByVal t As Tok, ByVal kw As String) As Boolean
+            Return t.Kind = K.Word AndAlso Not t.Bracketed AndAlso String.Equals(t.Text, kw, StringComparison.OrdinalIgnoreCase)
+        End Function
+
+        ' 最上位の SELECT の選択リストで、前の項の別名（文中の表の実列名でないもの）を名指す語をその式 ( … ) に置き換える
+        Private Shared Sub InlineAliases(ByVal toks As List(Of Tok), ByVal schema As SchemaInfo)
+            Dim depth As Integer = 0
+            Dim sel As Integer = -1
+            For i As Integer = 0 To toks.Count - 1
+                If toks(i).Kind = K.Op AndAlso toks(i).Text = "(" Then depth += 1
+                If toks(i).Kind = K.Op AndAlso toks(i).Text = ")" Then depth -= 1
+                If depth = 0 AndAlso IsKw(toks(i), "SELECT") Then
+                    sel = i
+                    Exit For
+                End If
+            Next
+            If sel < 0 Then Return
+            Dim cols As New HashSet(Of String)
+            For Each t As Tok In toks
+                Dim c As HashSet(Of String) = Nothing
+                If t.Kind = K.Word AndAlso schema.Columns.TryGetValue(Fold(t.Text).ToUpperInvariant(), c) Then cols.UnionWith(c)
+            Next
+            Dim aliases As New Dictionary(Of String, List(Of Tok))
+            Dim result As New List(Of Tok)(toks.GetRange(0, sel + 1))
+            Dim item As New List(Of Tok)
+            Dim j As Integer = sel + 1
+            depth = 0
+            Do
+                Dim t As Tok = If(j < toks.Count, toks(j), Nothing)
+                Dim endList As Boolean = t Is Nothing OrElse (depth = 0 AndAlso IsKw(t, "FROM"))
+                If endList OrElse (depth = 0 AndAlso t.Kind = K.Op AndAlso t.Text = ",") Then
+                    ' 項の末尾が「AS 別名」なら、式の部分だけ置き換えて別名を覚える
+                    Dim last As Integer = PrevSolid(item, item.Count)
+                    Dim asAt As Integer = If(last >= 0, PrevSolid(item, last), -1)
+                    If asAt < 0 OrElse Not IsKw(item(asAt), "AS") OrElse item(last).Kind <> K.Word Then asAt = item.Count
+                    Dim expr As New List(Of Tok)
+                    For n As Integer = 0 To asAt - 1
+                        Dim x As Tok = item(n)
+                        Dim e As List(Of Tok) = Nothing
+                        Dim p As Integer = PrevSolid(item, n)
+                        Dim q As Integer = NextSolid(item, n)
+                        If x.Kind = K.Word AndAlso Not (p >= 0 AndAlso item(p).Text = ".") AndAlso
+                           Not (q < item.Count AndAlso (item(q).Text = "." OrElse item(q).Text = "(")) AndAlso
+                           aliases.TryGetValue(Fold(x.Text).ToUpperInvariant(), e) Then
+                            expr.Add(New Tok With {.Kind = K.Op, .Text = "("})
+                            expr.AddRange(e)
+                            expr.Add(New Tok With {.Kind = K.Op, .Text = ")"})
+                        Else
+                            expr.Add(x)
+                        End If
+                    Next
+                    If asAt < item.Count Then
+                        Dim name As String = Fold(item(last).Text).ToUpperInvariant()
+                        If Not cols.Contains(name) Then aliases(name) = expr
+                    End If
+                    result.AddRange(expr)
+                    result.AddRange(item.GetRange(asAt, item.Count - asAt))
+                    item.Clear()
+                    If endList Then Exit Do
+                    result.Add(t)
+                Else
+                    If t.Kind = K.Op AndAlso t.Text = "(" Then depth += 1
+                    If t.Kind = K.Op AndAlso t.Text = ")" Then depth -= 1
+                    item.Add(t)
+                End If
+                j += 1
+            Loop
+            If aliases.Count = 0 Then Return
+            result.AddRange(toks.GetRange(j, toks.Count - j))
+            toks.Clear()
+            toks.AddRange(result)
+        End Sub
+
+        ' 文字列関数の結果 比較演算子 数値（または 数値 比較演算子 関数）: 関数を CAST(… AS NUMERIC) で包む
+        Private Shared Sub NumericCompare(ByVal o As List(Of String))
+            Dim i As Integer = 0
+            While i < o.Count
+                Dim op As Integer = NextIdx(o, i)
+                If TextFuncs.Contains(o(i)) AndAlso op < o.Count AndAlso o(op) = "(" Then
+                    Dim close As Integer = op
+                    Dim depth As Integer = 0
+                    Do
+                        If o(close) = "(" Then depth += 1
+                        If o(close) = ")" Then depth -= 1
+                        If depth = 0 Then Exit Do
+                        close += 1
+                    Loop
+                    Dim a As Integer = NextIdx(o, close)
+                    Dim b As Integer = PrevIdx(o, i)
+                    If (a < o.Count AndAlso CompareOps.Contains(o(a)) AndAlso IsNumLit(o, NextIdx(o, a))) OrElse
+                       (b >= 0 AndAlso CompareOps.Contains(o(b)) AndAlso PrevIdx(o, b) >= 0 AndAlso IsNumLit(o, PrevIdx(o, b))) Then
+                        o.InsertRange(close + 1, {" ", "AS", " ", "NUMERIC", ")"})
+                        o.InsertRange(i, {"CAST", "("})
+                        i += 2
+                    End If
+                End If
+                i += 1
+            End While
+        End Sub
+
+        Private Shared Function IsNumLit(ByVal o As List(Of String), ByVal i As Integer) As Boolean
+            If i < o.Count AndAlso o(i) = "-" Then i = NextIdx(o, i)
+            Return i >= 0 AndAlso i < o.Count AndAlso o(i).Length > 0 AndAlso Char.IsDigit(o(i)(0))
         End Function
 
         Private Shared Function IndexOfName(ByVal list As List(Of String), ByVal name As String) As Integer

@@ -125,4 +125,43 @@ Public Class DbTests
         Assert.True(db.Execute("給賞DTBL Where ID = " & vml_NewMeisaiNo).EOF)
     End Sub
 
+    ' 002_FbwTelmeza/src/PrintOut.vb:147-160（Tbl_SI2）: 選択リストの別名（納期限年 など）を後の項の Format で使う。
+    <Fact>
+    Public Sub SelectAliasReusedInLaterItem()
+        Dim db As Database = OpenMain()
+        db.ExecuteNonQuery("INSERT INTO Ｗ個税ＨＴTBL(納期限, 納付月分) VALUES ('260131', '2605')", True)
+        Dim vas_Sql_Str As String = "SELECT DISTINCTROW Ｗ個税ＨＴTBL.ID, Ｗ個税ＨＴTBL.住所, "
+        vas_Sql_Str = vas_Sql_Str & "Ｗ個税ＨＴTBL.委託者名カナ, Ｗ個税ＨＴTBL.委託者コード, "
+        vas_Sql_Str = vas_Sql_Str & "Ｗ個税ＨＴTBL.納期限, Val(Left([納期限],2)) AS 納期限年, "
+        vas_Sql_Str = vas_Sql_Str & "Val(Mid([納期限],3,2)) AS 納期限月, Val(Right([納期限],2)) AS 納期限日, "
+        vas_Sql_Str = vas_Sql_Str & "Ｗ個税ＨＴTBL.納付月分, Val(Left([納付月分],2)) AS 納付年, "
+        vas_Sql_Str = vas_Sql_Str & "Val(Right([納付月分],2)) AS 納付月, Ｗ個税ＨＴTBL.給与合計件数, "
+        vas_Sql_Str = vas_Sql_Str & "Ｗ個税ＨＴTBL.給与合計金額, Ｗ個税ＨＴTBL.退職合計件数, "
+        vas_Sql_Str = vas_Sql_Str & "Ｗ個税ＨＴTBL.退職合計金額, [給与合計件数]+[退職合計件数] AS 合計件数, "
+        vas_Sql_Str = vas_Sql_Str & "Ｗ個税ＨＴTBL.合計金額, Left(Format$(Now(),'hh:nn:ss'),5) AS 時間, "
+        vas_Sql_Str = vas_Sql_Str & "Format(納期限年, '@@') & '/' & Format(納期限月, '@@') & '/' & Format(納期限日, '@@') AS 納期限2, "
+        vas_Sql_Str = vas_Sql_Str & "Format(納付年, '@@') & '/' & Format(納付月, '@@') AS 納付月2 "
+        vas_Sql_Str = vas_Sql_Str & "FROM Ｗ個税ＨＴTBL "
+        vas_Sql_Str = vas_Sql_Str & "ORDER BY Ｗ個税ＨＴTBL.ID "
+        Dim rs As Recordset = db.Execute(vas_Sql_Str)
+
+        Assert.Equal("26/ 1/31", rs.Fields("納期限2").Value)
+        Assert.Equal("26/ 5", rs.Fields("納付月2").Value)
+        Assert.Equal(26, CInt(rs.Fields("納期限年").Value))
+    End Sub
+
+    ' 002_FbwTelmeza/src/FM_SIS08.vb:68-70: mid() の文字列を数 10 と比べる（Jet は数として比べる）。
+    <Fact>
+    Public Sub TextFunctionComparedWithNumberIsNumeric()
+        Dim db As New Database("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & TestDb.NewDb("box") & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+        db.ExecuteNonQuery("INSERT INTO BX個税ＨＴTBL(納期限) VALUES ('051231')", True)
+        Dim l_Sql As String = "SELECT "
+        l_Sql = l_Sql & "iif(mid(納期限, 1, 2) < 10, space(1) & cstr(mid(納期限, 2, 1)), cstr(mid(納期限, 1, 2))) & '/' & "
+        l_Sql = l_Sql & "iif(mid(納期限, 3, 2) < 10, space(1) & cstr(mid(納期限, 4, 1)), cstr(mid(納期限, 3, 2))) & '/' & "
+        l_Sql = l_Sql & "iif(mid(納期限, 5, 2) < 10, space(1) & cstr(mid(納期限, 6, 1)), cstr(mid(納期限, 5, 2))) as 取組日・表示用 "
+        Dim rs As Recordset = db.Execute(l_Sql & "FROM BX個税ＨＴTBL ")
+
+        Assert.Equal(" 5/12/31", rs.Fields("取組日・表示用").Value)
+    End Sub
+
 End Class
