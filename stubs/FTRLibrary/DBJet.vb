@@ -235,6 +235,8 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                         outp.Add("'" & iso & "'")
                     Case K.Num
                         outp.Add(t.Text)
+                        ' Jet は "=5AND" の数と語を分けて読む
+                        If i + 1 < toks.Count AndAlso toks(i + 1).Kind = K.Word Then outp.Add(" ")
                     Case K.Op
                         outp.Add(t.Text)
                     Case K.Word
