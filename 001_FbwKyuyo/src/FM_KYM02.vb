@@ -1284,14 +1284,14 @@ Friend Class FM_KYM02
 
                 End If
             Else
-                ' Different banks are compared by the third column of vgo_dtBankGroup. Both banks
+                ' Different banks are compared by the グループID of vgo_dtBankGroup. Both banks
                 ' must be found exactly once and share that value to get vgs_kyusyohonshiten. Any
                 ' missing or duplicate entry falls through to vgs_kyusyoTakou.
                 Dim dr() As DataRow = vgo_dtBankGroup.Select("銀行コード = " & vmo_RS_Head.Fields("仕向銀行コード").Value)
                 Dim dr_Ban() As DataRow = vgo_dtBankGroup.Select("銀行コード = " & odbg_Meisai_KYM2.CurrentRow.Cells("被仕向銀行コード").Value)
                 If dr.Length = 1 And dr_Ban.Length = 1 Then
-                    vmi_HonshitenCD = dr(0).ItemArray(2)
-                    vmi_TelBranchCD = dr_Ban(0).ItemArray(2)
+                    vmi_HonshitenCD = dr(0)("グループID")
+                    vmi_TelBranchCD = dr_Ban(0)("グループID")
 
                     ' 当行手数料
                     If vmi_HonshitenCD = vmi_TelBranchCD Then

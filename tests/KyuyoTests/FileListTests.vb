@@ -25,11 +25,27 @@ Public Class FileListTests
 
     <Fact>
     Public Sub J1_ListShowsEveryFileNewestFirst()
-        Dim grid As DataGridView = Forms.FM_KYM01.odbg_ichiran_KYM1
-        Click(Forms.FM_KYM01, "FM_KYM01_Load")
-        Assert.Equal(2, grid.Rows.Count)
-        Assert.Equal("四月分", grid.Rows(0).Cells("ファイル内容").Value)
-        Assert.Equal("夏季", grid.Rows(1).Cells("ファイル内容").Value)
+        Forms.FM_KYM01.Show()
+        ' Mono の DataGridView は表示後に差し替えた BindingSource の列を結ばないので、行の元データを見る
+        Dim rows = Forms.FM_KYM01.odbg_ichiran_KYM1.Rows.Cast(Of DataGridViewRow).
+            Where(Function(r) r.DataBoundItem IsNot Nothing).Select(Function(r) CStr(DirectCast(r.DataBoundItem, DataRowView)("ファイル内容"))).ToArray()
+        Assert.Equal({"四月分", "夏季"}, rows)
+    End Sub
+
+    <Fact>
+    Public Sub Start_ListsBothFilesAndJ18_RepairsSentToReused()
+        RunSql(DbFile, "UPDATE 振込HTTBL SET 処理状態 = 9 WHERE ファイル識別番号 = 2")
+        Dim data As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data")
+        IO.Directory.CreateDirectory(data)
+        IO.File.Copy(DbFile, IO.Path.Combine(data, "FBW.mdb"), True)
+        Dim listed As Integer = -1
+        WhenShown("FM_KYM01", Sub(f)
+                                  listed = DirectCast(f, FM_KYM01).rec_ichiran.RecordCount
+                                  System.Windows.Forms.Application.ExitThread()
+                              End Sub)
+        Main.Main()
+        Assert.Equal(2, listed)
+        Assert.Equal(4L, Scalar(IO.Path.Combine(data, "FBW.mdb"), "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 2"))
     End Sub
 
 End Class
