@@ -5,6 +5,27 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
     Public Class BaseForm
         Inherits System.Windows.Forms.Form
 
+        ' BindingSource に結び付けた一覧は、BindingSource のデータが替わるたびに結び直す
+        ' (Mono の DataGridView は後から来たデータの列を DataPropertyName の列に結び付けないため)。
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            pnss_BindGrids(Me)
+            MyBase.OnLoad(e)
+        End Sub
+
+        Private Shared Sub pnss_BindGrids(ByVal parent As Control)
+            For Each ctl As Control In parent.Controls
+                Dim grid As DataGridView = TryCast(ctl, DataGridView)
+                Dim source As BindingSource = If(grid Is Nothing, Nothing, TryCast(grid.DataSource, BindingSource))
+                If source IsNot Nothing Then
+                    AddHandler source.DataSourceChanged, Sub(sender, args)
+                                                             grid.DataSource = Nothing
+                                                             grid.DataSource = source
+                                                         End Sub
+                End If
+                pnss_BindGrids(ctl)
+            Next
+        End Sub
+
         ' 業務画面の共通の初期設定: キーを先に画面が受け取るようにし、画面の中央に置く。
         Public Sub pfss_Magic(ByVal frm As Form)
             frm.KeyPreview = True

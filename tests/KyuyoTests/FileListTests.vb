@@ -26,9 +26,8 @@ Public Class FileListTests
     <Fact>
     Public Sub J1_ListShowsEveryFileNewestFirst()
         Forms.FM_KYM01.Show()
-        ' Mono の DataGridView は表示後に差し替えた BindingSource の列を結ばないので、行の元データを見る
         Dim rows = Forms.FM_KYM01.odbg_ichiran_KYM1.Rows.Cast(Of DataGridViewRow).
-            Where(Function(r) r.DataBoundItem IsNot Nothing).Select(Function(r) CStr(DirectCast(r.DataBoundItem, DataRowView)("ファイル内容"))).ToArray()
+            Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("ファイル内容").Value)).ToArray()
         Assert.Equal({"四月分", "夏季"}, rows)
     End Sub
 
