@@ -85,15 +85,9 @@ Public Module FileSend
         Dim vli_Group As Integer = 0
 
         Try
-            rs = vgo_DB.Execute("通信情報TBL")
-            Do Until rs.EOF
-                If rs.Fields("銀行センター確認コード").Value & "" = Trim(req.CenterCode1) Then
-                    vlo_Center = rs.Fields("センター識別").Value
-                    Exit Do
-                End If
-                rs.MoveNext()
-            Loop
-            rs.Close()
+            Using lo_Rd As System.Data.Common.DbDataReader = pffs_ParamCommand(vgo_DB, "SELECT センター識別 FROM 通信情報TBL WHERE 銀行センター確認コード = ?", Trim(req.CenterCode1)).ExecuteReader()
+                If lo_Rd.Read() Then vlo_Center = lo_Rd("センター識別")
+            End Using
 
             rs = vgo_DB.Execute("SELECT * FROM 通信履歴TBL WHERE 0=1")
             If vli_Rtn = 0 AndAlso vli_Service <> 255 Then
