@@ -240,7 +240,13 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
     ''' <summary>ラベルのコントロール配列。</summary>
     Public Class LabelArray
         Inherits System.ComponentModel.Component
+        Implements System.ComponentModel.ISupportInitialize
         Private ReadOnly mo_Items As New Dictionary(Of Short, Label)
+        ' The designers bracket the array's set-up with BeginInit/EndInit; members are joined as SetIndex comes.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public Sub New(ByVal container As System.ComponentModel.IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
@@ -252,7 +258,13 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
     ''' <summary>テキストボックスのコントロール配列：メンバーのイベントを、そのテキストボックスを sender にして起こす。</summary>
     Public Class TextBoxArray
         Inherits System.ComponentModel.Component
+        Implements System.ComponentModel.ISupportInitialize
         Private ReadOnly mo_Items As New Dictionary(Of Short, TextBox)
+        ' The designers bracket the array's set-up with BeginInit/EndInit; members are joined as SetIndex comes.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public Event TextChanged As EventHandler
         Public Event Enter As EventHandler
         Public Event Leave As EventHandler
