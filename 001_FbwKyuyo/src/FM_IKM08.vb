@@ -1016,9 +1016,9 @@ Err_Renamed:
 
         '振込指定日(8BYTE)
         If cdz_GOM.pffs_GetFuriSiteiBi() = "" Then
-            ts.FuriSiteiBi = Space(8)
+            ts.NofuKigen = Space(8)
         Else
-            ts.FuriSiteiBi = Compatibility.VB6.Format(cdz_GOM.pffs_GetFuriSiteiBi(), "yyyymmdd")
+            ts.NofuKigen = Compatibility.VB6.Format(cdz_GOM.pffs_GetFuriSiteiBi(), "yyyymmdd")
         End If
 
         '依頼人ＭＥＭＯ７. １ページで使用
@@ -1192,7 +1192,7 @@ Err_Renamed_2:
         cdz_GOM.vgu_GouMei.CallForm = "FM_IKM08" '前の画面の名前
         cdz_GOM.vgu_GouMei.QueryName = "Q_GKM3_S明細集計1" ' 呼ばれる関数が区別している
 
-        cdz_GOM.vgu_GouMei.FuriSiteiBi = vvs_Furi
+        cdz_GOM.vgu_GouMei.NofuKigen = vvs_Furi
         cdz_GOM.vgu_GouMei.SosinBi = vvs_Sosin
 
         ' The year is always this year, matching the year used when the dates were validated.
@@ -1201,7 +1201,7 @@ Err_Renamed_2:
 
         cdz_GOM.vgu_GouIch.KaisyaCd = ocob_Kaisya.Text
         cdz_GOM.vgu_GouIch.CallForm = "FM_IKM08"
-        cdz_GOM.vgu_GouIch.FuriSiteiBi = vvs_Furi
+        cdz_GOM.vgu_GouIch.NofuKigen = vvs_Furi
         cdz_GOM.vgu_GouIch.SosinBi = vvs_Sosin
 
         ' With neither date the query is 一覧集計, with only a send date it is 送信, and with only a

@@ -118,7 +118,7 @@ Module cdz_GOM
         Dim SitenCd As String       '振込支店名称
         Dim Yokin As Integer        '預金種目
         Dim KozaNo As String        '口座番号
-        Dim FuriSiteiBi As String   '振込指定日
+        Dim NofuKigen As String     '振込指定日
         Dim SosinBi As String       '送信日
         Dim FuriSiteiNen As String  '振込指定日（年付き）
         Dim SosinNen As String      '送信日（年付き）
@@ -148,7 +148,8 @@ Module cdz_GOM
         Public SoDataSyu As String
         Public CodeKu As String
         Public ItakuCode As String
-        Public FuriSiteiBi As String
+        Public NofuKigen As String
+        Public Dumy2 As String
         Public DataTenBi As String
         Public IraiMei As String
         Public GinkoCode As String
@@ -176,7 +177,7 @@ Module cdz_GOM
         Public ItakuCd As String
 
         ''' <summary>受付総合振込の振込指定日</summary>
-        Public FuriSiteiBi As String
+        Public NofuKigen As String
 
         '''<summary>受付総合振込のデータ伝送日</summary>
         Public SosinBi As String
@@ -262,13 +263,13 @@ Module cdz_GOM
     End Function
 
     '************************************************************************************************
-    '*　関数名：pfss_GOM2_Update
+    '*　関数名：pfss_GSM_Update
     '*　機能　：総合振込報告情報一覧表の更新を行う
     '*　戻り値：なし  
     '*　備考　：
     '*
     '************************************************************************************************
-    Public Sub pfss_GOM2_Update(ByRef Wk_Form As System.Windows.Forms.Form)
+    Public Sub pfss_GSM_Update(ByRef Wk_Form As System.Windows.Forms.Form)
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "開始")
 
@@ -536,7 +537,7 @@ pfss_GOM2_Update_Err:
         ' Fields are joined in the same order and at the same widths that pffs_SyokaiToken reads
         ' them. A field that is shorter or longer than its width moves every later field in the
         ' written record.
-        Wk_outDataBuf = vvu_Hokoku.DataKu & vvu_Hokoku.SoDataSyu & vvu_Hokoku.CodeKu & vvu_Hokoku.ItakuCode & vvu_Hokoku.FuriSiteiBi _
+        Wk_outDataBuf = vvu_Hokoku.DataKu & vvu_Hokoku.SoDataSyu & vvu_Hokoku.CodeKu & vvu_Hokoku.ItakuCode & vvu_Hokoku.NofuKigen & vvu_Hokoku.Dumy2 _
                         & vvu_Hokoku.DataTenBi _
                         & vvu_Hokoku.IraiMei & vvu_Hokoku.GinkoCode _
                         & vvu_Hokoku.GinkoName & vvu_Hokoku.SitenCode _
@@ -594,7 +595,7 @@ pffs_CngAnsyo_Err:
         vvu_Hokoku.SoDataSyu = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 2, 2)
         vvu_Hokoku.CodeKu = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 4, 1)
         vvu_Hokoku.ItakuCode = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 5, 10)
-        vvu_Hokoku.FuriSiteiBi = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 15, 8)
+        vvu_Hokoku.NofuKigen = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 15, 8)
         vvu_Hokoku.DataTenBi = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 23, 8)
         vvu_Hokoku.IraiMei = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 31, 40)
         vvu_Hokoku.GinkoCode = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvs_rec, 71, 4)
@@ -670,9 +671,9 @@ pffs_CngAnsyo_Err:
 
         ' The date fields are yyyymmdd text; "20030210" becomes "2003/02/10" before DateValue
         ' reads it.
-        wk_Date1 = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(vvu_Hokoku.FuriSiteiBi, 4) & "/" _
-                    & PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.FuriSiteiBi, 5, 2) & "/" _
-                    & PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.FuriSiteiBi, 7, 2)
+        wk_Date1 = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(vvu_Hokoku.NofuKigen, 4) & "/" _
+                    & PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.NofuKigen, 5, 2) & "/" _
+                    & PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.NofuKigen, 7, 2)
         wk_Date2 = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(vvu_Hokoku.DataTenBi, 4) & "/" _
                     & PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.DataTenBi, 5, 2) & "/" _
                     & PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.DataTenBi, 7, 2)
