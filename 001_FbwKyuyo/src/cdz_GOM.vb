@@ -697,6 +697,7 @@ pffs_CngAnsyo_Err:
                 .Fields("コード区分").Value = CInt(Val(vvu_Hokoku.CodeKu))
                 .Fields("委託者コード").Value = Trim(vvu_Hokoku.ItakuCode)
                 .Fields("データ日付").Value = DateValue(wk_Date1)
+                .Fields("納付期限").Value = PCBank.FBWCommon.AnsiUtils.AnsiMidB(vvu_Hokoku.NofuKigen, 3, 6) '結果画面（FM_SIM10..13 を共用）は振込指定日を yymmdd でここから読む
                 .Fields("データ伝送日").Value = DateValue(wk_Date2)
                 .Fields("依頼人名").Value = Trim(vvu_Hokoku.IraiMei)
                 .Fields("仕向銀行コード").Value = Trim(vvu_Hokoku.GinkoCode)

@@ -65,13 +65,53 @@ Friend Module Kyuyo
         End Using
     End Function
 
-    ''' <summary>共通変数をこの DB と全権限で整える（起動処理 pfss_Syoki が行う分）。</summary>
+    ''' <summary>
+    ''' 共通変数をこの DB と全権限で整える（起動処理 pfss_Syoki が行う分）。作業フォルダ（FSEND/FRECEIVE）、
+    ''' 印刷フォルダ、銀行センターのフォルダは DB と同じ一時フォルダ。センターの設定 centers.txt も書く。
+    ''' </summary>
     Sub UseDb(ByVal file As String)
+        Dim folder As String = IO.Path.GetDirectoryName(file) & IO.Path.DirectorySeparatorChar
         Fbw_Kyuyo.cdz_Common.vgo_DB = New FTRLibrary.PCBank.FBWCommon.DB.Database("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & file)
+        Fbw_Kyuyo.cdz_Common.vgo_MainDB = Fbw_Kyuyo.cdz_Common.vgo_DB
+        Fbw_Kyuyo.cdz_Common.vgs_MainDBName = file
+        Fbw_Kyuyo.cdz_Common.vgs_DBName = file
+        Fbw_Kyuyo.cdz_Common.vgs_Path = folder
+        Fbw_Kyuyo.cdz_Common.vgs_CenterPath = folder
+        Fbw_Kyuyo.cdz_Common.vgs_PrintPath = folder & "Print"
+        GrapeCity.ActiveReports.Document.SectionDocument.PrintFolder = folder & "Print"
+        IO.File.WriteAllText(folder & "centers.txt", "0001,001,111111,222222,333333" & vbCrLf)
         Fbw_Kyuyo.cdz_Common.vgs_UserID = "test"
         Fbw_Kyuyo.cdz_Common.vgs_SeqUmu = "0"
         Fbw_Kyuyo.KY_Common.pfss_KY_Syoki()
         FTRLibrary.PCBank.FBWCommon.MessageService.Silent = True
         FTRLibrary.PCBank.FBWCommon.MessageService.Answers.Clear()
     End Sub
+
+    ''' <summary>
+    ''' テストの共通データ: 口座・会社コード・通信情報・手数料と 2 ファイル（給与 1 作成中 2 明細、賞与 2 送信可 0 明細）。
+    ''' 開いた画面を閉じ、この DB を共通変数に整えてパスを返す。
+    ''' </summary>
+    Function NewFilesDb() As String
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            f.Dispose()
+        Next
+        Dim file As String = TestDb.NewMainDb()
+        RunSql(file, "INSERT INTO 口座名義TBL VALUES (1,'0001','001','0009','FBW BANK','FBW銀行','123','HONTEN','本店',1,'0001234567','ABC SHOJI','ABC商事')",
+                  "INSERT INTO 会社コードTBL VALUES (1,'0000012345','月次')",
+                  "INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名,使用電話番号) VALUES (1,'0001','FBWセンター','0312345678')",
+                  "INSERT INTO 手数料TBL (銀行コード,給賞当行,給賞本支,給賞他行) VALUES ('0009',100,200,400)",
+                  "INSERT INTO 振込HTTBL (ファイル識別番号,種別名,ファイル内容,作成日,銀行センター確認コード,処理状態,種別コード,依頼人コード,依頼人名カナ,取組日,仕向銀行コード,仕向銀行名カナ,仕向支店コード,仕向支店名カナ,預金種目,口座番号,データ送信件数,データ合計件数,合計金額,当方センター確認コード) VALUES " &
+                  "(1,'給与','四月分','2024-04-01 09:00:00','0001',1,11,'0000012345','ABC SHOJI','2024-04-25','0009','FBW BANK','123','HONTEN',1,'1234567',2,2,400000,'001')," &
+                  "(2,'賞与','夏季','2024-03-01 09:00:00','0001',2,12,'0000012345','ABC SHOJI','2024-06-28','0009','FBW BANK','123','HONTEN',1,'1234567',0,0,0,'001')",
+                  "INSERT INTO 給賞DTBL (ファイル識別番号,被仕向銀行コード,被仕向銀行名カナ,被仕向支店コード,被仕向支店名カナ,預金種目,口座番号,預金者名カナ,振込金額,振込手数料,社員コード,所属コード) VALUES " &
+                  "(1,'0005','OTHER BANK','001','EKIMAE',1,'0000001','YAMADA TARO',250000,400,'1001','10'),(1,'0009','FBW BANK','123','HONTEN',2,'0000002','SUZUKI HANAKO',150000,100,'1002','20')")
+        UseDb(file)
+        Return file
+    End Function
+    ''' <summary>印刷された帳票の文字（印刷フォルダの全ファイル）。</summary>
+    Function Printed() As String
+        Dim folder As String = GrapeCity.ActiveReports.Document.SectionDocument.PrintFolder
+        If Not IO.Directory.Exists(folder) Then Return ""
+        Return String.Join(vbLf, IO.Directory.GetFiles(folder).OrderBy(Function(f) f).Select(Function(f) IO.File.ReadAllText(f)))
+    End Function
 End Module

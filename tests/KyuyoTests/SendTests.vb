@@ -1,0 +1,94 @@
+' 銀行センターとの通信のジョブ: 送信 FM_KYM05、照会 FM_KYM06→FM_KYM07/FM_KYM13、合計報告 FM_IKM08→結果画面
+Imports System.IO
+Imports Fbw_Kyuyo
+Imports Fbw_Kyuyo.My.MyProject
+
+Public Class SendTests
+
+    Private ReadOnly DbFile As String = NewFilesDb()
+
+    ' 給与ファイル 1 を送信可（処理状態 2）にして送信画面を開き、その行を選んで暗証を入れる
+    Private Function SendScreen(ByVal tusin As String) As FM_KYM05
+        RunSql(DbFile, "UPDATE 振込HTTBL SET 処理状態 = 2 WHERE ファイル識別番号 = 1", "UPDATE 振込HTTBL SET 処理状態 = 1 WHERE ファイル識別番号 = 2")
+        Dim f As FM_KYM05 = Forms.FM_KYM05
+        f.Show()
+        f.odbg_Ichiran_KYM4.Rows(0).Selected = True
+        f.otxt_TsuushinPass.Text = tusin
+        f.otxt_SoushinPass.Text = "222222"
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J13_SendWritesZenginFileToCentreAndMarksFileSent()
+        Dim f As FM_KYM05 = SendScreen("111111")
+        Dim listed As Integer = -1
+        WhenShown("FM_KYS05", Sub(d)
+                                  listed = DirectCast(d, FM_KYS05).odbg_ichiran_KYS42.RowCount
+                                  d.Close()
+                              End Sub)
+        Click(f, "ocsc_ToolButton_2_Click")
+        Dim sent As String() = Directory.GetFiles(Path.Combine(Path.GetDirectoryName(DbFile), "001"), "22_*.dat", SearchOption.AllDirectories)
+        Dim recs As String() = File.ReadAllLines(sent.Single())
+        Assert.Equal("11100000012345ABC SHOJI", recs(0).Substring(0, 23).TrimEnd())
+        Assert.Equal("8000002000000400000", recs(3).Substring(0, 19))
+        Assert.Equal(1, listed)
+        Assert.Equal(4L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub SendWithWrongPasswordIsRefusedAndLeavesFileToSend()
+        Dim f As FM_KYM05 = SendScreen("999999")
+        Click(f, "ocsc_ToolButton_2_Click")
+        Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
+        Assert.Equal(2L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+    End Sub
+
+    ' 今日センターが受け付けた給与ファイル（ヘッダー・データ 1 件・トレーラー）
+    Private Sub CentreHasSalaryFile()
+        Dim day As String = Path.Combine(Path.GetDirectoryName(DbFile), "001", Now.ToString("yyyyMMdd"))
+        Directory.CreateDirectory(day)
+        File.WriteAllLines(Path.Combine(day, "22_000000000.dat"), {
+            "1110" & "0000012345" & "ABC SHOJI".PadRight(40) & "0425" & "0009" & "FBW BANK".PadRight(15) & "123" & "HONTEN".PadRight(15) & "1" & "1234567" & Space(17),
+            "2" & "0005" & "OTHER BANK".PadRight(15) & "001" & "EKIMAE".PadRight(15) & "0000" & "1" & "0000001" & "YAMADA TARO".PadRight(30) & "0000250000" & "0" & "0000001001" & "0000000010" & Space(9),
+            "8" & "000001" & "000000250000" & Space(101)})
+    End Sub
+
+    <Fact>
+    Public Sub J14_J15_J16_InquiryLoadsEachRecordKindAndPrintsBothLists()
+        CentreHasSalaryFile()
+        Dim f As FM_KYM06 = Forms.FM_KYM06
+        f.Show()
+        f.ocbo_Center.SelectedIndex = 0
+        f.ocbo_TouCenter.SelectedIndex = 0
+        f.ocbo_How.SelectedIndex = 1
+        f.otxt_TsuushinPass.Text = "111111"
+        f.otxt_SoushinPass.Text = "222222"
+        Click(f, "ocsc_ToolButton_0_Click")
+        Assert.Equal("0000012345|ABC SHOJI|0009|1234567|1|250000", Scalar(DbFile, "SELECT 依頼人コード||'|'||trim(依頼人名カナ)||'|'||仕向銀行コード||'|'||口座番号||'|'||データ合計件数||'|'||合計金額 FROM W振込HTTBL"))
+        Assert.Equal("0005|001|1|0000001|YAMADA TARO|250000|0000001001", Scalar(DbFile, "SELECT 被仕向銀行コード||'|'||被仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||trim(預金者名カナ)||'|'||振込金額||'|'||社員コード FROM W給賞DTBL"))
+        Assert.True(Forms.FM_KYM07.Visible)
+
+        WhenShown("FMZ_0004", Sub(d) Click(d, "ocsc_ToolButton_0_Click"))
+        Click(Forms.FM_KYM07, "ocsc_ToolButton_2_Click")
+        Assert.Contains("ABC SHOJI", Printed())
+        Click(Forms.FM_KYM07, "ocsc_ToolButton_0_Click")
+        Click(Forms.FM_KYM13, "ocsc_ToolButton_1_Click")
+        Assert.Contains("YAMADA TARO", Printed())
+    End Sub
+
+    <Fact>
+    Public Sub J17_TotalReportFillsTableAndOpensResultScreen()
+        CentreHasSalaryFile()
+        Forms.FM_KYM01.Show()
+        Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
+        Dim f As FM_IKM08 = Forms.FM_IKM08
+        f.ocob_Sikibetu.SelectedIndex = 0
+        f.ocbo_Toho.SelectedIndex = 0
+        f.ocob_Kaisya.SelectedIndex = 0
+        f.otxt_Ansyo.Text = "111111"
+        Click(f, "ocsc_Access_0_Click")
+        Assert.Equal("0000012345|ABC SHOJI|1|250000|0", Scalar(DbFile, "SELECT 委託者コード||'|'||依頼人名||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
+        Assert.True(Forms.FM_SIM10.Visible)
+    End Sub
+
+End Class
