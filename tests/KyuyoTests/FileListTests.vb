@@ -6,19 +6,8 @@ Imports Fbw_Kyuyo.My.MyProject
 
 Public Class FileListTests
 
-    ' 2 ファイル（給与 1 作成中 2 明細、賞与 2 送信可 0 明細）を持つメイン DB を開く
     Public Sub New()
-        Dim file As String = TestDb.NewMainDb()
-        RunSql(file, "INSERT INTO 口座名義TBL VALUES (1,'0001','001','0009','FBW BANK','FBW銀行','123','HONTEN','本店',1,'0001234567','ABC SHOJI','ABC商事')",
-                  "INSERT INTO 会社コードTBL VALUES (1,'0000012345','月次')",
-                  "INSERT INTO 手数料TBL (銀行コード,給賞当行,給賞本支,給賞他行) VALUES ('0009',100,200,400)",
-                  "INSERT INTO 振込HTTBL (ファイル識別番号,種別名,ファイル内容,作成日,銀行センター確認コード,処理状態,種別コード,依頼人コード,依頼人名カナ,取組日,仕向銀行コード,仕向銀行名カナ,仕向支店コード,仕向支店名カナ,預金種目,口座番号,データ送信件数,データ合計件数,合計金額,当方センター確認コード) VALUES " &
-                  "(1,'給与','四月分','2024-04-01 09:00:00','0001',1,11,'0000012345','ABC SHOJI','2024-04-25','0009','FBW BANK','123','HONTEN',1,'1234567',2,2,400000,'001')," &
-                  "(2,'賞与','夏季','2024-03-01 09:00:00','0001',2,12,'0000012345','ABC SHOJI','2024-06-28','0009','FBW BANK','123','HONTEN',1,'1234567',0,0,0,'001')",
-                  "INSERT INTO 給賞DTBL (ファイル識別番号,被仕向銀行コード,被仕向銀行名カナ,被仕向支店コード,被仕向支店名カナ,預金種目,口座番号,預金者名カナ,振込金額,振込手数料,社員コード,所属コード) VALUES " &
-                  "(1,'0005','OTHER BANK','001','EKIMAE',1,'0000001','YAMADA TARO',250000,400,'1001','10'),(1,'0009','FBW BANK','123','HONTEN',2,'0000002','SUZUKI HANAKO',150000,100,'1002','20')")
-        DbFile = file
-        UseDb(file)
+        DbFile = NewFilesDb()
     End Sub
 
     Private DbFile As String
@@ -45,6 +34,42 @@ Public Class FileListTests
         Main.Main()
         Assert.Equal(2, listed)
         Assert.Equal(4L, Scalar(IO.Path.Combine(data, "FBW.mdb"), "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 2"))
+    End Sub
+
+    ' 新規作成: 出金口座情報（詳細）FM_KYS01 で口座一覧 FMZ_0003 の先頭口座を選び（account が True のとき）、
+    ' 内容・振込日を入れて実行し、最後に画面を閉じる
+    Private Sub NewHeader(ByVal account As Boolean, ByVal day As String)
+        Forms.FM_KYM01.Show()
+        WhenShown("FM_KYS01", Sub(d)
+                                  Dim h As FM_KYS01 = DirectCast(d, FM_KYS01)
+                                  If account Then
+                                      WhenShown("FMZ_0003", Sub(k) Click(k, "ocsc_ToolButton_0_Click"))
+                                      Click(h, "ocmd_Kouza_Click")
+                                      h.Enabled = True    'Mono: Hide で閉じたダイアログは呼び出し元を無効のまま残す（blockers.md 2）
+                                  End If
+                                  h.otxt_FileJoho.Text = "五月分"
+                                  h.otxt_Month.Text = "5"
+                                  h.otxt_Day.Text = day
+                                  Click(h, "ocsc_ToolButton_0_Click")
+                                  If h.Visible Then Click(h, "ocsc_ToolButton_4_Click")
+                              End Sub)
+        Click(Forms.FM_KYM01, "ocsc_ToolButton_0_Click")
+    End Sub
+
+    <Fact>
+    Public Sub J2_NewHeaderTakesAccountCompanyAndDate()
+        NewHeader(True, "24")
+        Assert.Equal("11|給与振込|0009|123|1|1234567|0000012345|001|1|05-24", Scalar(DbFile,
+            "SELECT 種別コード||'|'||種別名||'|'||仕向銀行コード||'|'||仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||依頼人コード||'|'||当方センター確認コード||'|'||処理状態||'|'||strftime('%m-%d',取組日) FROM 振込HTTBL WHERE ファイル内容 = '五月分'"))
+    End Sub
+
+    <Theory>
+    <InlineData(False, "24", 7081)>
+    <InlineData(True, "", 7078)>
+    Public Sub HeaderWithoutAccountOrDateIsRefused(ByVal account As Boolean, ByVal day As String, ByVal message As Integer)
+        NewHeader(account, day)
+        Assert.Equal(message, MessageService.LastMessageId)
+        Assert.Equal(2L, Scalar(DbFile, "SELECT count(*) FROM 振込HTTBL"))
     End Sub
 
 End Class

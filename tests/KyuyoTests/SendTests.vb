@@ -1,107 +1,94 @@
-' 送信（FM_KYM05）と照会（FM_KYM06）: センター（代替）へ送った振込先と合計が、照会でＷテーブルに戻る。
-' 暗証違いはセンターが受け付けず 1 が返り、FRECEIVE は残らない。
+' 銀行センターとの通信のジョブ: 送信 FM_KYM05、照会 FM_KYM06→FM_KYM07/FM_KYM13、合計報告 FM_IKM08→結果画面
 Imports System.IO
-Imports Mono.Data.Sqlite
-Imports FTRLibrary.PCBank.FBWCommon
 Imports Fbw_Kyuyo
+Imports Fbw_Kyuyo.My.MyProject
 
 Public Class SendTests
 
-    Private Const Owner As String = "00000000001234"
+    Private ReadOnly DbFile As String = NewFilesDb()
 
-    ' 一時フォルダに DB とセンターの設定を作り、2 明細の給与ファイル（処理状態 2）を入れる
-    Private Shared Function Setup() As String
-        Dim db As String = TestDb.NewMainDb()
-        Dim dir As String = Path.GetDirectoryName(db)
-        cdz_Common.vgs_UserID = "test"
-        cdz_Common.vgs_Path = dir & Path.DirectorySeparatorChar
-        cdz_Common.vgs_MainDBName = db
-        cdz_Common.vgs_DBName = db
-        cdz_Common.vgs_CenterPath = Path.Combine(dir, "Center")
-        Directory.CreateDirectory(cdz_Common.vgs_CenterPath)
-        File.WriteAllText(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), "0801," & Owner & ",111111,222222,333333" & vbCrLf)
-        cdz_Common.vgo_DB = New DB.Database(cdz_Common.pffs_ConnStr(db))
-        MessageService.Silent = True
-        Using con As New SqliteConnection("Data Source=" & db)
-            con.Open()
-            Using cmd As SqliteCommand = con.CreateCommand()
-                cmd.CommandText = "INSERT INTO 通信情報TBL (センター識別, 銀行センター確認コード, 相手センター名, 使用電話番号) VALUES (1, '0801', 'FBW', '0300000000');" &
-                    "INSERT INTO 口座名義TBL (銀行センター確認コード, 当方センター確認コード, 銀行コード, 支店コード, 科目コード, 口座番号) VALUES ('0801', '" & Owner & "', '0009', '123', 1, '0007654321');" &
-                    "INSERT INTO 振込HTTBL (種別名, 処理状態, 種別コード, 依頼人コード, 依頼人名カナ, 取組日, 仕向銀行コード, 仕向銀行名カナ, 仕向支店コード, 仕向支店名カナ, " &
-                    "預金種目, 口座番号, データ送信件数, データ合計件数, 合計金額, 銀行センター確認コード, 当方センター確認コード, 作成日) " &
-                    "VALUES ('給与', 2, 11, '0000012345', 'ABC SHOJI', '2030-04-25 00:00:00', '0009', 'FBW BANK', '123', 'HONTEN', 1, '7654321', 2, 2, 400000, '0801', '" & Owner & "', '2030-04-01 00:00:00');" &
-                    "INSERT INTO 給賞DTBL (ファイル識別番号, 被仕向銀行コード, 被仕向銀行名カナ, 被仕向支店コード, 被仕向支店名カナ, 預金種目, 口座番号, 預金者名カナ, 振込金額, 新規コード, 社員コード, 所属コード) VALUES " &
-                    "(last_insert_rowid(), '0005', 'OTHER BANK', '001', 'EKIMAE', 1, '0000001', 'YAMADA TARO', 250000, 0, '1001', '10');" &
-                    "INSERT INTO 給賞DTBL (ファイル識別番号, 被仕向銀行コード, 被仕向銀行名カナ, 被仕向支店コード, 被仕向支店名カナ, 預金種目, 口座番号, 預金者名カナ, 振込金額, 新規コード, 社員コード, 所属コード) " &
-                    "SELECT ファイル識別番号, '0009', 'FBW BANK', '123', 'HONTEN', 2, '0000002', 'SUZUKI HANAKO', 150000, 0, '1002', '20' FROM 給賞DTBL"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Return db
+    ' 給与ファイル 1 を送信可（処理状態 2）にして送信画面を開き、その行を選んで暗証を入れる
+    Private Function SendScreen(ByVal tusin As String) As FM_KYM05
+        RunSql(DbFile, "UPDATE 振込HTTBL SET 処理状態 = 2 WHERE ファイル識別番号 = 1", "UPDATE 振込HTTBL SET 処理状態 = 1 WHERE ファイル識別番号 = 2")
+        Dim f As FM_KYM05 = Forms.FM_KYM05
+        f.Show()
+        f.odbg_Ichiran_KYM4.Rows(0).Selected = True
+        f.otxt_TsuushinPass.Text = tusin
+        f.otxt_SoushinPass.Text = "222222"
+        Return f
     End Function
 
-    ' 送信後の FM_KYS05（送信済み一覧）は閉じる
-    Private Shared Sub CloseSentList(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms
-            If f.Name = "FM_KYS05" AndAlso f.Visible Then f.Close() : Exit For
-        Next
+    <Fact>
+    Public Sub J13_SendWritesZenginFileToCentreAndMarksFileSent()
+        Dim f As FM_KYM05 = SendScreen("111111")
+        Dim listed As Integer = -1
+        WhenShown("FM_KYS05", Sub(d)
+                                  listed = DirectCast(d, FM_KYS05).odbg_ichiran_KYS42.RowCount
+                                  d.Close()
+                              End Sub)
+        Click(f, "ocsc_ToolButton_2_Click")
+        Dim sent As String() = Directory.GetFiles(Path.Combine(Path.GetDirectoryName(DbFile), "001"), "22_*.dat", SearchOption.AllDirectories)
+        Dim recs As String() = File.ReadAllLines(sent.Single())
+        Assert.Equal("11100000012345ABC SHOJI", recs(0).Substring(0, 23).TrimEnd())
+        Assert.Equal("8000002000000400000", recs(3).Substring(0, 19))
+        Assert.Equal(1, listed)
+        Assert.Equal(4L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
     End Sub
 
     <Fact>
-    Public Sub SentPayeesComeBackByInquiry()
-        Dim db As String = Setup()
-
-        Dim send As New FM_KYM05
-        send.Show()
-        send.otxt_TsuushinPass.Text = "111111"
-        send.otxt_SoushinPass.Text = "222222"
-        send.otxt_CycleCD.Text = "01"
-        ' Mono の DataGridView は BindingSource の DataSource 差し替えで列値を取り直さない（../shared/tm/blockers.md 1）
-        send.odbg_Ichiran_KYM4.DataSource = Nothing
-        send.odbg_Ichiran_KYM4.DataSource = send.odat_Ichiran_KYM4
-        AddHandler Application.Idle, AddressOf CloseSentList
-        Try
-            send.m_Send_Click(Nothing, Nothing)
-        Finally
-            RemoveHandler Application.Idle, AddressOf CloseSentList
-        End Try
-
-        Dim inq As New FM_KYM06
-        inq.Show()
-        inq.ocbo_Center.SelectedIndex = 0
-        inq.ocbo_TouCenter.SelectedIndex = 0
-        inq.ocbo_Shubetu.SelectedIndex = 0
-        inq.ocbo_How.SelectedIndex = 1                  '全明細
-        inq.otxt_TsuushinPass.Text = "111111"
-        inq.otxt_SoushinPass.Text = "222222"
-        inq.m_Syokai_Click(Nothing, Nothing)
-
-        Using con As New SqliteConnection("Data Source=" & db)
-            con.Open()
-            Using cmd As SqliteCommand = con.CreateCommand()
-                cmd.CommandText = "SELECT group_concat(trim(預金者名カナ) || ':' || 振込金額, ',') FROM (SELECT * FROM W給賞DTBL ORDER BY 口座番号)"
-                Assert.Equal("YAMADA TARO:250000,SUZUKI HANAKO:150000", cmd.ExecuteScalar())
-                cmd.CommandText = "SELECT データ合計件数 || '/' || 合計金額 || '/' || trim(依頼人コード) FROM W振込HTTBL"
-                Assert.Equal("2/400000/0000012345", cmd.ExecuteScalar())
-                cmd.CommandText = "SELECT サービス名 || '/' || 合計件数 || '/' || 合計金額 || '/' || 通信結果 FROM 通信履歴TBL ORDER BY ID LIMIT 1"
-                Assert.Equal("221/2/400000/通信正常", cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub WrongPasswordIsRefusedAndLeavesNoReceiveFile()
-        Setup()
-        File.WriteAllText(cdz_Common.vgs_Path & "FRECEIVE", "前回の受信")
-        Dim req As New FileSend.Send_Global
-        req.ServiceNum = "222"
-        req.CenterCode1 = "0801"
-        req.CenterCode2 = Owner
-        req.PassWord1 = "111111"
-        req.PassWord2 = "999999"
-
-        Assert.Equal(1, FileSend.pffs_FileSend(Nothing, req))
+    Public Sub SendWithWrongPasswordIsRefusedAndLeavesFileToSend()
+        Dim f As FM_KYM05 = SendScreen("999999")
+        Click(f, "ocsc_ToolButton_2_Click")
         Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
+        Assert.Equal(2L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+    End Sub
+
+    ' 今日センターが受け付けた給与ファイル（ヘッダー・データ 1 件・トレーラー）
+    Private Sub CentreHasSalaryFile()
+        Dim day As String = Path.Combine(Path.GetDirectoryName(DbFile), "001", Now.ToString("yyyyMMdd"))
+        Directory.CreateDirectory(day)
+        File.WriteAllLines(Path.Combine(day, "22_000000000.dat"), {
+            "1110" & "0000012345" & "ABC SHOJI".PadRight(40) & "0425" & "0009" & "FBW BANK".PadRight(15) & "123" & "HONTEN".PadRight(15) & "1" & "1234567" & Space(17),
+            "2" & "0005" & "OTHER BANK".PadRight(15) & "001" & "EKIMAE".PadRight(15) & "0000" & "1" & "0000001" & "YAMADA TARO".PadRight(30) & "0000250000" & "0" & "0000001001" & "0000000010" & Space(9),
+            "8" & "000001" & "000000250000" & Space(101)})
+    End Sub
+
+    <Fact>
+    Public Sub J14_J15_J16_InquiryLoadsEachRecordKindAndPrintsBothLists()
+        CentreHasSalaryFile()
+        Dim f As FM_KYM06 = Forms.FM_KYM06
+        f.Show()
+        f.ocbo_Center.SelectedIndex = 0
+        f.ocbo_TouCenter.SelectedIndex = 0
+        f.ocbo_How.SelectedIndex = 1
+        f.otxt_TsuushinPass.Text = "111111"
+        f.otxt_SoushinPass.Text = "222222"
+        Click(f, "ocsc_ToolButton_0_Click")
+        Assert.Equal("0000012345|ABC SHOJI|0009|1234567|1|250000", Scalar(DbFile, "SELECT 依頼人コード||'|'||trim(依頼人名カナ)||'|'||仕向銀行コード||'|'||口座番号||'|'||データ合計件数||'|'||合計金額 FROM W振込HTTBL"))
+        Assert.Equal("0005|001|1|0000001|YAMADA TARO|250000|0000001001", Scalar(DbFile, "SELECT 被仕向銀行コード||'|'||被仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||trim(預金者名カナ)||'|'||振込金額||'|'||社員コード FROM W給賞DTBL"))
+        Assert.True(Forms.FM_KYM07.Visible)
+
+        WhenShown("FMZ_0004", Sub(d) Click(d, "ocsc_ToolButton_0_Click"))
+        Click(Forms.FM_KYM07, "ocsc_ToolButton_2_Click")
+        Assert.Contains("ABC SHOJI", Printed())
+        Click(Forms.FM_KYM07, "ocsc_ToolButton_0_Click")
+        Click(Forms.FM_KYM13, "ocsc_ToolButton_1_Click")
+        Assert.Contains("YAMADA TARO", Printed())
+    End Sub
+
+    <Fact>
+    Public Sub J17_TotalReportFillsTableAndOpensResultScreen()
+        CentreHasSalaryFile()
+        Forms.FM_KYM01.Show()
+        Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
+        Dim f As FM_IKM08 = Forms.FM_IKM08
+        f.ocob_Sikibetu.SelectedIndex = 0
+        f.ocbo_Toho.SelectedIndex = 0
+        f.ocob_Kaisya.SelectedIndex = 0
+        f.otxt_Ansyo.Text = "111111"
+        Click(f, "ocsc_Access_0_Click")
+        Assert.Equal("0000012345|ABC SHOJI|1|250000|0", Scalar(DbFile, "SELECT 委託者コード||'|'||依頼人名||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
+        Assert.True(Forms.FM_SIM10.Visible)
     End Sub
 
 End Class
