@@ -104,12 +104,10 @@ Friend Module Tm
 
     ''' <summary>一覧の行を（ファイル識別番号で）選び、現在行にする。</summary>
     Friend Sub Pick(ByVal grid As DataGridView, ByVal key As String, ParamArray values() As Integer)
-        grid.ClearSelection()
-        For Each r As DataGridViewRow In grid.Rows
-            If Array.IndexOf(values, CInt(r.Cells(key).Value)) >= 0 Then
-                grid.CurrentCell = r.Cells(0)
-                r.Selected = True
-            End If
+        Dim rows As DataGridViewRow() = grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Array.IndexOf(values, CInt(r.Cells(key).Value)) >= 0).ToArray()
+        grid.CurrentCell = rows(0).Cells(0)
+        For Each r As DataGridViewRow In rows
+            r.Selected = True
         Next
     End Sub
 
@@ -213,8 +211,12 @@ Public Class JobTests
         Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a, b)
-        OnDialog(Of FM_SIS01)(Sub(d) Run(d, "ocsc_ToolButton_Click", 0))
+        OnDialog(Of FM_SIS01)(Sub(d)
+                                  FillHeader(d, {"26", "7", "10"})
+                                  Run(d, "ocsc_ToolButton_Click", 0)
+                              End Sub)
         Run(f, "ocsc_ToolButton_Click", 7)
+        Assert.Empty(Stray)
         Dim m As Integer = CInt(Sql("SELECT max(ファイル識別番号) FROM 個税HTTBL"))
         Assert.Equal(3, Count("個税DTBL", "ファイル識別番号=" & m))
         Assert.Equal(3500, CInt(Sql("SELECT 合計金額 FROM 個税HTTBL WHERE ファイル識別番号=" & m)))
@@ -226,14 +228,12 @@ Public Class JobTests
     Public Sub J8_PrintDetailList()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
-        Dim folder As String = Path.Combine(Path.GetDirectoryName(Db), "Print")
-        ' TODO(h-arvb) PrintFolder
         Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a)
         OnDialog(Of FMZ_0004)(Sub(d) Run(d, "ocsc_ToolButton_Click", 0))
         Run(f, "ocsc_ToolButton_Click", 4)
-        Dim text As String = File.ReadAllText(Directory.GetFiles(folder).Single())
+        Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath).Single())
         Assert.Contains("131016", text)
         Assert.Contains("011002", text)
         Assert.Contains("3,000", text)
