@@ -223,6 +223,30 @@ Public Class JobTests
         Assert.Equal(3, Count("個税HTTBL"))
     End Sub
 
+    ' J4: 納付先明細の行コピー・削除・金額クリアのたびに、ヘッダーの合計が明細から足し直される
+    <Fact>
+    Public Sub J4_PayeeListCopyDeleteZero()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
+        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
+        Dim m As FM_SIM02 = Bound(Forms.FM_SIM02)
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        Run(f, "ocmd_GamenStatus_Click", 1)
+        Assert.True(m.Visible)
+        Pick(m.odbg_Meisai, "市町村コード", 11002)
+        Run(m, "ocsc_ToolButton_Click", 4)
+        Assert.Equal(3, Count("個税DTBL", "ファイル識別番号=" & a))
+        Assert.Equal(5000L, Sql("SELECT 合計金額 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Pick(m.odbg_Meisai, "市町村コード", 131016)
+        Run(m, "ocsc_ToolButton_Click", 5)
+        Assert.Equal(0, Count("個税DTBL", "市町村コード=131016"))
+        Assert.Equal("4000,2", Sql("SELECT 合計金額 || ',' || データ合計件数 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Run(m, "ocsc_ToolButton_Click", 6)
+        Assert.Equal("0,0", Sql("SELECT 合計金額 || ',' || データ送信件数 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Assert.Empty(Stray)
+    End Sub
+
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
     <Fact>
     Public Sub J8_PrintDetailList()
