@@ -58,22 +58,19 @@ Imports PCBank.FBWCommon
 
 #Region "グローバル変数"
     ''' <summary>
-    ''' Declared without bounds, so it is Nothing until the form fills it, and indexing it before
-    ''' then throws a NullReferenceException.
+    ''' Slots 0 to 6 (as FM_SIM02); Load fills them from the designer buttons.
     ''' </summary>
-    Private ocmd_GamenStatus() As System.Windows.Forms.Button
+    Private ocmd_GamenStatus(6) As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Like the status button array, this is Nothing until it is filled, so nothing may index it
-    ''' earlier.
+    ''' Slots 0 to 12; Load fills them from the designer buttons.
     ''' </summary>
-    Private ocsc_toolButton() As System.Windows.Forms.Button
+    Private ocsc_toolButton(12) As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Like the two button arrays, this is Nothing until it is filled, so nothing may index it
-    ''' earlier.
+    ''' Slots 0 to 3; Load fills them from the designer text boxes.
     ''' </summary>
-    Private otxt_Zei() As PCBank.FBWCommon.Controls.ftrTextBox
+    Private otxt_Zei(3) As PCBank.FBWCommon.Controls.ftrTextBox
 
 #End Region
 

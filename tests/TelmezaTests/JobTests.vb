@@ -247,6 +247,34 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
+    ' J5: 納付先の新規入力。検査数字の違う市町村コードは拒まれ（7113）、正しいコードで登録されてヘッダー合計に入る
+    <Fact>
+    Public Sub J5_PayeeEntryChecksMunicipalityCode()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {11002, 2, 2000})
+        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
+        Dim m As FM_SIM02 = Bound(Forms.FM_SIM02)
+        Dim e As FM_SIM03 = Bound(Forms.FM_SIM03)
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        Run(f, "ocmd_GamenStatus_Click", 1)
+        Run(m, "ocsc_ToolButton_Click", 2)
+        Assert.True(e.Visible)
+        e.otxt_SityoCd.Text = "131017"
+        e.ocbo_Idou.SelectedIndex = 0
+        e.otxt_Sitei.Text = "X1"
+        e.otxt_Ken(0).Text = "2"
+        e.otxt_Zei_0.Text = "5000"
+        Run(e, "ocsc_ToolButton_Click", 0)
+        Assert.Equal(7113, MessageService.LastMessageId)
+        Assert.Equal(1, Count("個税DTBL"))
+        e.otxt_SityoCd.Text = "131016"
+        Run(e, "ocsc_ToolButton_Click", 0)
+        Assert.Equal(5000L, Sql("SELECT 合計金額 FROM 個税DTBL WHERE 市町村コード=131016 AND 指定番号='X1'"))
+        Assert.Equal("7000,4", Sql("SELECT 合計金額 || ',' || 給与合計件数 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Assert.Empty(Stray)
+    End Sub
+
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
     <Fact>
     Public Sub J8_PrintDetailList()
