@@ -28,8 +28,12 @@ Friend Module Tm
     Friend Sub Boot()
         If cdz_Common.vgo_DB IsNot Nothing Then cdz_Common.vgo_DB.Close()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            f.Dispose()
+            f.Hide()
         Next
+        ' 起動テストの ExitThread は開いている画面を捨てる: 画面が共有で持つ起動画面を作り直す
+        If FM_SIM02.start_form.IsDisposed Then FM_SIM02.start_form = New FMZ_0001
+        If FM_SIM03.start_form.IsDisposed Then FM_SIM03.start_form = New FMZ_0001
+        If FM_SIM02.sortForm.IsDisposed Then FM_SIM02.sortForm = New FMZ_0005(3)
         Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
         For Each d As String In {"Data", "Print", "Center", "Box"}
             If Directory.Exists(Path.Combine(bin, d)) Then Directory.Delete(Path.Combine(bin, d), True)
@@ -49,24 +53,6 @@ Friend Module Tm
         cdz_aout.pfss_Set_Print()
         cdz_SIM.vgs_MdbPath = cdz_Common.vgs_DBName
     End Sub
-
-    ''' <summary>Mono の DataGridView は、結んだ BindingSource の DataSource を後から差し替えると列の値を結ばない
-    ''' （shared/tm/blockers.md 1）。画面の一覧を差し替えのたびに結び直す。</summary>
-    Friend Function Bound(Of T As Form)(ByVal f As T) As T
-        For Each g As DataGridView In AllControls(f).OfType(Of DataGridView)()
-            Dim bs As BindingSource = TryCast(g.DataSource, BindingSource)
-            Dim grid As DataGridView = g
-            If bs IsNot Nothing Then AddHandler bs.DataSourceChanged, Sub()
-                                                                          grid.DataSource = Nothing
-                                                                          grid.DataSource = bs
-                                                                      End Sub
-        Next
-        Return f
-    End Function
-
-    Private Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     Friend Function Sql(ByVal text As String) As Object
         Using c As New SqliteConnection("Data Source=" & Db)
@@ -164,7 +150,7 @@ Public Class JobTests
     Public Sub J1_CopyAndDeleteFile()
         Boot()
         Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000}, {11002, 2, 2000})
-        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a)
         Run(f, "ocsc_ToolButton_Click", 2)
@@ -185,7 +171,7 @@ Public Class JobTests
     <Fact>
     Public Sub J2_NewHeaderNeedsDueDate()
         Boot()
-        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
         f.Show()
         Dim refused As Integer = -1
         OnDialog(Of FM_SIS01)(Sub(d)
@@ -208,7 +194,7 @@ Public Class JobTests
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
         Dim b As Integer = AddFile("BB", 1, "1", {11002, 2, 2000}, {12025, 1, 500})
-        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a, b)
         OnDialog(Of FM_SIS01)(Sub(d)
@@ -228,8 +214,8 @@ Public Class JobTests
     Public Sub J4_PayeeListCopyDeleteZero()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
-        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
-        Dim m As FM_SIM02 = Bound(Forms.FM_SIM02)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        Dim m As FM_SIM02 = Forms.FM_SIM02
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a)
         Run(f, "ocmd_GamenStatus_Click", 1)
@@ -252,9 +238,9 @@ Public Class JobTests
     Public Sub J5_PayeeEntryChecksMunicipalityCode()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {11002, 2, 2000})
-        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
-        Dim m As FM_SIM02 = Bound(Forms.FM_SIM02)
-        Dim e As FM_SIM03 = Bound(Forms.FM_SIM03)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        Dim m As FM_SIM02 = Forms.FM_SIM02
+        Dim e As FM_SIM03 = Forms.FM_SIM03
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a)
         Run(f, "ocmd_GamenStatus_Click", 1)
@@ -280,7 +266,7 @@ Public Class JobTests
     Public Sub J8_PrintDetailList()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
-        Dim f As FM_SIM01 = Bound(Forms.FM_SIM01)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a)
         OnDialog(Of FMZ_0004)(Sub(d) Run(d, "ocsc_ToolButton_Click", 0))
