@@ -74,7 +74,7 @@ Friend Module Tm
             Sql("INSERT INTO 個税DTBL (ファイル識別番号,市町村コード,市町村名カナ,指定番号,給与件数,給与金額,合計件数,合計金額,人員,支払金額,市町村民税,都道府県民税,通番) VALUES (" &
                 no & "," & r(0) & ",'ｼ" & r(0) & "','A" & r(0) & "'," & r(1) & "," & r(2) & "," & r(1) & "," & r(2) & ",0,0," & CInt(r(2)) * 6 \ 10 & "," & CInt(r(2)) * 4 \ 10 & ",0)")
         Next
-        Sql("UPDATE 個税HTTBL SET 給与合計件数=(SELECT sum(給与件数) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),合計件数=(SELECT sum(合計件数) FROM 個税DTBL WHERE ファイル識別番号=" & no &
+        Sql("UPDATE 個税HTTBL SET 給与合計件数=(SELECT sum(給与件数) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),給与合計金額=(SELECT sum(給与金額) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),合計件数=(SELECT sum(合計件数) FROM 個税DTBL WHERE ファイル識別番号=" & no &
             "),合計金額=(SELECT sum(合計金額) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),データ合計件数=" & rows.Length & ",データ送信件数=" & rows.Length & " WHERE ファイル識別番号=" & no)
         Return no
     End Function
@@ -96,6 +96,15 @@ Friend Module Tm
             r.Selected = True
         Next
     End Sub
+
+    ''' <summary>一覧でファイルを選び、納付先明細（FM_SIM02）のタブへ移る。</summary>
+    Friend Function OpenPayees(ByVal fileNo As Integer) As FM_SIM02
+        Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", fileNo)
+        Run(f, "ocmd_GamenStatus_Click", 1)
+        Return Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM02
+    End Function
 
     Friend Function Count(ByVal table As String, Optional ByVal where As String = "1=1") As Integer
         Return CInt(Sql("SELECT count(*) FROM " & table & " WHERE " & where))
@@ -214,12 +223,7 @@ Public Class JobTests
     Public Sub J4_PayeeListCopyDeleteZero()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
-        Dim f As FM_SIM01 = Forms.FM_SIM01
-        Dim m As FM_SIM02 = Forms.FM_SIM02
-        f.Show()
-        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
-        Run(f, "ocmd_GamenStatus_Click", 1)
-        Assert.True(m.Visible)
+        Dim m As FM_SIM02 = OpenPayees(a)
         Pick(m.odbg_Meisai, "市町村コード", 11002)
         Run(m, "ocsc_ToolButton_Click", 4)
         Assert.Equal(3, Count("個税DTBL", "ファイル識別番号=" & a))
@@ -238,13 +242,8 @@ Public Class JobTests
     Public Sub J5_PayeeEntryChecksMunicipalityCode()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {11002, 2, 2000})
-        Dim f As FM_SIM01 = Forms.FM_SIM01
-        Dim m As FM_SIM02 = Forms.FM_SIM02
+        Run(OpenPayees(a), "ocsc_ToolButton_Click", 2)
         Dim e As FM_SIM03 = Forms.FM_SIM03
-        f.Show()
-        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
-        Run(f, "ocmd_GamenStatus_Click", 1)
-        Run(m, "ocsc_ToolButton_Click", 2)
         Assert.True(e.Visible)
         e.otxt_SityoCd.Text = "131017"
         e.ocbo_Idou.SelectedIndex = 0
@@ -259,6 +258,38 @@ Public Class JobTests
         Assert.Equal(5000L, Sql("SELECT 合計金額 FROM 個税DTBL WHERE 市町村コード=131016 AND 指定番号='X1'"))
         Assert.Equal("7000,4", Sql("SELECT 合計金額 || ',' || 給与合計件数 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
         Assert.Empty(Stray)
+    End Sub
+
+    ' J6: 検索（FMZ_0006）は市町村名カナの前方一致で納付先明細の現在行を移す
+    <Fact>
+    Public Sub J6_SearchPayeeByKana()
+        Boot()
+        Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000}, {12025, 1, 500}))
+        OnDialog(Of FMZ_0006)(Sub(d)
+                                  d.ocbo_jyoken.SelectedIndex = 2
+                                  d.otxt_Pattern.Text = "ｼ110"
+                                  Run(d, "ocsc_ToolButton_Click", 0)
+                                  Run(d, "ocsc_ToolButton_Click", 3)
+                              End Sub)
+        Run(m, "ocsc_ToolButton_Click", 7)
+        Assert.Equal(11002, CInt(m.odbg_Meisai.CurrentRow.Cells("市町村コード").Value))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J7: 合計情報（FM_SIS06）は、明細の編集（行コピー）の後の給与件数・税額の合計を出す
+    <Fact>
+    Public Sub J7_TotalsOfPayees()
+        Boot()
+        Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000}))
+        Pick(m.odbg_Meisai, "市町村コード", 11002)
+        Run(m, "ocsc_ToolButton_Click", 4)
+        Dim shown As String = Nothing
+        OnDialog(Of FM_SIS06)(Sub(d)
+                                  shown = d.olbl_Kensu_0.Text & "/" & d.olbl_Kingak_0.Text
+                                  Run(d, "ocsc_ToolButton_Click", Nothing, EventArgs.Empty)
+                              End Sub)
+        Run(m, "ocsc_ToolButton_Click", 11)
+        Assert.Equal("5/5,000", shown)
     End Sub
 
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
