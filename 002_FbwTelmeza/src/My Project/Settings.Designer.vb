@@ -87,9 +87,9 @@ Namespace My
     Friend Module MySettingsProperty
 
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
-        Friend ReadOnly Property Settings() As Global.Fbw_Telmeza.My.MySettings
+        Friend ReadOnly Property Settings() As MySettings
             Get
-                Return Global.Fbw_Telmeza.My.MySettings.Default
+                Return MySettings.Default
             End Get
         End Property
     End Module
