@@ -51,15 +51,22 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                             _baseCol(i) = CStr(bc)
                         End If
                     Next
-                    ' 同名の列は "表.列"（Jet の名前）
+                    ' 別々の表の同名の列は "表.列"（Jet の名前）。同じ表.列の繰り返しは 列、列1、…（下の Columns.Add）
                     Dim plain As String() = CType(names.Clone(), String())
+                    Dim quals(n - 1) As String
+                    For i As Integer = 0 To n - 1
+                        quals(i) = If(info.Qualifiers IsNot Nothing AndAlso i < info.Qualifiers.Count, info.Qualifiers(i), "")
+                        If quals(i) = "" Then quals(i) = If(_baseTbl(i), "")
+                    Next
                     For i As Integer = 0 To n - 1
                         Dim nm As String = names(i)
-                        If Array.FindAll(plain, Function(x) String.Equals(JetSql.Fold(x), JetSql.Fold(nm), StringComparison.OrdinalIgnoreCase)).Length > 1 Then
-                            Dim q As String = If(info.Qualifiers IsNot Nothing AndAlso i < info.Qualifiers.Count, info.Qualifiers(i), "")
-                            If q = "" Then q = _baseTbl(i)
-                            If Not String.IsNullOrEmpty(q) Then names(i) = q & "." & nm
-                        End If
+                        Dim tables As New HashSet(Of String)
+                        For j As Integer = 0 To n - 1
+                            If String.Equals(JetSql.Fold(plain(j)), JetSql.Fold(nm), StringComparison.OrdinalIgnoreCase) AndAlso quals(j) <> "" Then
+                                tables.Add(JetSql.Fold(quals(j)).ToUpperInvariant())
+                            End If
+                        Next
+                        If tables.Count > 1 AndAlso quals(i) <> "" Then names(i) = quals(i) & "." & nm
                     Next
                     If _tbl.Columns.Count = n Then
                         _tbl.Rows.Clear()

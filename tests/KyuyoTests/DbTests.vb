@@ -78,6 +78,7 @@ Public Class DbTests
         Assert.Equal("1234", rs.Fields("口座番号").Value)
         Assert.Equal("銀行", rs.Fields("銀行名").Value)
         Assert.Equal("2024/ 3/ 4  9:07", rs.Fields("転送日時表示用").Value)
+        Assert.True(rs.DataSource.Columns.Contains("データ送信件数1"))
         rs.MoveNext()
         Assert.Equal("ﾌﾞｲ", rs.Fields("銀行名").Value)
         Assert.True(IsDBNull(rs.Fields("転送日時表示用").Value))
