@@ -12,6 +12,22 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             MyBase.OnLoad(e)
         End Sub
 
+        ' モーダル表示。Mono は閉じたときにしか他の画面を使用可に戻さないので、Hide で終わるダイアログの後も
+        ' 表示前に使用可だった画面を使用可に戻す。
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim enabledForms As New List(Of Form)
+            For Each frm As Form In Application.OpenForms
+                If frm.Enabled Then enabledForms.Add(frm)
+            Next
+            Try
+                Return MyBase.ShowDialog()
+            Finally
+                For Each frm As Form In enabledForms
+                    If Not frm.IsDisposed Then frm.Enabled = True
+                Next
+            End Try
+        End Function
+
         Private Shared Sub pnss_BindGrids(ByVal parent As Control)
             For Each ctl As Control In parent.Controls
                 Dim grid As DataGridView = TryCast(ctl, DataGridView)
