@@ -101,14 +101,14 @@ Namespace GrapeCity.ActiveReports
             Dim rows As New List(Of DataRow)
             Dim table As DataTable = TryCast(DataSource, DataTable)
             If table IsNot Nothing Then rows.AddRange(table.Rows.Cast(Of DataRow)())
-            If rows.Count > 0 Then mo_Row = rows(0)
+            If rows.Count > 0 Then SetRow(rows(0))
 
             If Not PrintSection(SectionOf(Of ReportHeader)()) Then Return
             If mo_Page Is Nothing Then StartPage()
             If mb_Stop OrElse Not PrintSection(SectionOf(Of GroupHeader)()) Then Return
             Dim detail As Detail = SectionOf(Of Detail)()
             For Each row As DataRow In rows
-                mo_Row = row
+                SetRow(row)
                 If mb_PageBreak Then
                     ' 改ページ（NewPage.After）：次のページのヘッダーはこのレコードで作る
                     EndPage()
@@ -130,6 +130,14 @@ Namespace GrapeCity.ActiveReports
             If Not PrintSection(SectionOf(Of ReportFooter)()) Then Return
             If mo_Page Is Nothing Then StartPage()
             EndPage()
+        End Sub
+
+        ''' <summary>レコードを読んだら、どのセクションの欄もそのレコードの値を持つ（各セクションのFormatより前）。</summary>
+        Private Sub SetRow(ByVal row As DataRow)
+            mo_Row = row
+            For Each sec As Section In Sections.OfType(Of Section)()
+                Bind(sec)
+            Next
         End Sub
 
         ''' <summary>データを結び付け、Formatを起こして置く。止められたらFalse。</summary>

@@ -33,6 +33,8 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
                 Dim grid As DataGridView = TryCast(ctl, DataGridView)
                 Dim source As BindingSource = If(grid Is Nothing, Nothing, TryCast(grid.DataSource, BindingSource))
                 If source IsNot Nothing Then
+                    ' 最初のデータが来るまで結ばない（来たときに列を結んでから行を作らせる）
+                    If source.DataSource Is Nothing Then grid.DataSource = Nothing
                     AddHandler source.DataSourceChanged, Sub(sender, args)
                                                              grid.DataSource = Nothing
                                                              grid.DataSource = source
