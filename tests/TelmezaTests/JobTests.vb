@@ -292,6 +292,23 @@ Public Class JobTests
         Assert.Equal("5/5,000", shown)
     End Sub
 
+    ' J9: 確認タブ（FM_SIM04）の確認で、ファイルは確認済（2）になり送信できる状態になる
+    <Fact>
+    Public Sub J9_ConfirmFile()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        Run(f, "ocmd_GamenStatus_Click", 2)
+        Dim c As FM_SIM04 = Forms.FM_SIM04
+        Assert.True(c.Visible)
+        Run(c, "ossc_OK_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(2L, Sql("SELECT 処理状態 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Assert.False(c.ossc_OK.Enabled)
+        Assert.Empty(Stray)
+    End Sub
+
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
     <Fact>
     Public Sub J8_PrintDetailList()
