@@ -437,6 +437,16 @@ Friend Class FM_SIM05
                             rs_head.Fields("処理状態").Value = "9"      '送信済み
                             rs_head.Fields("作成日").Value = Now
                             rs_head.Update()
+                            If Not pffs_Post_HTBL(99, vgs_FileNO, 0) Then
+                                ' This file is already marked 9. A failure here logs ResultID 9
+                                ' but does not undo the marks.
+                                Call pfss_ErrMsg(5001)
+                                '' 履歴ログ：終了（例外処理）
+                                RirekiInfo.ResultID = "9"
+                                PCBank.FBWCommon.RirekiLog.pfss_RirekiJoho(RirekiInfo)
+                                TraceLog.DebugLog(vgs_UserID, "終了")
+                                Exit Sub
+                            End If
                         End With
                     Next gyounum
 
@@ -444,16 +454,6 @@ Friend Class FM_SIM05
                     odat_ichiran.ResetBindings(False)
                     odbg_ichiran.Refresh()
                     '
-                    If Not pffs_Post_HTBL(99, vgs_Fileno_S, 0) Then
-                        ' The rows are already marked 9 by this point. A failure here logs
-                        ' ResultID 9 but does not undo the marks.
-                        Call pfss_ErrMsg(5001)
-                        '' 履歴ログ：終了（例外処理）
-                        RirekiInfo.ResultID = "9"
-                        PCBank.FBWCommon.RirekiLog.pfss_RirekiJoho(RirekiInfo)
-                        TraceLog.DebugLog(vgs_UserID, "終了")
-                        Exit Sub
-                    End If
 
 
                     'チェックと送信

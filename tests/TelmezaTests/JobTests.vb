@@ -41,7 +41,11 @@ Friend Module Tm
         Directory.CreateDirectory(Path.Combine(bin, "Data"))
         Db = Path.Combine(bin, "Data", "FBW.mdb")
         File.Copy(TestDb.NewMainDb(), Db)
-        If Not Guarded Then AddHandler Application.Idle, AddressOf CloseStrayBoxes : Guarded = True
+        If Not Guarded Then
+            AddHandler Application.Idle, AddressOf CloseStrayBoxes
+            AddHandler Application.ThreadException, Sub(o, ea) Stray.Add(ea.Exception.ToString())
+            Guarded = True
+        End If
         Stray.Clear()
         MessageService.Silent = True
         MessageService.Answers.Clear()
@@ -104,6 +108,29 @@ Friend Module Tm
         Pick(f.odbg_Ichiran, "ファイル識別番号", fileNo)
         Run(f, "ocmd_GamenStatus_Click", 1)
         Return Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM02
+    End Function
+
+    ''' <summary>センター 1 と 5 の通信情報、銀行センター（代替）の設定（暗証 111111/222222/333333）。</summary>
+    Friend Sub Centres()
+        Sql("INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名,使用電話番号) VALUES (1,'1','FBWセンター','0312345678'),(5,'5','旧センター','0399999999')")
+        Directory.CreateDirectory(cdz_Common.vgs_CenterPath)
+        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333", "5,00000000000001,111111,222222,333333"})
+    End Sub
+
+    ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
+    Friend Function Send(ByVal pass As String, ParamArray files() As Integer) As String()
+        Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
+        f.Show()
+        Run(f, "ocmd_GamenStatus_Click", 3)
+        Dim s As FM_SIM05 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM05
+        Pick(s.odbg_ichiran, "ファイル識別番号", files)
+        s.otxt_TsuushinPass.Text = pass
+        s.otxt_SoushinPass.Text = "222222"
+        s.otxt_CycleCD.Text = "01"
+        OnDialog(Of FM_SIS05)(Sub(d) Run(d, "ocsc_ToolButton_Click", Nothing, EventArgs.Empty))
+        Run(s, "ocsc_ToolButton_Click", 2)
+        Dim got As String() = Directory.GetFiles(cdz_Common.vgs_CenterPath, "25_*.dat", SearchOption.AllDirectories)
+        Return If(got.Length = 0, New String() {}, File.ReadAllLines(got.Single()))
     End Function
 
     Friend Function Count(ByVal table As String, Optional ByVal where As String = "1=1") As Integer
@@ -307,6 +334,46 @@ Public Class JobTests
         Assert.Equal(2L, Sql("SELECT 処理状態 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
         Assert.False(c.ossc_OK.Enabled)
         Assert.Empty(Stray)
+    End Sub
+
+    ' J10: 同じセンターの2ファイルを1つの全銀ファイル（FL全銀個税情報）で送る。送信後は送信済（4）、転送状態は未転送に戻る
+    <Fact>
+    Public Sub J10_SendTwoFilesToCentre()
+        Boot()
+        Centres()
+        Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000})
+        Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
+        Sql("UPDATE 個税HTTBL SET 転送状態=1, 転送日時='2026-12-01 10:00:00'")
+        Dim recs As String() = Send("111111", a, b)
+        Assert.Equal("1990", recs(0).Substring(0, 4))
+        Assert.Equal("2131016", recs(1).Substring(0, 7))
+        Assert.Equal("8000000100000001000", recs(2).Substring(0, 19))
+        Assert.Equal("2011002", recs(4).Substring(0, 7))
+        Assert.StartsWith("9", recs.Last())
+        Assert.Equal(2, Count("個税HTTBL", "処理状態=4"))
+        Assert.Equal(2, Count("個税HTTBL", "転送状態=0 AND 転送日時 IS NULL"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' 送信: 銀行センターの違うファイルは一緒に送れない（7107）
+    <Fact>
+    Public Sub SendRefusesFilesOfDifferentCentres()
+        Boot()
+        Centres()
+        Dim recs As String() = Send("111111", AddFile("A", 2, "1", {131016, 1, 1000}), AddFile("BB", 2, "5", {11002, 2, 2000}))
+        Assert.Equal(7107, MessageService.LastMessageId)
+        Assert.Empty(recs)
+        Assert.Equal(2, Count("個税HTTBL", "処理状態=2"))
+    End Sub
+
+    ' 送信: センター識別5は旧様式（ヘッダーの種別コード 91、サービス 257）で送る
+    <Fact>
+    Public Sub SendToCentre5UsesOldLayout()
+        Boot()
+        Centres()
+        Dim recs As String() = Send("111111", AddFile("A", 2, "5", {131016, 1, 1000}))
+        Assert.Equal("1910", recs(0).Substring(0, 4))
+        Assert.Equal(257L, Sql("SELECT サービス名 FROM 通信履歴TBL"))
     End Sub
 
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
