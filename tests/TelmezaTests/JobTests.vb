@@ -376,6 +376,19 @@ Public Class JobTests
         Assert.Equal(257L, Sql("SELECT サービス名 FROM 通信履歴TBL"))
     End Sub
 
+    ' J11: 送信記録票・合計票の自動出力が設定されていれば、送信の後に送信記録票（AR_TU002）と総合振込依頼書（AR_TU004）を印字する
+    <Fact>
+    Public Sub J11_AutoPrintAfterSend()
+        Boot()
+        Centres()
+        Sql("UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無='1', データ伝送用の合計票自動出力有無=1")
+        cdz_aout.pfss_Set_Print()
+        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath).Select(Function(p) Path.GetFileName(p).Substring(0, 8) & ":" & File.ReadAllText(p)).ToArray()
+        Assert.Equal({"AR_TU002", "AR_TU004"}, printed.Select(Function(p) p.Substring(0, 8)).OrderBy(Function(n) n))
+        Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
+    End Sub
+
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
     <Fact>
     Public Sub J8_PrintDetailList()
