@@ -72,11 +72,11 @@ Friend Module Tm
         Sql("INSERT INTO 個税HTTBL (種別名,ファイル内容,作成日,銀行センター確認コード,処理状態,種別コード,委託者コード,取引支店コード,納期限,納付月分," &
             "委託者名カナ,住所カナ,銀行コード,銀行名カナ,支店コード,支店名カナ,預金種目,口座番号,当方センター確認コード) VALUES " &
             "('個人地方税','" & memo & "',datetime('now','+" & memo.Length & " seconds'),'" & center & "'," & state & ",99,'1234567890','001','260710','2607'," &
-            "'ﾃｽﾄｼｮｳｼﾞ','ﾄｳｷｮｳﾄ','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0012345','00000000000001')")
+            "'TEST SHOJI','TOKYO','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0012345','00000000000001')")
         Dim no As Integer = CInt(Sql("SELECT max(ファイル識別番号) FROM 個税HTTBL"))
         For Each r As Object() In rows
             Sql("INSERT INTO 個税DTBL (ファイル識別番号,市町村コード,市町村名カナ,指定番号,給与件数,給与金額,合計件数,合計金額,人員,支払金額,市町村民税,都道府県民税,通番) VALUES (" &
-                no & "," & r(0) & ",'ｼ" & r(0) & "','A" & r(0) & "'," & r(1) & "," & r(2) & "," & r(1) & "," & r(2) & ",0,0," & CInt(r(2)) * 6 \ 10 & "," & CInt(r(2)) * 4 \ 10 & ",0)")
+                no & "," & r(0) & ",'S" & r(0) & "','A" & r(0) & "'," & r(1) & "," & r(2) & "," & r(1) & "," & r(2) & ",0,0," & CInt(r(2)) * 6 \ 10 & "," & CInt(r(2)) * 4 \ 10 & ",0)")
         Next
         Sql("UPDATE 個税HTTBL SET 給与合計件数=(SELECT sum(給与件数) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),給与合計金額=(SELECT sum(給与金額) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),合計件数=(SELECT sum(合計件数) FROM 個税DTBL WHERE ファイル識別番号=" & no &
             "),合計金額=(SELECT sum(合計金額) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),データ合計件数=" & rows.Length & ",データ送信件数=" & rows.Length & " WHERE ファイル識別番号=" & no)
@@ -294,7 +294,7 @@ Public Class JobTests
         Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000}, {12025, 1, 500}))
         OnDialog(Of FMZ_0006)(Sub(d)
                                   d.ocbo_jyoken.SelectedIndex = 2
-                                  d.otxt_Pattern.Text = "ｼ110"
+                                  d.otxt_Pattern.Text = "S110"
                                   Run(d, "ocsc_ToolButton_Click", 0)
                                   Run(d, "ocsc_ToolButton_Click", 3)
                               End Sub)
@@ -387,6 +387,54 @@ Public Class JobTests
         Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath).Select(Function(p) Path.GetFileName(p).Substring(0, 8) & ":" & File.ReadAllText(p)).ToArray()
         Assert.Equal({"AR_TU002", "AR_TU004"}, printed.Select(Function(p) p.Substring(0, 8)).OrderBy(Function(n) n))
         Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
+    End Sub
+
+    ''' <summary>送信済みの1ファイル（給与3件 4,500円）をセンターに置き、照会タブ（FM_SIM06）で全明細を照会する。</summary>
+    Private Function Inquire() As FM_SIM07
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
+        Dim q As FM_SIM06 = Forms.FM_SIM06
+        q.ocbo_Center.SelectedIndex = 0
+        q.ocbo_TouCenter.SelectedIndex = 0
+        q.ocbo_How.SelectedIndex = 1
+        q.otxt_TsuushinPass.Text = "111111"
+        q.otxt_SoushinPass.Text = "222222"
+        Run(q, "ocsc_ToolButton_Click", 0)
+        Return Forms.FM_SIM07
+    End Function
+
+    ' J12: 照会の受信ファイル（ヘッダー・データ・トレーラー・エンド）は照会用の表の各列に入り、照会結果（FM_SIM07）が開く
+    <Fact>
+    Public Sub J12_InquiryParsesEachRecordKind()
+        Boot()
+        Assert.True(Inquire().Visible)
+        Assert.Equal("1|99|1234567890|260710|2607|TEST SHOJI|3|4500|1|4500", Sql("SELECT データ区分1||'|'||種別コード||'|'||委託者コード||'|'||納期限||'|'||納付月分||'|'||trim(委託者名カナ)||'|'||給与合計件数||'|'||給与合計金額||'|'||データ合計件数||'|'||合計金額 FROM W個税HTTBL"))
+        Assert.Equal("2|131016|S131016|A131016|3|4500|3|4500|2700|1800", Sql("SELECT データ区分2||'|'||市町村コード||'|'||trim(市町村名)||'|'||trim(指定番号)||'|'||給与件数||'|'||給与金額||'|'||合計件数||'|'||合計金額||'|'||市町村民税||'|'||都道府県民税 FROM W個税DTBL"))
+        Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J13・J14: 照会結果のプリント（全明細、AR_SI004）と、明細画面（FM_SIM08）のプリント
+    <Fact>
+    Public Sub J13_J14_InquiryResultPrints()
+        Boot()
+        Dim r As FM_SIM07 = Inquire()
+        OnDialog(Of FMZ_0004)(Sub(d)
+                                  d.ocbo_How.SelectedIndex = 1
+                                  Run(d, "ocsc_ToolButton_Click", 0)
+                              End Sub)
+        Run(r, "ocsc_ToolButton_Click", 2)
+        Run(r, "ocsc_ToolButton_Click", 0)
+        Run(Forms.FM_SIM08, "ocsc_ToolButton_Click", 1)
+        Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_SI004_*").Select(Function(p) File.ReadAllText(p)).ToArray()
+        Assert.Equal(2, printed.Length)
+        Assert.All(printed, Sub(p)
+                                Assert.Contains("131016", p)
+                                Assert.Contains("4,500", p)
+                            End Sub)
+        Assert.Empty(Stray)
     End Sub
 
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
