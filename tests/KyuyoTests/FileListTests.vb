@@ -72,4 +72,66 @@ Public Class FileListTests
         Assert.Equal(2L, Scalar(DbFile, "SELECT count(*) FROM 振込HTTBL"))
     End Sub
 
+    ' 一覧 FM_KYM01 を開き、行（0 = 四月分, 1 = 夏季）を選ぶ。先頭の行がカレント行
+    Private Function Pick(ByVal ParamArray rows() As Integer) As FM_KYM01
+        Dim f As FM_KYM01 = Forms.FM_KYM01
+        f.Show()
+        f.odbg_ichiran_KYM1.CurrentCell = f.odbg_ichiran_KYM1.Rows(rows(0)).Cells("ファイル内容")
+        For Each r As Integer In rows
+            f.odbg_ichiran_KYM1.Rows(r).Selected = True
+        Next
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J3_EditReopensConfirmedFileAndSavesHeader()
+        WhenShown("FM_KYS01", Sub(d)
+                                  DirectCast(d, FM_KYS01).otxt_FileJoho.Text = "夏季賞与"
+                                  Click(d, "ocsc_ToolButton_0_Click")
+                              End Sub)
+        Click(Pick(1), "ocsc_ToolButton_1_Click")
+        Assert.Equal("夏季賞与|1|12|06-28", Scalar(DbFile, "SELECT ファイル内容||'|'||処理状態||'|'||種別コード||'|'||strftime('%m-%d',取組日) FROM 振込HTTBL WHERE ファイル識別番号 = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub J4_CopyMakesNewFileWithItsPayees()
+        Click(Pick(0), "ocsc_ToolButton_2_Click")
+        Assert.Equal("四月分|1|2|400000", Scalar(DbFile, "SELECT h.ファイル内容||'|'||h.処理状態||'|'||count(*)||'|'||sum(d.振込金額) FROM 振込HTTBL h JOIN 給賞DTBL d ON d.ファイル識別番号 = h.ファイル識別番号 WHERE h.ファイル識別番号 > 2"))
+    End Sub
+
+    <Fact>
+    Public Sub J5_DeleteRemovesSelectedFilesWithPayees()
+        Click(Pick(0, 1), "ocsc_ToolButton_3_Click")
+        Assert.Equal(4074, MessageService.LastMessageId)
+        Assert.Equal(0L, Scalar(DbFile, "SELECT (SELECT count(*) FROM 振込HTTBL) + (SELECT count(*) FROM 給賞DTBL)"))
+    End Sub
+
+    <Fact>
+    Public Sub J6_MergeMakesNewHeaderWithPayeesOfBothFiles()
+        RunSql(DbFile, "UPDATE 振込HTTBL SET 種別コード = 11, 種別名 = '給与' WHERE ファイル識別番号 = 2",
+               "INSERT INTO 給賞DTBL (ファイル識別番号,被仕向銀行コード,被仕向支店コード,預金種目,口座番号,預金者名カナ,振込金額,振込手数料) VALUES (2,'0009','123',1,'0000003','SATO JIRO',50000,100)")
+        WhenShown("FM_KYS01", Sub(d)
+                                  Dim h As FM_KYS01 = DirectCast(d, FM_KYS01)
+                                  WhenShown("FMZ_0003", Sub(k) Click(k, "ocsc_ToolButton_0_Click"))
+                                  Click(h, "ocmd_Kouza_Click")
+                                  h.Enabled = True    'Mono: blockers.md 2
+                                  h.otxt_FileJoho.Text = "結合"
+                                  h.otxt_Month.Text = "5"
+                                  h.otxt_Day.Text = "24"
+                                  Click(h, "ocsc_ToolButton_0_Click")
+                              End Sub)
+        Click(Pick(0, 1), "ocsc_ToolButton_7_Click")
+        Assert.Equal("3|3|450000", Scalar(DbFile, "SELECT h.データ合計件数||'|'||count(*)||'|'||h.合計金額 FROM 振込HTTBL h JOIN 給賞DTBL d ON d.ファイル識別番号 = h.ファイル識別番号 WHERE h.ファイル内容 = '結合'"))
+        Assert.Equal(2L, Scalar(DbFile, "SELECT count(*) FROM 振込HTTBL WHERE ファイル識別番号 <= 2"))
+    End Sub
+
+    <Fact>
+    Public Sub J7_PrintListsPayeesOfSelectedFile()
+        WhenShown("FMZ_0004", Sub(d) Click(d, "ocsc_ToolButton_0_Click"))
+        Click(Pick(0), "ocsc_ToolButton_4_Click")
+        Dim text As String = Printed()
+        Assert.Contains("YAMADA TARO", text)
+        Assert.Contains("SUZUKI HANAKO", text)
+    End Sub
+
 End Class
