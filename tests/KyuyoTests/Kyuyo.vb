@@ -89,11 +89,11 @@ Friend Module Kyuyo
 
     ''' <summary>
     ''' テストの共通データ: 口座・会社コード・通信情報・手数料と 2 ファイル（給与 1 作成中 2 明細、賞与 2 送信可 0 明細）。
-    ''' 開いた画面を閉じ、この DB を共通変数に整えてパスを返す。
+    ''' 開いたこのプログラムの画面を閉じ、この DB を共通変数に整えてパスを返す。
     ''' </summary>
     Function NewFilesDb() As String
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            f.Dispose()
+            If f.GetType().Assembly Is GetType(Fbw_Kyuyo.FM_KYM01).Assembly Then f.Dispose()    '共有の起動画面 FM_KYM02.start_form は残す
         Next
         Dim file As String = TestDb.NewMainDb()
         RunSql(file, "INSERT INTO 口座名義TBL VALUES (1,'0001','001','0009','FBW BANK','FBW銀行','123','HONTEN','本店',1,'0001234567','ABC SHOJI','ABC商事')",
