@@ -73,6 +73,8 @@ Friend Module Kyuyo
         Dim folder As String = IO.Path.GetDirectoryName(file) & IO.Path.DirectorySeparatorChar
         Fbw_Kyuyo.cdz_Common.vgo_DB = New FTRLibrary.PCBank.FBWCommon.DB.Database("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & file)
         Fbw_Kyuyo.cdz_Common.vgo_MainDB = Fbw_Kyuyo.cdz_Common.vgo_DB
+        Fbw_Kyuyo.cdz_Common.vgs_KinyuDBName = TestDb.NewDb("kinyu")
+        Fbw_Kyuyo.cdz_Common.pfss_OpenKinyuDB()
         Fbw_Kyuyo.cdz_Common.vgs_MainDBName = file
         Fbw_Kyuyo.cdz_Common.vgs_DBName = file
         Fbw_Kyuyo.cdz_Common.vgs_Path = folder

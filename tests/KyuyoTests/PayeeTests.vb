@@ -59,4 +59,39 @@ Public Class PayeeTests
         Assert.Equal("0|0|0", shown)        '送信件数は金額のある明細だけ
     End Sub
 
+    ' 振込先明細（個別）FM_KYM03 を新規で開いて入力し、登録する
+    Private Function NewPayee(ByVal account As String) As FM_KYM03
+        Click(PayeeList(), "ocsc_ToolButton_2_Click")
+        Dim f As FM_KYM03 = Forms.FM_KYM03
+        f.otxt_Uketori_kana.Text = "TANAKA ICHIRO"
+        f.otxt_BankCD.Text = "0010"
+        Click(f, "otxt_BankCD_Leave")          'マスタにない銀行: 名前は空になり、手で入れる
+        f.otxt_BankKN.Text = "NEW BANK"
+        f.otxt_BranchCD.Text = "777"
+        Click(f, "otxt_BranchCD_Leave")
+        f.otxt_BranchKN.Text = "MINAMI"
+        f.ocbo_Kamoku.SelectedIndex = 0
+        f.otxt_Kouza_No.Text = account
+        f.otxt_Furikomi.Text = "100000"
+        Click(f, "oscs_ToolButton_0_Click")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J11_NewPayeeSavedWithFeeAndBankRegisteredThenBackToList()
+        Dim f As FM_KYM03 = NewPayee("1234567")
+        Assert.Equal("0010|777|1|1234567|100000|400", Row("SELECT 被仕向銀行コード||'|'||被仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||振込金額||'|'||振込手数料 FROM 給賞DTBL WHERE 預金者名カナ = 'TANAKA ICHIRO'"))
+        Assert.Equal("3|500000|900", Row("SELECT データ合計件数||'|'||合計金額||'|'||振込手数料合計 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+        Assert.Equal("NEW BANK|MINAMI", CStr(Scalar(cdz_Common.vgs_KinyuDBName, "SELECT b.銀行名カナ||'|'||s.支店名カナ FROM 銀行TBL b JOIN 支店TBL s ON s.銀行コード = b.銀行コード WHERE b.銀行コード = '0010' AND s.支店コード = '777'")))
+        Click(f, "oscs_ToolButton_1_Click")
+        Assert.Equal(3, Forms.FM_KYM02.odbg_Meisai_KYM2.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub PayeeWithBadAccountNumberIsRefused()
+        NewPayee("12A4567")
+        Assert.Equal(7113, MessageService.LastMessageId)
+        Assert.Equal(0L, Scalar(DbFile, "SELECT count(*) FROM 給賞DTBL WHERE 預金者名カナ = 'TANAKA ICHIRO'"))
+    End Sub
+
 End Class
