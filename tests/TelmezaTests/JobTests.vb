@@ -41,7 +41,11 @@ Friend Module Tm
         Directory.CreateDirectory(Path.Combine(bin, "Data"))
         Db = Path.Combine(bin, "Data", "FBW.mdb")
         File.Copy(TestDb.NewMainDb(), Db)
-        If Not Guarded Then AddHandler Application.Idle, AddressOf CloseStrayBoxes : Guarded = True
+        If Not Guarded Then
+            AddHandler Application.Idle, AddressOf CloseStrayBoxes
+            AddHandler Application.ThreadException, Sub(o, ea) Stray.Add(ea.Exception.ToString())
+            Guarded = True
+        End If
         Stray.Clear()
         MessageService.Silent = True
         MessageService.Answers.Clear()
@@ -68,11 +72,11 @@ Friend Module Tm
         Sql("INSERT INTO 個税HTTBL (種別名,ファイル内容,作成日,銀行センター確認コード,処理状態,種別コード,委託者コード,取引支店コード,納期限,納付月分," &
             "委託者名カナ,住所カナ,銀行コード,銀行名カナ,支店コード,支店名カナ,預金種目,口座番号,当方センター確認コード) VALUES " &
             "('個人地方税','" & memo & "',datetime('now','+" & memo.Length & " seconds'),'" & center & "'," & state & ",99,'1234567890','001','260710','2607'," &
-            "'ﾃｽﾄｼｮｳｼﾞ','ﾄｳｷｮｳﾄ','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0012345','00000000000001')")
+            "'TEST SHOJI','TOKYO','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0012345','00000000000001')")
         Dim no As Integer = CInt(Sql("SELECT max(ファイル識別番号) FROM 個税HTTBL"))
         For Each r As Object() In rows
             Sql("INSERT INTO 個税DTBL (ファイル識別番号,市町村コード,市町村名カナ,指定番号,給与件数,給与金額,合計件数,合計金額,人員,支払金額,市町村民税,都道府県民税,通番) VALUES (" &
-                no & "," & r(0) & ",'ｼ" & r(0) & "','A" & r(0) & "'," & r(1) & "," & r(2) & "," & r(1) & "," & r(2) & ",0,0," & CInt(r(2)) * 6 \ 10 & "," & CInt(r(2)) * 4 \ 10 & ",0)")
+                no & "," & r(0) & ",'S" & r(0) & "','A" & r(0) & "'," & r(1) & "," & r(2) & "," & r(1) & "," & r(2) & ",0,0," & CInt(r(2)) * 6 \ 10 & "," & CInt(r(2)) * 4 \ 10 & ",0)")
         Next
         Sql("UPDATE 個税HTTBL SET 給与合計件数=(SELECT sum(給与件数) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),給与合計金額=(SELECT sum(給与金額) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),合計件数=(SELECT sum(合計件数) FROM 個税DTBL WHERE ファイル識別番号=" & no &
             "),合計金額=(SELECT sum(合計金額) FROM 個税DTBL WHERE ファイル識別番号=" & no & "),データ合計件数=" & rows.Length & ",データ送信件数=" & rows.Length & " WHERE ファイル識別番号=" & no)
@@ -104,6 +108,29 @@ Friend Module Tm
         Pick(f.odbg_Ichiran, "ファイル識別番号", fileNo)
         Run(f, "ocmd_GamenStatus_Click", 1)
         Return Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM02
+    End Function
+
+    ''' <summary>センター 1 と 5 の通信情報、銀行センター（代替）の設定（暗証 111111/222222/333333）。</summary>
+    Friend Sub Centres()
+        Sql("INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名,使用電話番号) VALUES (1,'1','FBWセンター','0312345678'),(5,'5','旧センター','0399999999')")
+        Directory.CreateDirectory(cdz_Common.vgs_CenterPath)
+        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333", "5,00000000000001,111111,222222,333333"})
+    End Sub
+
+    ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
+    Friend Function Send(ByVal pass As String, ParamArray files() As Integer) As String()
+        Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
+        f.Show()
+        Run(f, "ocmd_GamenStatus_Click", 3)
+        Dim s As FM_SIM05 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM05
+        Pick(s.odbg_ichiran, "ファイル識別番号", files)
+        s.otxt_TsuushinPass.Text = pass
+        s.otxt_SoushinPass.Text = "222222"
+        s.otxt_CycleCD.Text = "01"
+        OnDialog(Of FM_SIS05)(Sub(d) Run(d, "ocsc_ToolButton_Click", Nothing, EventArgs.Empty))
+        Run(s, "ocsc_ToolButton_Click", 2)
+        Dim got As String() = Directory.GetFiles(cdz_Common.vgs_CenterPath, "25_*.dat", SearchOption.AllDirectories)
+        Return If(got.Length = 0, New String() {}, File.ReadAllLines(got.Single()))
     End Function
 
     Friend Function Count(ByVal table As String, Optional ByVal where As String = "1=1") As Integer
@@ -267,7 +294,7 @@ Public Class JobTests
         Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000}, {12025, 1, 500}))
         OnDialog(Of FMZ_0006)(Sub(d)
                                   d.ocbo_jyoken.SelectedIndex = 2
-                                  d.otxt_Pattern.Text = "ｼ110"
+                                  d.otxt_Pattern.Text = "S110"
                                   Run(d, "ocsc_ToolButton_Click", 0)
                                   Run(d, "ocsc_ToolButton_Click", 3)
                               End Sub)
@@ -290,6 +317,124 @@ Public Class JobTests
                               End Sub)
         Run(m, "ocsc_ToolButton_Click", 11)
         Assert.Equal("5/5,000", shown)
+    End Sub
+
+    ' J9: 確認タブ（FM_SIM04）の確認で、ファイルは確認済（2）になり送信できる状態になる
+    <Fact>
+    Public Sub J9_ConfirmFile()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        Run(f, "ocmd_GamenStatus_Click", 2)
+        Dim c As FM_SIM04 = Forms.FM_SIM04
+        Assert.True(c.Visible)
+        Run(c, "ossc_OK_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(2L, Sql("SELECT 処理状態 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Assert.False(c.ossc_OK.Enabled)
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J10: 同じセンターの2ファイルを1つの全銀ファイル（FL全銀個税情報）で送る。送信後は送信済（4）、転送状態は未転送に戻る
+    <Fact>
+    Public Sub J10_SendTwoFilesToCentre()
+        Boot()
+        Centres()
+        Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000})
+        Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
+        Sql("UPDATE 個税HTTBL SET 転送状態=1, 転送日時='2026-12-01 10:00:00'")
+        Dim recs As String() = Send("111111", a, b)
+        Assert.Equal("1990", recs(0).Substring(0, 4))
+        Assert.Equal("2131016", recs(1).Substring(0, 7))
+        Assert.Equal("8000000100000001000", recs(2).Substring(0, 19))
+        Assert.Equal("2011002", recs(4).Substring(0, 7))
+        Assert.StartsWith("9", recs.Last())
+        Assert.Equal(2, Count("個税HTTBL", "処理状態=4"))
+        Assert.Equal(2, Count("個税HTTBL", "転送状態=0 AND 転送日時 IS NULL"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' 送信: 銀行センターの違うファイルは一緒に送れない（7107）
+    <Fact>
+    Public Sub SendRefusesFilesOfDifferentCentres()
+        Boot()
+        Centres()
+        Dim recs As String() = Send("111111", AddFile("A", 2, "1", {131016, 1, 1000}), AddFile("BB", 2, "5", {11002, 2, 2000}))
+        Assert.Equal(7107, MessageService.LastMessageId)
+        Assert.Empty(recs)
+        Assert.Equal(2, Count("個税HTTBL", "処理状態=2"))
+    End Sub
+
+    ' 送信: センター識別5は旧様式（ヘッダーの種別コード 91、サービス 257）で送る
+    <Fact>
+    Public Sub SendToCentre5UsesOldLayout()
+        Boot()
+        Centres()
+        Dim recs As String() = Send("111111", AddFile("A", 2, "5", {131016, 1, 1000}))
+        Assert.Equal("1910", recs(0).Substring(0, 4))
+        Assert.Equal(257L, Sql("SELECT サービス名 FROM 通信履歴TBL"))
+    End Sub
+
+    ' J11: 送信記録票・合計票の自動出力が設定されていれば、送信の後に送信記録票（AR_TU002）と総合振込依頼書（AR_TU004）を印字する
+    <Fact>
+    Public Sub J11_AutoPrintAfterSend()
+        Boot()
+        Centres()
+        Sql("UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無='1', データ伝送用の合計票自動出力有無=1")
+        cdz_aout.pfss_Set_Print()
+        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath).Select(Function(p) Path.GetFileName(p).Substring(0, 8) & ":" & File.ReadAllText(p)).ToArray()
+        Assert.Equal({"AR_TU002", "AR_TU004"}, printed.Select(Function(p) p.Substring(0, 8)).OrderBy(Function(n) n))
+        Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
+    End Sub
+
+    ''' <summary>送信済みの1ファイル（給与3件 4,500円）をセンターに置き、照会タブ（FM_SIM06）で全明細を照会する。</summary>
+    Private Function Inquire() As FM_SIM07
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
+        Dim q As FM_SIM06 = Forms.FM_SIM06
+        q.ocbo_Center.SelectedIndex = 0
+        q.ocbo_TouCenter.SelectedIndex = 0
+        q.ocbo_How.SelectedIndex = 1
+        q.otxt_TsuushinPass.Text = "111111"
+        q.otxt_SoushinPass.Text = "222222"
+        Run(q, "ocsc_ToolButton_Click", 0)
+        Return Forms.FM_SIM07
+    End Function
+
+    ' J12: 照会の受信ファイル（ヘッダー・データ・トレーラー・エンド）は照会用の表の各列に入り、照会結果（FM_SIM07）が開く
+    <Fact>
+    Public Sub J12_InquiryParsesEachRecordKind()
+        Boot()
+        Assert.True(Inquire().Visible)
+        Assert.Equal("1|99|1234567890|260710|2607|TEST SHOJI|3|4500|1|4500", Sql("SELECT データ区分1||'|'||種別コード||'|'||委託者コード||'|'||納期限||'|'||納付月分||'|'||trim(委託者名カナ)||'|'||給与合計件数||'|'||給与合計金額||'|'||データ合計件数||'|'||合計金額 FROM W個税HTTBL"))
+        Assert.Equal("2|131016|S131016|A131016|3|4500|3|4500|2700|1800", Sql("SELECT データ区分2||'|'||市町村コード||'|'||trim(市町村名)||'|'||trim(指定番号)||'|'||給与件数||'|'||給与金額||'|'||合計件数||'|'||合計金額||'|'||市町村民税||'|'||都道府県民税 FROM W個税DTBL"))
+        Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J13・J14: 照会結果のプリント（全明細、AR_SI004）と、明細画面（FM_SIM08）のプリント
+    <Fact>
+    Public Sub J13_J14_InquiryResultPrints()
+        Boot()
+        Dim r As FM_SIM07 = Inquire()
+        OnDialog(Of FMZ_0004)(Sub(d)
+                                  d.ocbo_How.SelectedIndex = 1
+                                  Run(d, "ocsc_ToolButton_Click", 0)
+                              End Sub)
+        Run(r, "ocsc_ToolButton_Click", 2)
+        Run(r, "ocsc_ToolButton_Click", 0)
+        Run(Forms.FM_SIM08, "ocsc_ToolButton_Click", 1)
+        Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_SI004_*").Select(Function(p) File.ReadAllText(p)).ToArray()
+        Assert.Equal(2, printed.Length)
+        Assert.All(printed, Sub(p)
+                                Assert.Contains("131016", p)
+                                Assert.Contains("4,500", p)
+                            End Sub)
+        Assert.Empty(Stray)
     End Sub
 
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
