@@ -45,7 +45,6 @@ Public Class FileListTests
                                   If account Then
                                       WhenShown("FMZ_0003", Sub(k) Click(k, "ocsc_ToolButton_0_Click"))
                                       Click(h, "ocmd_Kouza_Click")
-                                      h.Enabled = True    'Mono: Hide で閉じたダイアログは呼び出し元を無効のまま残す（blockers.md 2）
                                   End If
                                   h.otxt_FileJoho.Text = "五月分"
                                   h.otxt_Month.Text = "5"
@@ -114,7 +113,6 @@ Public Class FileListTests
                                   Dim h As FM_KYS01 = DirectCast(d, FM_KYS01)
                                   WhenShown("FMZ_0003", Sub(k) Click(k, "ocsc_ToolButton_0_Click"))
                                   Click(h, "ocmd_Kouza_Click")
-                                  h.Enabled = True    'Mono: blockers.md 2
                                   h.otxt_FileJoho.Text = "結合"
                                   h.otxt_Month.Text = "5"
                                   h.otxt_Day.Text = "24"

@@ -94,4 +94,23 @@ Public Class PayeeTests
         Assert.Equal(0L, Scalar(DbFile, "SELECT count(*) FROM 給賞DTBL WHERE 預金者名カナ = 'TANAKA ICHIRO'"))
     End Sub
 
+    <Fact>
+    Public Sub J12_ConfirmShowsPayeesAndMakesFileSendable()
+        Dim m As FM_KYM01 = Forms.FM_KYM01
+        m.Show()
+        m.odbg_ichiran_KYM1.CurrentCell = m.odbg_ichiran_KYM1.Rows(0).Cells("ファイル内容")
+        Click(m, "ocmd_GamenStatus_2_Click")
+        Dim f As FM_KYM04 = Forms.FM_KYM04
+        Dim payees As Integer = -1
+        WhenShown("FM_KYS03", Sub(d)
+                                  payees = DirectCast(d, FM_KYS03).odbg_Meisai_KYS31.RowCount
+                                  d.Close()
+                              End Sub)
+        Click(f, "ocsc_ToolButton_2_Click")
+        Assert.Equal(2, payees)
+        Click(f, "ossc_OK_Click")
+        Assert.Equal(2L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+        Assert.Equal("送信可", f.olbl_Status.Text)
+    End Sub
+
 End Class
