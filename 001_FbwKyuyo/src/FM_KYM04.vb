@@ -307,7 +307,7 @@ Partial Friend Class FM_KYM04
         vmo_RS_Head = vgo_DB.Execute(vms_SQL_Head)
 
         pnss_DispData()
-        If Form.ActiveForm.Name = "FM_KYM04" Then
+        If Form.ActiveForm IsNot Nothing AndAlso Form.ActiveForm.Name = "FM_KYM04" Then
             ossc_OK.Focus()
         End If
 

@@ -132,4 +132,38 @@ Public Class FileListTests
         Assert.Contains("SUZUKI HANAKO", text)
     End Sub
 
+    <Fact(Skip:="cdz_post.pffs_Drive_Check refuses the drive ""/"" under Mono (shared/tm/blockers.md, cdz_post)")>
+    Public Sub J8_TransferPutsFileIntoFilePost()
+        Dim box As String = TestDb.NewDb("box")
+        cdz_Common.vgs_Box_LDBPath = box
+        cdz_Common.vgs_Box_NDBPath = box.Substring(1)       'pfss_Syoki: ドライブ名を除いた残り（ドライブ "/" が前に付く）
+        WhenShown("FM_KYS06", Sub(d)
+                                  DirectCast(d, FM_KYS06).ocbo_memo_0.Text = "経理課"
+                                  Click(d, "ocmd_ToolButton_0_Click")
+                                  If d.Visible Then d.Close()
+                              End Sub)
+        Click(Pick(0), "ocsc_ToolButton_8_Click")
+        Assert.Equal("四月分|経理課|2|400000", Scalar(box, "SELECT h.ファイル内容||'|'||h.[転送メモ・宛先]||'|'||count(*)||'|'||sum(d.振込金額) FROM BX給賞HTTBL h JOIN BX給賞DTBL d ON d.ファイル識別番号 = h.ファイル識別番号"))
+        Assert.Equal(1L, Scalar(DbFile, "SELECT 転送状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub J9_ImportTakesFileFromFilePost()
+        Dim box As String = TestDb.NewDb("box")
+        cdz_Common.vgs_Box_LDBPath = box
+        RunSql(box, "ATTACH '" & DbFile & "' AS m",
+               "INSERT INTO BX給賞HTTBL (ファイル識別番号,種別名,ファイル内容,作成日,銀行センター確認コード,処理状態,種別コード,依頼人コード,依頼人名カナ,取組日,仕向銀行コード,仕向支店コード,預金種目,口座番号,データ送信件数,データ合計件数,合計金額,当方センター確認コード) " &
+               "SELECT 7,種別名,'転送分',作成日,銀行センター確認コード,処理状態,種別コード,依頼人コード,依頼人名カナ,取組日,仕向銀行コード,仕向支店コード,預金種目,口座番号,データ送信件数,データ合計件数,合計金額,当方センター確認コード FROM m.振込HTTBL WHERE ファイル識別番号 = 1",
+               "INSERT INTO BX給賞DTBL (ファイル識別番号,被仕向銀行コード,被仕向支店コード,預金種目,口座番号,預金者名カナ,振込金額,振込手数料) SELECT 7,被仕向銀行コード,被仕向支店コード,預金種目,口座番号,預金者名カナ,振込金額,振込手数料 FROM m.給賞DTBL WHERE ファイル識別番号 = 1")
+        WhenShown("FM_KYS07", Sub(d)
+                                  Dim k As FM_KYS07 = DirectCast(d, FM_KYS07)
+                                  k.odbg_Ichiran.Rows(0).Selected = True
+                                  Click(k, "ocmd_ToolButton_0_Click")
+                                  If d.Visible Then d.Close()
+                              End Sub)
+        Click(Pick(0), "ocsc_ToolButton_9_Click")
+        Assert.Equal("0|2|400000", Scalar(DbFile, "SELECT h.転送状態||'|'||count(*)||'|'||sum(d.振込金額) FROM 振込HTTBL h JOIN 給賞DTBL d ON d.ファイル識別番号 = h.ファイル識別番号 WHERE h.ファイル内容 = '転送分'"))
+        Assert.Equal(0L, Scalar(box, "SELECT (SELECT count(*) FROM BX給賞HTTBL) + (SELECT count(*) FROM BX給賞DTBL)"))
+    End Sub
+
 End Class

@@ -77,6 +77,7 @@ Friend Module Kyuyo
         Fbw_Kyuyo.cdz_Common.pfss_OpenKinyuDB()
         Fbw_Kyuyo.cdz_Common.vgs_MainDBName = file
         Fbw_Kyuyo.cdz_Common.vgs_DBName = file
+        Fbw_Kyuyo.cdz_Common.vgs_ConstDBName = file
         Fbw_Kyuyo.cdz_Common.vgs_Path = folder
         Fbw_Kyuyo.cdz_Common.vgs_CenterPath = folder
         Fbw_Kyuyo.cdz_Common.vgs_PrintPath = folder & "Print"

@@ -94,13 +94,26 @@ Public Class PayeeTests
         Assert.Equal(0L, Scalar(DbFile, "SELECT count(*) FROM 給賞DTBL WHERE 預金者名カナ = 'TANAKA ICHIRO'"))
     End Sub
 
-    <Fact>
-    Public Sub J12_ConfirmShowsPayeesAndMakesFileSendable()
+    ' 一覧でファイル（0 = 四月分, 1 = 夏季）を選び、確認画面へ
+    Private Function ConfirmScreen(ByVal row As Integer) As FM_KYM04
         Dim m As FM_KYM01 = Forms.FM_KYM01
         m.Show()
-        m.odbg_ichiran_KYM1.CurrentCell = m.odbg_ichiran_KYM1.Rows(0).Cells("ファイル内容")
+        m.odbg_ichiran_KYM1.CurrentCell = m.odbg_ichiran_KYM1.Rows(row).Cells("ファイル内容")
         Click(m, "ocmd_GamenStatus_2_Click")
-        Dim f As FM_KYM04 = Forms.FM_KYM04
+        Return Forms.FM_KYM04
+    End Function
+
+    <Fact>
+    Public Sub ConfirmRefusesFileWithoutPayees()
+        RunSql(DbFile, "UPDATE 振込HTTBL SET 処理状態 = 1 WHERE ファイル識別番号 = 2")
+        Dim f As FM_KYM04 = ConfirmScreen(1)
+        Assert.Equal(7347, MessageService.LastMessageId)
+        Assert.False(f.ossc_OK.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub J12_ConfirmShowsPayeesAndMakesFileSendable()
+        Dim f As FM_KYM04 = ConfirmScreen(0)
         Dim payees As Integer = -1
         WhenShown("FM_KYS03", Sub(d)
                                   payees = DirectCast(d, FM_KYS03).odbg_Meisai_KYS31.RowCount
