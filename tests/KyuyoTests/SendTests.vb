@@ -1,5 +1,6 @@
 ' 銀行センターとの通信のジョブ: 送信 FM_KYM05、照会 FM_KYM06→FM_KYM07/FM_KYM13、合計報告 FM_IKM08→結果画面
 Imports System.IO
+Imports FTRLibrary.PCBank.FBWCommon
 Imports Fbw_Kyuyo
 Imports Fbw_Kyuyo.My.MyProject
 
@@ -41,6 +42,21 @@ Public Class SendTests
         Click(f, "ocsc_ToolButton_2_Click")
         Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
         Assert.Equal(2L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub SendOfFilesForDifferentCentresIsRefused()
+        RunSql(DbFile, "INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名) VALUES (2,'0002','第二センター')",
+               "UPDATE 振込HTTBL SET 処理状態 = 2, 種別コード = 11, 銀行センター確認コード = '0002' WHERE ファイル識別番号 = 2")
+        Dim f As FM_KYM05 = SendScreen("111111")
+        RunSql(DbFile, "UPDATE 振込HTTBL SET 処理状態 = 2 WHERE ファイル識別番号 = 2")
+        f.GridRequery()
+        f.otxt_TsuushinPass.Text = "111111"
+        f.otxt_SoushinPass.Text = "222222"
+        f.odbg_Ichiran_KYM4.SelectAll()
+        Click(f, "ocsc_ToolButton_2_Click")
+        Assert.Equal(7107, MessageService.LastMessageId)
+        Assert.Equal(2L, Scalar(DbFile, "SELECT count(*) FROM 振込HTTBL WHERE 処理状態 = 2"))
     End Sub
 
     ' 今日センターが受け付けた給与ファイル（ヘッダー・データ 1 件・トレーラー）
