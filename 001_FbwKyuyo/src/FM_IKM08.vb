@@ -1190,7 +1190,7 @@ Err_Renamed_2:
         cdz_GOM.vgu_GouMei.KozaNo = 0 ' 口座番号も読み飛ばされるため
 
         cdz_GOM.vgu_GouMei.CallForm = "FM_IKM08" '前の画面の名前
-        cdz_GOM.vgu_GouMei.QueryName = "Q_GKM3_S明細集計1" ' 呼ばれる関数が区別している
+        cdz_GOM.vgu_GouMei.QueryName = cdz_GOM.cgs_qSYUKEI_GKM1 ' 呼ばれる関数が区別している
 
         cdz_GOM.vgu_GouMei.NofuKigen = vvs_Furi
         cdz_GOM.vgu_GouMei.SosinBi = vvs_Sosin

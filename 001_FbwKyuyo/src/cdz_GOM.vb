@@ -89,7 +89,7 @@ Module cdz_GOM
     Public Const cgs_qSUMI_SOSIN As String = "Q_GKM2_S一覧報告送信" 'ソフト情報受付一覧報告
     Public Const cgs_qGOUKEI_GKM0 As String = "Q_GKM0_S合計報告"
     Public Const cgs_qKAISYA_GKM1 As String = "Q_GKM1_S会社コード"
-    Public Const cgs_qSYUKEI_GKM1 As String = "Q_GKM3_S明細集計1"
+    Public Const cgs_qSYUKEI_GKM1 As String = "SELECT DISTINCTROW 合計報告TBL.依頼人名, 合計報告TBL.仕向銀行コード, 合計報告TBL.仕向銀行名, 合計報告TBL.仕向支店コード, 合計報告TBL.仕向支店名, 合計報告TBL.預金種目, 合計報告TBL.口座番号, 合計報告TBL.合計報告件数, 合計報告TBL.合計報告金額, 合計報告TBL.報告状況, 合計報告TBL.納付期限, 合計報告TBL.データ伝送日, 合計報告TBL.委託者コード From 合計報告TBL ORDER BY 合計報告TBL.ID,合計報告TBL.仕向銀行コード, 合計報告TBL.仕向支店コード, 合計報告TBL.口座番号, 合計報告TBL.納付期限, 合計報告TBL.データ伝送日, 合計報告TBL.委託者コード;" '明細集計1（結果画面 FM_IKM10 がこの文で見分ける）
     Public Const cgs_qSYUKEI_GKM2 As String = "Q_GKM3_S明細集計2"
     Public Const cgs_qHOKOKU_GKM1 As String = "Q_GKM3_S報告集計1"
     Public Const cgs_qHOKOKU_GKM2 As String = "Q_GKM3_S報告集計2"

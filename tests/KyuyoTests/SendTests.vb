@@ -92,8 +92,11 @@ Public Class SendTests
         Assert.Contains("YAMADA TARO", Printed())
     End Sub
 
-    <Fact>
-    Public Sub J17_TotalReportFillsTableAndOpensResultScreen()
+    ' 日付なしは一覧集計の結果画面 FM_IKM09（= FM_SIM10）、振込指定日と送信日の両方なら明細の結果画面 FM_IKM10（= FM_SIM11）
+    <Theory>
+    <InlineData(False, "FM_SIM10")>
+    <InlineData(True, "FM_SIM11")>
+    Public Sub J17_TotalReportFillsTableAndOpensResultScreen(ByVal dates As Boolean, ByVal result As String)
         CentreHasSalaryFile()
         Forms.FM_KYM01.Show()
         Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
@@ -101,10 +104,15 @@ Public Class SendTests
         f.ocob_Sikibetu.SelectedIndex = 0
         f.ocbo_Toho.SelectedIndex = 0
         f.ocob_Kaisya.SelectedIndex = 0
+        If dates Then
+            f.otxt_SiteiTuki.Text = "4" : f.otxt_SiteiBi.Text = "25"
+            f.otxt_SosinTuki.Text = CStr(Today.Month) : f.otxt_SosinBi.Text = CStr(Today.Day)
+        End If
         f.otxt_Ansyo.Text = "111111"
         Click(f, "ocsc_Access_0_Click")
         Assert.Equal("0000012345|ABC SHOJI|1|250000|0", Scalar(DbFile, "SELECT 委託者コード||'|'||依頼人名||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
-        Assert.True(Forms.FM_SIM10.Visible)
+        Assert.True(System.Windows.Forms.Application.OpenForms(result).Visible)
+        Assert.Equal("ABC SHOJI", Scalar(DbFile, "SELECT 振込依頼人名 FROM W合計報告表示TBL"))
     End Sub
 
 End Class
