@@ -126,4 +126,30 @@ Public Class PayeeTests
         Assert.Equal("送信可", f.olbl_Status.Text)
     End Sub
 
+    <Fact>
+    Public Sub J10_SearchMovesToPayeeByEmployeeCode()
+        Dim f As FM_KYM02 = PayeeList()
+        WhenShown("FMZ_0006", Sub(d)
+                                  Dim k As FMZ_0006 = DirectCast(d, FMZ_0006)
+                                  k.ocbo_jyoken.SelectedIndex = 0
+                                  k.otxt_Pattern.Text = "1002"
+                                  Click(k, "ocsc_ToolButton_0_Click")
+                                  Click(k, "ocsc_ToolButton_3_Click")
+                              End Sub)
+        Click(f, "ocsc_ToolButton_7_Click")
+        Assert.Equal("SUZUKI HANAKO", CStr(f.odbg_Meisai_KYM2.CurrentRow.Cells("預金者名カナ").Value))
+    End Sub
+
+    <Fact>
+    Public Sub J11_BankAndBranchCodesLookUpTheMaster()
+        RunSql(cdz_Common.vgs_KinyuDBName, "INSERT INTO 銀行TBL VALUES ('0005','OTHER BANK','他銀行')", "INSERT INTO 支店TBL VALUES ('0005','001','EKIMAE','駅前','OTHER BANK')")
+        Click(PayeeList(), "ocsc_ToolButton_2_Click")
+        Dim f As FM_KYM03 = Forms.FM_KYM03
+        f.otxt_BankCD.Text = "0005"
+        Click(f, "otxt_BankCD_Leave")
+        f.otxt_BranchCD.Text = "001"
+        Click(f, "otxt_BranchCD_Leave")
+        Assert.Equal("OTHER BANK|他銀行|EKIMAE|駅前", f.otxt_BankKN.Text & "|" & f.olbl_BankKJ.Text & "|" & f.otxt_BranchKN.Text & "|" & f.olbl_BranchKJ.Text)
+    End Sub
+
 End Class
