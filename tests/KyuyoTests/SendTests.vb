@@ -21,6 +21,8 @@ Public Class SendTests
 
     <Fact>
     Public Sub J13_SendWritesZenginFileToCentreAndMarksFileSent()
+        RunSql(DbFile, "UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無 = '1', データ伝送用の合計票自動出力有無 = 1")
+        cdz_aout.pfss_Set_Print()
         Dim f As FM_KYM05 = SendScreen("111111")
         Dim listed As Integer = -1
         WhenShown("FM_KYS05", Sub(d)
@@ -33,6 +35,9 @@ Public Class SendTests
         Assert.Equal("11100000012345ABC SHOJI", recs(0).Substring(0, 23).TrimEnd())
         Assert.Equal("8000002000000400000", recs(3).Substring(0, 19))
         Assert.Equal(1, listed)
+        Dim printed As String = Printed()       '自動印刷: 送信記録票と合計票
+        Assert.Contains("給与（賞与）振込送信データ　送信記録票", printed)
+        Assert.Contains("（データ伝送用の合計票）", printed)
         Assert.Equal(4L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
     End Sub
 
