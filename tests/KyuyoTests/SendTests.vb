@@ -35,9 +35,9 @@ Public Class SendTests
         Assert.Equal("11100000012345ABC SHOJI", recs(0).Substring(0, 23).TrimEnd())
         Assert.Equal("8000002000000400000", recs(3).Substring(0, 19))
         Assert.Equal(1, listed)
-        Dim printed As String = Printed()       '自動印刷: 送信記録票と合計票
-        Assert.Contains("給与（賞与）振込送信データ　送信記録票", printed)
-        Assert.Contains("（データ伝送用の合計票）", printed)
+        Dim paper As String = Printed()       '自動印刷: 送信記録票と合計票
+        Assert.Contains("給与（賞与）振込送信データ　送信記録票", paper)
+        Assert.Contains("（データ伝送用の合計票）", paper)
         Assert.Equal(4L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
     End Sub
 
