@@ -44,6 +44,14 @@ Public Class SendTests
     <Fact>
     Public Sub SendWithWrongPasswordIsRefusedAndLeavesFileToSend()
         Dim f As FM_KYM05 = SendScreen("999999")
+        Dim detail As String = Nothing
+        WhenShown("FM_KYS04", Sub(d)
+                                  Dim k As FM_KYS04 = DirectCast(d, FM_KYS04)
+                                  detail = k.olbl_CompanyCD.Text & "|" & k.olbl_Kensu.Text & "|" & k.olbl_FurikomiGaku.Text
+                                  Click(k, "ocsc_ToolButton_0_Click")
+                              End Sub)
+        Click(f, "ocsc_ToolButton_3_Click")     '詳細
+        Assert.Equal("0000012345|2|400,000", detail)
         Click(f, "ocsc_ToolButton_2_Click")
         Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
         Assert.Equal(2L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
