@@ -404,7 +404,7 @@ Friend Class FM_SIS08 : Inherits BaseForm
         Try
 
             ' vpo_RS is the list from Load. If it is at EOF, there is nothing to import.
-            If vpo_RS.EOF Then TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了") : Exit Sub
+            If Me.vpo_RS.EOF Then TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了") : Exit Sub
 
             l_SelectCount = odbg_Ichiran.SelectedRows.Count
 

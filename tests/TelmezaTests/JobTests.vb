@@ -58,8 +58,8 @@ Friend Module Tm
         cdz_SIM.vgs_MdbPath = cdz_Common.vgs_DBName
     End Sub
 
-    Friend Function Sql(ByVal text As String) As Object
-        Using c As New SqliteConnection("Data Source=" & Db)
+    Friend Function Sql(ByVal text As String, Optional ByVal file As String = Nothing) As Object
+        Using c As New SqliteConnection("Data Source=" & If(file, Db))
             c.Open()
             Using cmd As New SqliteCommand(text, c)
                 Return cmd.ExecuteScalar()
@@ -434,6 +434,35 @@ Public Class JobTests
                                 Assert.Contains("131016", p)
                                 Assert.Contains("4,500", p)
                             End Sub)
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J15・J16: ファイルポストへの転送（FM_SIS07）は明細ごとメモを付けて送り転送済にする。取込（FM_SIS08）は新しい番号で取り込みポストから消す
+    <Fact>
+    Public Sub J15_J16_PostFileThenImportIt()
+        Boot()
+        Directory.CreateDirectory(Path.GetDirectoryName(cdz_Common.vgs_Box_LDBPath))
+        File.Copy(TestDb.NewDb("box"), cdz_Common.vgs_Box_LDBPath)
+        Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000}, {11002, 2, 2000})
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        OnDialog(Of FM_SIS07)(Sub(d)
+                                  d.ocbo_Atesaki.Text = "PC2"
+                                  d.ocbo_TensoSya.Text = "TANAKA"
+                                  Run(d, "ocmd_ToolButton_Click", 0)
+                              End Sub)
+        Run(f, "ocsc_ToolButton_Click", 8)
+        Assert.Equal("PC2|TANAKA|2", Sql("SELECT 転送メモ・宛先||'|'||転送メモ・転送者||'|'||(SELECT count(*) FROM BX個税DTBL) FROM BX個税HTTBL", cdz_Common.vgs_Box_LDBPath))
+        Assert.Equal(1L, Sql("SELECT 転送状態 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+
+        OnDialog(Of FM_SIS08)(Sub(d)
+                                  d.odbg_Ichiran.Rows(0).Selected = True
+                                  Run(d, "ocmd_ToolButton_Click", 0)
+                              End Sub)
+        Run(f, "ocsc_ToolButton_Click", 9)
+        Assert.Equal("A|2|0", Sql("SELECT ファイル内容||'|'||(SELECT count(*) FROM 個税DTBL WHERE ファイル識別番号=h.ファイル識別番号)||'|'||転送状態 FROM 個税HTTBL h WHERE ファイル識別番号<>" & a))
+        Assert.Equal(0L, Sql("SELECT count(*) FROM BX個税HTTBL", cdz_Common.vgs_Box_LDBPath))
         Assert.Empty(Stray)
     End Sub
 
