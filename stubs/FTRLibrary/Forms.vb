@@ -12,11 +12,29 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             MyBase.OnLoad(e)
         End Sub
 
+        ' モーダル表示。Mono は閉じたときにしか他の画面を使用可に戻さないので、Hide で終わるダイアログの後も
+        ' 表示前に使用可だった画面を使用可に戻す。
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim enabledForms As New List(Of Form)
+            For Each frm As Form In Application.OpenForms
+                If frm.Enabled Then enabledForms.Add(frm)
+            Next
+            Try
+                Return MyBase.ShowDialog()
+            Finally
+                For Each frm As Form In enabledForms
+                    If Not frm.IsDisposed Then frm.Enabled = True
+                Next
+            End Try
+        End Function
+
         Private Shared Sub pnss_BindGrids(ByVal parent As Control)
             For Each ctl As Control In parent.Controls
                 Dim grid As DataGridView = TryCast(ctl, DataGridView)
                 Dim source As BindingSource = If(grid Is Nothing, Nothing, TryCast(grid.DataSource, BindingSource))
                 If source IsNot Nothing Then
+                    ' 最初のデータが来るまで結ばない（来たときに列を結んでから行を作らせる）
+                    If source.DataSource Is Nothing Then grid.DataSource = Nothing
                     AddHandler source.DataSourceChanged, Sub(sender, args)
                                                              grid.DataSource = Nothing
                                                              grid.DataSource = source
