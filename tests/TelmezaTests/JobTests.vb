@@ -466,6 +466,74 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
+    ''' <summary>送信済みの1ファイルをセンターに置き、合計報告タブ（FM_SIM09）で合計報告対象を照会する。</summary>
+    Private Function Report() As Form
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        Sql("INSERT INTO 会社コードTBL VALUES (1,'1234567890','TEST')")
+        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
+        Dim t As FM_SIM09 = Forms.FM_SIM09
+        t.ocob_Sikibetu.SelectedIndex = 0
+        t.ocbo_Toho.SelectedIndex = 0
+        t.ocob_Kaisya.SelectedIndex = 0
+        t.otxt_Ansyo.Text = "111111"
+        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Return Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Visible AndAlso (TypeOf f Is FM_SIM10 OrElse TypeOf f Is FM_SIM11))
+    End Function
+
+    ' J17: 合計報告対象の照会は受信した報告を合計報告TBLに入れ、結果画面を開く
+    <Fact>
+    Public Sub J17_TotalReportInquiry()
+        Boot()
+        Dim r As Form = Report()
+        Assert.Equal("1234567890|TEST SHOJI|1|4500|0", Sql("SELECT 委託者コード||'|'||trim(依頼人名)||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J18・J20: 一覧（FM_SIM10）からの承認。承認暗証が違えばセンターは受けず報告状況も変わらない。正しければ承認を送り
+    ' 報告済にして結果（FM_SIM12）を出し、合計報告書（AR_IK008）を印字する
+    <Fact>
+    Public Sub J18_J20_ApproveFromListThenPrintReport()
+        Boot()
+        Dim l As FM_SIM10 = Assert.IsType(Of FM_SIM10)(Report())
+        Dim approvals As String = Path.Combine(cdz_Common.vgs_CenterPath, "00000000000001", "承認.txt")
+        l.otxt_DataNo.Text = "1"
+        l.otxt_Tusin.Text = "111111"
+        l.otxt_Syonin.Text = "999999"
+        Run(l, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.False(File.Exists(approvals))
+        Assert.Equal(0L, Sql("SELECT 報告状況 FROM 合計報告TBL"))
+        l.otxt_Syonin.Text = "333333"
+        Run(l, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.StartsWith("1", File.ReadAllLines(approvals).Single())
+        Assert.Equal(1L, Sql("SELECT 報告状況 FROM 合計報告TBL"))
+        Dim r As FM_SIM12 = Forms.FM_SIM12
+        Assert.True(r.Visible)
+        Run(r, "ossc_TotalReport_0_Click", Nothing, EventArgs.Empty)
+        Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_IK008_*").Single())
+        Assert.Contains("TEST SHOJI", text)
+        Assert.Contains("4,500", text)
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J19: 明細（FM_SIM11）からの承認も承認を送り報告済にし、結果（FM_SIM13）を出す
+    <Fact>
+    Public Sub J19_ApproveFromDetail()
+        Boot()
+        Run(Report(), "ossc_ToMeisai_0_Click", Nothing, EventArgs.Empty)
+        Dim d As FM_SIM11 = Forms.FM_SIM11
+        Assert.True(d.Visible)
+        d.odbg_Meisai.CurrentCell = Nothing
+        d.odbg_Meisai.CurrentCell = d.odbg_Meisai.Rows(0).Cells(0)
+        d.otxt_Tusin.Text = "111111"
+        d.otxt_Syonin.Text = "333333"
+        Run(d, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(1L, Sql("SELECT 報告状況 FROM 合計報告TBL"))
+        Assert.True(Forms.FM_SIM13.Visible)
+        Assert.Empty(Stray)
+    End Sub
+
     ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
     <Fact>
     Public Sub J8_PrintDetailList()
