@@ -85,11 +85,11 @@ Friend Module Tm
 
     ''' <summary>画面の（非公開の）処理を名前で呼ぶ。</summary>
     Friend Function Run(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
-    End Function
-
-    Friend Function Field(ByVal target As Object, ByVal name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(target)
+        Try
+            Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
     End Function
 
     ''' <summary>一覧の行を（ファイル識別番号で）選び、現在行にする。</summary>
@@ -118,13 +118,13 @@ Friend Module Tm
     End Sub
 
     ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
-    Friend Function Send(ByVal pass As String, ParamArray files() As Integer) As String()
+    Friend Function Send(ParamArray files() As Integer) As String()
         Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
         f.Show()
         Run(f, "ocmd_GamenStatus_Click", 3)
         Dim s As FM_SIM05 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM05
         Pick(s.odbg_ichiran, "ファイル識別番号", files)
-        s.otxt_TsuushinPass.Text = pass
+        s.otxt_TsuushinPass.Text = "111111"
         s.otxt_SoushinPass.Text = "222222"
         s.otxt_CycleCD.Text = "01"
         OnDialog(Of FM_SIS05)(Sub(d) Run(d, "ocsc_ToolButton_Click", Nothing, EventArgs.Empty))
@@ -344,7 +344,7 @@ Public Class JobTests
         Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000})
         Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
         Sql("UPDATE 個税HTTBL SET 転送状態=1, 転送日時='2026-12-01 10:00:00'")
-        Dim recs As String() = Send("111111", a, b)
+        Dim recs As String() = Send(a, b)
         Assert.Equal("1990", recs(0).Substring(0, 4))
         Assert.Equal("2131016", recs(1).Substring(0, 7))
         Assert.Equal("8000000100000001000", recs(2).Substring(0, 19))
@@ -360,7 +360,7 @@ Public Class JobTests
     Public Sub SendRefusesFilesOfDifferentCentres()
         Boot()
         Centres()
-        Dim recs As String() = Send("111111", AddFile("A", 2, "1", {131016, 1, 1000}), AddFile("BB", 2, "5", {11002, 2, 2000}))
+        Dim recs As String() = Send(AddFile("A", 2, "1", {131016, 1, 1000}), AddFile("BB", 2, "5", {11002, 2, 2000}))
         Assert.Equal(7107, MessageService.LastMessageId)
         Assert.Empty(recs)
         Assert.Equal(2, Count("個税HTTBL", "処理状態=2"))
@@ -371,7 +371,7 @@ Public Class JobTests
     Public Sub SendToCentre5UsesOldLayout()
         Boot()
         Centres()
-        Dim recs As String() = Send("111111", AddFile("A", 2, "5", {131016, 1, 1000}))
+        Dim recs As String() = Send(AddFile("A", 2, "5", {131016, 1, 1000}))
         Assert.Equal("1910", recs(0).Substring(0, 4))
         Assert.Equal(257L, Sql("SELECT サービス名 FROM 通信履歴TBL"))
     End Sub
@@ -383,7 +383,7 @@ Public Class JobTests
         Centres()
         Sql("UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無='1', データ伝送用の合計票自動出力有無=1")
         cdz_aout.pfss_Set_Print()
-        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
         Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath).Select(Function(p) Path.GetFileName(p).Substring(0, 8) & ":" & File.ReadAllText(p)).ToArray()
         Assert.Equal({"AR_TU002", "AR_TU004"}, printed.Select(Function(p) p.Substring(0, 8)).OrderBy(Function(n) n))
         Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
@@ -393,7 +393,7 @@ Public Class JobTests
     Private Function Inquire() As FM_SIM07
         Centres()
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
-        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
         Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
         Dim q As FM_SIM06 = Forms.FM_SIM06
         q.ocbo_Center.SelectedIndex = 0
@@ -471,7 +471,7 @@ Public Class JobTests
         Centres()
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
         Sql("INSERT INTO 会社コードTBL VALUES (1,'1234567890','TEST')")
-        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
         Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
         Dim t As FM_SIM09 = Forms.FM_SIM09
         t.ocob_Sikibetu.SelectedIndex = 0
@@ -524,6 +524,7 @@ Public Class JobTests
         Run(Report(), "ossc_ToMeisai_0_Click", Nothing, EventArgs.Empty)
         Dim d As FM_SIM11 = Forms.FM_SIM11
         Assert.True(d.Visible)
+        Assert.Equal(1, d.odbg_Meisai.Rows.Count)
         d.odbg_Meisai.CurrentCell = Nothing
         d.odbg_Meisai.CurrentCell = d.odbg_Meisai.Rows(0).Cells(0)
         d.otxt_Tusin.Text = "111111"
