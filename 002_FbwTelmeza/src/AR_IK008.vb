@@ -6,7 +6,7 @@ Public Class AR_IK008
     Friend WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
     Friend WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
     Friend WithEvents olbl_Title As GrapeCity.ActiveReports.SectionReportModel.Label
-    Friend WithEvents olbl_PrintDate As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Public WithEvents olbl_PrintDate As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Friend WithEvents otxt_Page As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Friend WithEvents otxt_Bangou As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Friend WithEvents otxt_Naiyou As GrapeCity.ActiveReports.SectionReportModel.TextBox

@@ -123,9 +123,11 @@ Public Module cdz_Common
         GrapeCity.ActiveReports.Document.SectionDocument.PrintFolder = vgs_PrintPath
         vgs_Box_LDBPath = Path.Combine(pffs_SettingPath(My.Settings.BoxFolder), "Box.mdb")
         ' 他の PC のファイルポストはドライブ名（"d:" など）の後にこのパスを付けて開く。
-        ' Windows ではドライブ名を除いたパス、ドライブ名のない環境では絶対パスのまま。
+        ' Windows ではドライブ名を除いたパス、ドライブ名のない環境では先頭の "/" を除いたパス。
         vgs_Box_NDBPath = vgs_Box_LDBPath
         If vgs_Box_NDBPath.Length > 1 AndAlso vgs_Box_NDBPath.Chars(1) = ":"c Then vgs_Box_NDBPath = vgs_Box_NDBPath.Substring(2)
+        ' ドライブ名のない環境ではドライブ "/" が先頭の区切りを与える
+        If vgs_Box_NDBPath.StartsWith("/") Then vgs_Box_NDBPath = vgs_Box_NDBPath.Substring(1)
         Directory.CreateDirectory(lvs_Data)
 
         vgs_SeqUmu = "0"

@@ -154,7 +154,7 @@ Public Module cdz_post
     '==============================================================================
     Public Function pffs_Drive_Check(ByVal vro_Drive As Object) As Boolean
         Dim lvs_Drive As String = Trim(CStr(vro_Drive.Drive & ""))
-        If lvs_Drive = "" OrElse Not Directory.Exists(Left(lvs_Drive, 2) & Path.DirectorySeparatorChar) Then
+        If lvs_Drive = "" OrElse Not Directory.Exists(Left(lvs_Drive, 2).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar) Then
             cdz_Common.pfss_ErrMsg(cms_MSG_DRIVE)
             Return False
         End If

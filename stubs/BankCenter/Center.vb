@@ -1,7 +1,9 @@
 ' Stand-in for the bank's centre: the host that FileSend hands the programs' files and requests to (in-process,
 ' no network). It keeps its own files in Center.Folder:
 '   centers.txt   its settings, one line per company (当方センター):
-'                 銀行センター確認コード,当方センター確認コード,通信暗証,送信暗証,承認暗証
+'                 銀行センター確認コード,当方センター確認コード,通信暗証,送信暗証,承認暗証[,銀行コード,預金種目,口座番号]
+'                 (the last three: the company's withdrawal account, which the 個人地方税 file does not carry and the
+'                 total report gives back)
 '   <当方センター確認コード>\<yyyyMMdd>\<系>_<HHmmssfff>.dat   each file received that day, as sent (系 = サービス番号 \ 10)
 '   <当方センター確認コード>\承認.txt                          the approvals received, one 200-byte record a line
 ' Services: 221/231/251/257 send, 222/232/252 inquiry (全明細), 223/233/253 inquiry (合計のみ),
@@ -52,7 +54,7 @@ Public Class Center
             Case 2, 3
                 Inquire(Path.Combine(home, Now.ToString("yyyyMMdd")), fam, kind = 3, answer)
             Case 4
-                Report(home, fam, itakuCode, date1, date2, date3, answer)
+                Report(home, fam, itakuCode, date1, date2, date3, entry, answer)
             Case 5
                 If recs.Count = 0 Then Return -1
                 Directory.CreateDirectory(home)
@@ -87,7 +89,7 @@ Public Class Center
     ''' 委託者コード、送信日 date2 (mmdd)、振込指定日 date1 (mmdd) または納期限 date3 で絞る（0 埋めは指定なし）。
     ''' </summary>
     Private Shared Sub Report(ByVal home As String, ByVal fam As String, ByVal itakuCode As String, ByVal date1 As String,
-                              ByVal date2 As String, ByVal date3 As String, ByVal answer As List(Of String))
+                              ByVal date2 As String, ByVal date3 As String, ByVal entry As String(), ByVal answer As List(Of String))
         If Not Directory.Exists(home) Then Exit Sub
         Dim approvals As String() = If(File.Exists(Path.Combine(home, "承認.txt")), File.ReadAllLines(Path.Combine(home, "承認.txt")), New String() {})
         Dim tax As Boolean = (fam = "25")
@@ -114,7 +116,9 @@ Public Class Center
                     Dim rec As New StringBuilder("1")
                     rec.Append(Fit(Mid(head, 2, 2), 2)).Append(Fit(Mid(head, 4, 1), 1)).Append(Fit(company, 10)).Append(key)
                     If tax Then
-                        rec.Append(Fit(Mid(head, 28, 40), 40)).Append(Fit("", 19)).Append(Fit(Mid(head, 15, 3), 4)).Append(Fit("", 24))
+                        ' 出金口座は設定から（数字の欄は値がなければ 0 埋め）
+                        rec.Append(Fit(Mid(head, 28, 40), 40)).Append(Num(Val(Setting(entry, 5)), 4)).Append(Fit("", 15))
+                        rec.Append(Fit(Mid(head, 15, 3), 4)).Append(Fit("", 15)).Append(Num(Val(Setting(entry, 6)), 1)).Append(Num(Val(Setting(entry, 7)), 8))
                     Else
                         rec.Append(Fit(Mid(head, 15, 40), 40)).Append(Fit(Mid(head, 59, 4), 4)).Append(Fit(Mid(head, 63, 15), 15))
                         rec.Append(Fit(Mid(head, 78, 3), 4)).Append(Fit(Mid(head, 81, 15), 15)).Append(Fit(Mid(head, 96, 1), 1)).Append(Fit(Mid(head, 97, 7), 8))
@@ -129,6 +133,10 @@ Public Class Center
             Next
         Next
     End Sub
+
+    Private Shared Function Setting(ByVal entry As String(), ByVal i As Integer) As String
+        Return If(i < entry.Length, entry(i), "")
+    End Function
 
     Private Shared Function Blank(ByVal d As String) As Boolean
         Return Trim(d & "").Replace("0", "") = ""

@@ -114,7 +114,7 @@ Friend Module Tm
     Friend Sub Centres()
         Sql("INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名,使用電話番号) VALUES (1,'1','FBWセンター','0312345678'),(5,'5','旧センター','0399999999')")
         Directory.CreateDirectory(cdz_Common.vgs_CenterPath)
-        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333", "5,00000000000001,111111,222222,333333"})
+        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333,0009,1,00012345", "5,00000000000001,111111,222222,333333,0009,1,00012345"})
     End Sub
 
     ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
