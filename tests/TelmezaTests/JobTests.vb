@@ -58,8 +58,8 @@ Friend Module Tm
         cdz_SIM.vgs_MdbPath = cdz_Common.vgs_DBName
     End Sub
 
-    Friend Function Sql(ByVal text As String) As Object
-        Using c As New SqliteConnection("Data Source=" & Db)
+    Friend Function Sql(ByVal text As String, Optional ByVal file As String = Nothing) As Object
+        Using c As New SqliteConnection("Data Source=" & If(file, Db))
             c.Open()
             Using cmd As New SqliteCommand(text, c)
                 Return cmd.ExecuteScalar()
@@ -85,11 +85,11 @@ Friend Module Tm
 
     ''' <summary>画面の（非公開の）処理を名前で呼ぶ。</summary>
     Friend Function Run(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
-    End Function
-
-    Friend Function Field(ByVal target As Object, ByVal name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(target)
+        Try
+            Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
     End Function
 
     ''' <summary>一覧の行を（ファイル識別番号で）選び、現在行にする。</summary>
@@ -114,17 +114,17 @@ Friend Module Tm
     Friend Sub Centres()
         Sql("INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名,使用電話番号) VALUES (1,'1','FBWセンター','0312345678'),(5,'5','旧センター','0399999999')")
         Directory.CreateDirectory(cdz_Common.vgs_CenterPath)
-        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333", "5,00000000000001,111111,222222,333333"})
+        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333,0009,1,00012345", "5,00000000000001,111111,222222,333333,0009,1,00012345"})
     End Sub
 
     ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
-    Friend Function Send(ByVal pass As String, ParamArray files() As Integer) As String()
+    Friend Function Send(ParamArray files() As Integer) As String()
         Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
         f.Show()
         Run(f, "ocmd_GamenStatus_Click", 3)
         Dim s As FM_SIM05 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM05
         Pick(s.odbg_ichiran, "ファイル識別番号", files)
-        s.otxt_TsuushinPass.Text = pass
+        s.otxt_TsuushinPass.Text = "111111"
         s.otxt_SoushinPass.Text = "222222"
         s.otxt_CycleCD.Text = "01"
         OnDialog(Of FM_SIS05)(Sub(d) Run(d, "ocsc_ToolButton_Click", Nothing, EventArgs.Empty))
@@ -344,7 +344,7 @@ Public Class JobTests
         Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000})
         Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
         Sql("UPDATE 個税HTTBL SET 転送状態=1, 転送日時='2026-12-01 10:00:00'")
-        Dim recs As String() = Send("111111", a, b)
+        Dim recs As String() = Send(a, b)
         Assert.Equal("1990", recs(0).Substring(0, 4))
         Assert.Equal("2131016", recs(1).Substring(0, 7))
         Assert.Equal("8000000100000001000", recs(2).Substring(0, 19))
@@ -360,7 +360,7 @@ Public Class JobTests
     Public Sub SendRefusesFilesOfDifferentCentres()
         Boot()
         Centres()
-        Dim recs As String() = Send("111111", AddFile("A", 2, "1", {131016, 1, 1000}), AddFile("BB", 2, "5", {11002, 2, 2000}))
+        Dim recs As String() = Send(AddFile("A", 2, "1", {131016, 1, 1000}), AddFile("BB", 2, "5", {11002, 2, 2000}))
         Assert.Equal(7107, MessageService.LastMessageId)
         Assert.Empty(recs)
         Assert.Equal(2, Count("個税HTTBL", "処理状態=2"))
@@ -371,7 +371,7 @@ Public Class JobTests
     Public Sub SendToCentre5UsesOldLayout()
         Boot()
         Centres()
-        Dim recs As String() = Send("111111", AddFile("A", 2, "5", {131016, 1, 1000}))
+        Dim recs As String() = Send(AddFile("A", 2, "5", {131016, 1, 1000}))
         Assert.Equal("1910", recs(0).Substring(0, 4))
         Assert.Equal(257L, Sql("SELECT サービス名 FROM 通信履歴TBL"))
     End Sub
@@ -383,7 +383,7 @@ Public Class JobTests
         Centres()
         Sql("UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無='1', データ伝送用の合計票自動出力有無=1")
         cdz_aout.pfss_Set_Print()
-        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
         Dim printed As String() = Directory.GetFiles(cdz_Common.vgs_PrintPath).Select(Function(p) Path.GetFileName(p).Substring(0, 8) & ":" & File.ReadAllText(p)).ToArray()
         Assert.Equal({"AR_TU002", "AR_TU004"}, printed.Select(Function(p) p.Substring(0, 8)).OrderBy(Function(n) n))
         Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
@@ -393,7 +393,7 @@ Public Class JobTests
     Private Function Inquire() As FM_SIM07
         Centres()
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
-        Send("111111", AddFile("A", 2, "1", {131016, 3, 4500}))
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
         Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
         Dim q As FM_SIM06 = Forms.FM_SIM06
         q.ocbo_Center.SelectedIndex = 0
@@ -434,6 +434,104 @@ Public Class JobTests
                                 Assert.Contains("131016", p)
                                 Assert.Contains("4,500", p)
                             End Sub)
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J15・J16: ファイルポストへの転送（FM_SIS07）は明細ごとメモを付けて送り転送済にする。取込（FM_SIS08）は新しい番号で取り込みポストから消す
+    <Fact>
+    Public Sub J15_J16_PostFileThenImportIt()
+        Boot()
+        Directory.CreateDirectory(Path.GetDirectoryName(cdz_Common.vgs_Box_LDBPath))
+        File.Copy(TestDb.NewDb("box"), cdz_Common.vgs_Box_LDBPath)
+        Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000}, {11002, 2, 2000})
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        OnDialog(Of FM_SIS07)(Sub(d)
+                                  d.ocbo_Atesaki.Text = "PC2"
+                                  d.ocbo_TensoSya.Text = "TANAKA"
+                                  Run(d, "ocmd_ToolButton_Click", 0)
+                              End Sub)
+        Run(f, "ocsc_ToolButton_Click", 8)
+        Assert.Equal("PC2|TANAKA|2", Sql("SELECT 転送メモ・宛先||'|'||転送メモ・転送者||'|'||(SELECT count(*) FROM BX個税DTBL) FROM BX個税HTTBL", cdz_Common.vgs_Box_LDBPath))
+        Assert.Equal(1L, Sql("SELECT 転送状態 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+
+        OnDialog(Of FM_SIS08)(Sub(d)
+                                  d.odbg_Ichiran.Rows(0).Selected = True
+                                  Run(d, "ocmd_ToolButton_Click", 0)
+                              End Sub)
+        Run(f, "ocsc_ToolButton_Click", 9)
+        Assert.Equal("A|2|0", Sql("SELECT ファイル内容||'|'||(SELECT count(*) FROM 個税DTBL WHERE ファイル識別番号=h.ファイル識別番号)||'|'||転送状態 FROM 個税HTTBL h WHERE ファイル識別番号<>" & a))
+        Assert.Equal(0L, Sql("SELECT count(*) FROM BX個税HTTBL", cdz_Common.vgs_Box_LDBPath))
+        Assert.Empty(Stray)
+    End Sub
+
+    ''' <summary>送信済みの1ファイルをセンターに置き、合計報告タブ（FM_SIM09）で合計報告対象を照会する。</summary>
+    Private Function Report() As Form
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        Sql("INSERT INTO 会社コードTBL VALUES (1,'1234567890','TEST')")
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
+        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
+        Dim t As FM_SIM09 = Forms.FM_SIM09
+        t.ocob_Sikibetu.SelectedIndex = 0
+        t.ocbo_Toho.SelectedIndex = 0
+        t.ocob_Kaisya.SelectedIndex = 0
+        t.otxt_Ansyo.Text = "111111"
+        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Return Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Visible AndAlso (TypeOf f Is FM_SIM10 OrElse TypeOf f Is FM_SIM11))
+    End Function
+
+    ' J17: 合計報告対象の照会は受信した報告を合計報告TBLに入れ、結果画面を開く
+    <Fact>
+    Public Sub J17_TotalReportInquiry()
+        Boot()
+        Dim r As Form = Report()
+        Assert.Equal("1234567890|TEST SHOJI|1|4500|0", Sql("SELECT 委託者コード||'|'||trim(依頼人名)||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J18・J20: 一覧（FM_SIM10）からの承認。承認暗証が違えばセンターは受けず報告状況も変わらない。正しければ承認を送り
+    ' 報告済にして結果（FM_SIM12）を出し、合計報告書（AR_IK008）を印字する
+    <Fact>
+    Public Sub J18_J20_ApproveFromListThenPrintReport()
+        Boot()
+        Dim l As FM_SIM10 = Assert.IsType(Of FM_SIM10)(Report())
+        Dim approvals As String = Path.Combine(cdz_Common.vgs_CenterPath, "00000000000001", "承認.txt")
+        l.otxt_DataNo.Text = "1"
+        l.otxt_Tusin.Text = "111111"
+        l.otxt_Syonin.Text = "999999"
+        Run(l, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.False(File.Exists(approvals))
+        Assert.Equal(0L, Sql("SELECT 報告状況 FROM 合計報告TBL"))
+        l.otxt_Syonin.Text = "333333"
+        Run(l, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.StartsWith("1", File.ReadAllLines(approvals).Single())
+        Assert.Equal(1L, Sql("SELECT 報告状況 FROM 合計報告TBL"))
+        Dim r As FM_SIM12 = Forms.FM_SIM12
+        Assert.True(r.Visible)
+        Run(r, "ossc_TotalReport_0_Click", Nothing, EventArgs.Empty)
+        Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_IK008_*").Single())
+        Assert.Contains("TEST SHOJI", text)
+        Assert.Contains("4,500", text)
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J19: 明細（FM_SIM11）からの承認も承認を送り報告済にし、結果（FM_SIM13）を出す
+    <Fact>
+    Public Sub J19_ApproveFromDetail()
+        Boot()
+        Run(Report(), "ossc_ToMeisai_0_Click", Nothing, EventArgs.Empty)
+        Dim d As FM_SIM11 = Forms.FM_SIM11
+        Assert.True(d.Visible)
+        Assert.Equal(1, d.odbg_Meisai.Rows.Count)
+        d.odbg_Meisai.CurrentCell = Nothing
+        d.odbg_Meisai.CurrentCell = d.odbg_Meisai.Rows(0).Cells(0)
+        d.otxt_Tusin.Text = "111111"
+        d.otxt_Syonin.Text = "333333"
+        Run(d, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(1L, Sql("SELECT 報告状況 FROM 合計報告TBL"))
+        Assert.True(Forms.FM_SIM13.Visible)
         Assert.Empty(Stray)
     End Sub
 
