@@ -152,4 +152,17 @@ Public Class PayeeTests
         Assert.Equal("OTHER BANK|他銀行|EKIMAE|駅前", f.otxt_BankKN.Text & "|" & f.olbl_BankKJ.Text & "|" & f.otxt_BranchKN.Text & "|" & f.olbl_BranchKJ.Text)
     End Sub
 
+    <Fact>
+    Public Sub J7_ConfirmScreenPrintsB4ListOfPayees()
+        Dim f As FM_KYM04 = ConfirmScreen(0)
+        WhenShown("FMZ_0004", Sub(d)
+                                  DirectCast(d, FMZ_0004).ocbo_Size.SelectedIndex = 1
+                                  Click(d, "ocsc_ToolButton_0_Click")
+                              End Sub)
+        Click(f, "ocsc_ToolButton_3_Click")
+        Dim printedFile As String = IO.Directory.GetFiles(GrapeCity.ActiveReports.Document.SectionDocument.PrintFolder).Single()
+        Assert.StartsWith("AR_KY002", IO.Path.GetFileName(printedFile))
+        Assert.Contains("SUZUKI HANAKO", IO.File.ReadAllText(printedFile))
+    End Sub
+
 End Class
