@@ -63,36 +63,20 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             outText = Sjis.GetString(bytes, from, n)
             Return n
         End Function
-        ' Binary で開いたファイル番号 fileNo の中身を全部読む。size にはファイルのバイト数が返る。
-        ' VB のファイル番号は開いたアセンブリごとに別なので、呼び出し元アセンブリの番号として開いているストリームを読む
-        ' (そのファイルは共有なしで開かれているので、名前で開き直すことはできない)。
-        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+        ' Binary で開いたファイル番号 fileNo のファイルの中身を全部読む。size にはファイルのバイト数が返る。
+        ' 番号は呼び出し元のプログラムのものなので、ファイルは名前で (読み取り共有で) 開き直して読む。
         Public Shared Function FileGetBytes(ByVal fileNo As Integer, ByVal fileName As String, ByRef size As Long) As Byte()
-            Dim fs As FileStream = ChannelStream(Reflection.Assembly.GetCallingAssembly(), fileNo)
-            size = fs.Length
-            Dim b(CInt(size) - 1) As Byte
-            Dim pos As Long = fs.Position
-            fs.Position = 0
-            Dim got As Integer = 0
-            Do While got < b.Length
-                Dim n As Integer = fs.Read(b, got, b.Length - got)
-                If n = 0 Then Throw New EndOfStreamException(fileName)
-                got += n
-            Loop
-            fs.Position = pos
-            Return b
-        End Function
-        Private Shared Function ChannelStream(ByVal owner As Reflection.Assembly, ByVal fileNo As Integer) As FileStream
-            Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
-            Dim vb As Type = GetType(FileSystem)
-            Dim getStream As Reflection.MethodInfo = vb.GetMethod("GetStream", Flags, Nothing, {GetType(Reflection.Assembly), GetType(Integer)}, Nothing)
-            Dim channel As Object
-            Try
-                channel = getStream.Invoke(Nothing, New Object() {owner, fileNo})
-            Catch ex As Reflection.TargetInvocationException
-                Throw ex.InnerException
-            End Try
-            Return CType(vb.Assembly.GetType("Microsoft.VisualBasic.CompilerServices.VB6File").GetField("m_file", Flags).GetValue(channel), FileStream)
+            Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                size = fs.Length
+                Dim b(CInt(size) - 1) As Byte
+                Dim got As Integer = 0
+                Do While got < b.Length
+                    Dim n As Integer = fs.Read(b, got, b.Length - got)
+                    If n = 0 Then Throw New EndOfStreamException(fileName)
+                    got += n
+                Loop
+                Return b
+            End Using
         End Function
     End Class
     ' 操作履歴: 1 回の呼び出しで LogFolder の Rireki.log にタブ区切りの 1 行を足す。
