@@ -132,7 +132,7 @@ Public Class FileListTests
         Assert.Contains("SUZUKI HANAKO", text)
     End Sub
 
-    <Fact(Skip:="cdz_post.pffs_Drive_Check refuses the drive ""/"" under Mono (shared/tm/blockers.md, cdz_post)")>
+    <Fact>
     Public Sub J8_TransferPutsFileIntoFilePost()
         Dim box As String = TestDb.NewDb("box")
         cdz_Common.vgs_Box_LDBPath = box
