@@ -165,4 +165,17 @@ Public Class PayeeTests
         Assert.Contains("SUZUKI HANAKO", IO.File.ReadAllText(printedFile))
     End Sub
 
+    <Fact>
+    Public Sub J11_EditOpensPayeeAndMovesToNextAndBack()
+        Dim l As FM_KYM02 = PayeeList()
+        l.odbg_Meisai_KYM2.CurrentCell = l.odbg_Meisai_KYM2.Rows(0).Cells("振込金額")
+        Click(l, "ocsc_ToolButton_3_Click")
+        Dim f As FM_KYM03 = Forms.FM_KYM03
+        Dim first As String = f.otxt_Uketori_kana.Text
+        Click(f, "oscs_ToolButton_7_Click")
+        Dim second As String = f.otxt_Uketori_kana.Text
+        Click(f, "oscs_ToolButton_6_Click")
+        Assert.Equal({"YAMADA TARO", "SUZUKI HANAKO", "YAMADA TARO"}, {first, second, f.otxt_Uketori_kana.Text})
+    End Sub
+
 End Class
