@@ -1,5 +1,5 @@
 ' Stand-in for the maker's DB layer: the VB functions that the Jet SQL calls, as SQLite functions (vb_ + 名前).
-' 日付は 'yyyy-MM-dd HH:mm:ss' の文字列で受け渡す。Null を受けたら Null を返す（IIf/IsNull/Space/Now/Time を除く）。
+' 日付は 'yyyy-MM-dd HH:mm:ss' の文字列で受け渡す。照合順序 JET: Jet の文字列比較（末尾の空白と大小文字を区別しない）。Null を受けたら Null を返す（IIf/IsNull/Space/Now/Time を除く）。
 Imports System.Globalization
 Imports Mono.Data.Sqlite
 
@@ -13,7 +13,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             For Each t As Type In {GetType(FnFormat), GetType(FnIIf), GetType(FnIsNull), GetType(FnVal), GetType(FnMid),
                                    GetType(FnLeft), GetType(FnRight), GetType(FnSpace), GetType(FnCStr), GetType(FnStr), GetType(FnMonth),
                                    GetType(FnDay), GetType(FnYear), GetType(FnHour), GetType(FnMinute), GetType(FnTime),
-                                   GetType(FnNow), GetType(FnFirst)}
+                                   GetType(FnNow), GetType(FnFirst), GetType(JetCollation)}
                 SqliteFunction.RegisterFunction(t)
             Next
             _registered = True
@@ -268,6 +268,14 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             Return Iso(DateTime.Now)
+        End Function
+    End Class
+
+    <SqliteFunction(Name:="JET", FuncType:=FunctionType.Collation)>
+    Friend Class JetCollation
+        Inherits SqliteFunction
+        Public Overrides Function Compare(ByVal param1 As String, ByVal param2 As String) As Integer
+            Return String.Compare(param1.TrimEnd(" "c), param2.TrimEnd(" "c), StringComparison.OrdinalIgnoreCase)
         End Function
     End Class
 

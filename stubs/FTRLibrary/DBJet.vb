@@ -4,6 +4,7 @@
 '   PARAMETERS 宣言 → @p0..、識別子は全角英数字を半角に畳み、DB にある綴りへ合わせる。
 '   選択リストの中で前の項の別名を使う（Jet は許す）→ その式（括弧付き）に置き換える（FROM の表の実列名なら置き換えない）。
 '   文字列関数（Mid 等）の結果と数値リテラルの比較 → Jet と同じく数として比べる（CAST(… AS NUMERIC)）。
+'   文字列リテラル・パラメータとの比較 → COLLATE JET（Jet と同じく末尾の空白と大小文字を区別しない）。
 Imports System.Globalization
 Imports System.Text
 
@@ -280,6 +281,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             End While
 
             NumericCompare(outp)
+            JetCollate(outp)
 
             ' & → ifnull(左,'') || ifnull(右,'')
             Dim amp As Integer = outp.IndexOf("&")
@@ -395,6 +397,24 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
                         o.InsertRange(close + 1, {" ", "AS", " ", "NUMERIC", ")"})
                         o.InsertRange(i, {"CAST", "("})
                         i += 2
+                    End If
+                End If
+                i += 1
+            End While
+        End Sub
+
+        ' '文字' や @p が比較演算子の片側にあれば（& の項でなければ）COLLATE JET を付ける
+        Private Shared Sub JetCollate(ByVal o As List(Of String))
+            Dim i As Integer = 0
+            While i < o.Count
+                If o(i).StartsWith("'") OrElse o(i).StartsWith("@p") Then
+                    Dim a As Integer = NextIdx(o, i)
+                    Dim b As Integer = PrevIdx(o, i)
+                    Dim nextOp As String = If(a < o.Count, o(a), "")
+                    Dim prevOp As String = If(b >= 0, o(b), "")
+                    If (CompareOps.Contains(nextOp) AndAlso prevOp <> "&") OrElse (CompareOps.Contains(prevOp) AndAlso nextOp <> "&") Then
+                        o.InsertRange(i + 1, {" ", "COLLATE", " ", "JET", " "})
+                        i += 5
                     End If
                 End If
                 i += 1
