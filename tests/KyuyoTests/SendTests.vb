@@ -39,6 +39,18 @@ Public Class SendTests
         Assert.Contains("給与（賞与）振込送信データ　送信記録票", paper)
         Assert.Contains("（データ伝送用の合計票）", paper)
         Assert.Equal(4L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
+
+        ' 送ったものを照会すると同じ振込先と合計がＷテーブルに戻る
+        Dim q As FM_KYM06 = Forms.FM_KYM06
+        q.Show()
+        q.ocbo_Center.SelectedIndex = 0
+        q.ocbo_TouCenter.SelectedIndex = 0
+        q.ocbo_How.SelectedIndex = 1
+        q.otxt_TsuushinPass.Text = "111111"
+        q.otxt_SoushinPass.Text = "222222"
+        Click(q, "ocsc_ToolButton_0_Click")
+        Assert.Equal("2|400000", Scalar(DbFile, "SELECT データ合計件数||'|'||合計金額 FROM W振込HTTBL"))
+        Assert.Equal("SUZUKI HANAKO:150000,YAMADA TARO:250000", Scalar(DbFile, "SELECT group_concat(n, ',') FROM (SELECT trim(預金者名カナ)||':'||振込金額 AS n FROM W給賞DTBL ORDER BY 1)"))
     End Sub
 
     <Fact>
