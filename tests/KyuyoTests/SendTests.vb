@@ -41,14 +41,7 @@ Public Class SendTests
         Assert.Equal(4L, Scalar(DbFile, "SELECT 処理状態 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
 
         ' 送ったものを照会すると同じ振込先と合計がＷテーブルに戻る
-        Dim q As FM_KYM06 = Forms.FM_KYM06
-        q.Show()
-        q.ocbo_Center.SelectedIndex = 0
-        q.ocbo_TouCenter.SelectedIndex = 0
-        q.ocbo_How.SelectedIndex = 1
-        q.otxt_TsuushinPass.Text = "111111"
-        q.otxt_SoushinPass.Text = "222222"
-        Click(q, "ocsc_ToolButton_0_Click")
+        InquireAllDetails()
         Assert.Equal("2|400000", Scalar(DbFile, "SELECT データ合計件数||'|'||合計金額 FROM W振込HTTBL"))
         Assert.Equal("SUZUKI HANAKO:150000,YAMADA TARO:250000", Scalar(DbFile, "SELECT group_concat(n, ',') FROM (SELECT trim(預金者名カナ)||':'||振込金額 AS n FROM W給賞DTBL ORDER BY 1)"))
     End Sub
@@ -84,6 +77,18 @@ Public Class SendTests
         Assert.Equal(2L, Scalar(DbFile, "SELECT count(*) FROM 振込HTTBL WHERE 処理状態 = 2"))
     End Sub
 
+    ' 照会画面で全明細を照会する
+    Private Sub InquireAllDetails()
+        Dim f As FM_KYM06 = Forms.FM_KYM06
+        f.Show()
+        f.ocbo_Center.SelectedIndex = 0
+        f.ocbo_TouCenter.SelectedIndex = 0
+        f.ocbo_How.SelectedIndex = 1
+        f.otxt_TsuushinPass.Text = "111111"
+        f.otxt_SoushinPass.Text = "222222"
+        Click(f, "ocsc_ToolButton_0_Click")
+    End Sub
+
     ' 今日センターが受け付けた給与ファイル（ヘッダー・データ 1 件・トレーラー）
     Private Sub CentreHasSalaryFile()
         Dim day As String = Path.Combine(Path.GetDirectoryName(DbFile), "001", Now.ToString("yyyyMMdd"))
@@ -97,14 +102,7 @@ Public Class SendTests
     <Fact>
     Public Sub J14_J15_J16_InquiryLoadsEachRecordKindAndPrintsBothLists()
         CentreHasSalaryFile()
-        Dim f As FM_KYM06 = Forms.FM_KYM06
-        f.Show()
-        f.ocbo_Center.SelectedIndex = 0
-        f.ocbo_TouCenter.SelectedIndex = 0
-        f.ocbo_How.SelectedIndex = 1
-        f.otxt_TsuushinPass.Text = "111111"
-        f.otxt_SoushinPass.Text = "222222"
-        Click(f, "ocsc_ToolButton_0_Click")
+        InquireAllDetails()
         Assert.Equal("0000012345|ABC SHOJI|0009|1234567|1|250000", Scalar(DbFile, "SELECT 依頼人コード||'|'||trim(依頼人名カナ)||'|'||仕向銀行コード||'|'||口座番号||'|'||データ合計件数||'|'||合計金額 FROM W振込HTTBL"))
         Assert.Equal("0005|001|1|0000001|YAMADA TARO|250000|0000001001", Scalar(DbFile, "SELECT 被仕向銀行コード||'|'||被仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||trim(預金者名カナ)||'|'||振込金額||'|'||社員コード FROM W給賞DTBL"))
         Assert.True(Forms.FM_KYM07.Visible)
