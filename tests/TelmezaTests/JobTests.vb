@@ -72,7 +72,7 @@ Friend Module Tm
         Sql("INSERT INTO 個税HTTBL (種別名,ファイル内容,作成日,銀行センター確認コード,処理状態,種別コード,委託者コード,取引支店コード,納期限,納付月分," &
             "委託者名カナ,住所カナ,銀行コード,銀行名カナ,支店コード,支店名カナ,預金種目,口座番号,当方センター確認コード) VALUES " &
             "('個人地方税','" & memo & "',datetime('now','+" & memo.Length & " seconds'),'" & center & "'," & state & ",99,'1234567890','001','260710','2607'," &
-            "'TEST SHOJI','TOKYO','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0012345','00000000000001')")
+            "'ﾃｽﾄ ｼｮｳｼﾞ','TOKYO','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0012345','00000000000001')")
         Dim no As Integer = CInt(Sql("SELECT max(ファイル識別番号) FROM 個税HTTBL"))
         For Each r As Object() In rows
             Sql("INSERT INTO 個税DTBL (ファイル識別番号,市町村コード,市町村名カナ,指定番号,給与件数,給与金額,合計件数,合計金額,人員,支払金額,市町村民税,都道府県民税,通番) VALUES (" &
@@ -410,7 +410,7 @@ Public Class JobTests
     Public Sub J12_InquiryParsesEachRecordKind()
         Boot()
         Assert.True(Inquire().Visible)
-        Assert.Equal("1|99|1234567890|260710|2607|TEST SHOJI|3|4500|1|4500", Sql("SELECT データ区分1||'|'||種別コード||'|'||委託者コード||'|'||納期限||'|'||納付月分||'|'||trim(委託者名カナ)||'|'||給与合計件数||'|'||給与合計金額||'|'||データ合計件数||'|'||合計金額 FROM W個税HTTBL"))
+        Assert.Equal("1|99|1234567890|260710|2607|ﾃｽﾄ ｼｮｳｼﾞ|3|4500|1|4500", Sql("SELECT データ区分1||'|'||種別コード||'|'||委託者コード||'|'||納期限||'|'||納付月分||'|'||trim(委託者名カナ)||'|'||給与合計件数||'|'||給与合計金額||'|'||データ合計件数||'|'||合計金額 FROM W個税HTTBL"))
         Assert.Equal("2|131016|S131016|A131016|3|4500|3|4500|2700|1800", Sql("SELECT データ区分2||'|'||市町村コード||'|'||trim(市町村名)||'|'||trim(指定番号)||'|'||給与件数||'|'||給与金額||'|'||合計件数||'|'||合計金額||'|'||市町村民税||'|'||都道府県民税 FROM W個税DTBL"))
         Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
         Assert.Empty(Stray)
@@ -487,7 +487,7 @@ Public Class JobTests
     Public Sub J17_TotalReportInquiry()
         Boot()
         Dim r As Form = Report()
-        Assert.Equal("1234567890|TEST SHOJI|1|4500|0", Sql("SELECT 委託者コード||'|'||trim(依頼人名)||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
+        Assert.Equal("1234567890|ﾃｽﾄ ｼｮｳｼﾞ|1|4500|0", Sql("SELECT 委託者コード||'|'||trim(依頼人名)||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
         Assert.Empty(Stray)
     End Sub
 
@@ -512,7 +512,7 @@ Public Class JobTests
         Assert.True(r.Visible)
         Run(r, "ossc_TotalReport_0_Click", Nothing, EventArgs.Empty)
         Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_IK008_*").Single())
-        Assert.Contains("TEST SHOJI", text)
+        Assert.Contains("ﾃｽﾄ ｼｮｳｼﾞ", text)
         Assert.Contains("4,500", text)
         Assert.Empty(Stray)
     End Sub
