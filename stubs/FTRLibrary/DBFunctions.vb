@@ -33,82 +33,10 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             Return d
         End Function
 
-        ''' <summary>VB6 の Format（書式 @ / 日付 / 数値）。</summary>
+        ''' <summary>Jet の Format は VB6 の Format と同じ（Null は Null のまま）。</summary>
         Friend Function VbFormat(ByVal v As Object, ByVal mask As String) As Object
             If IsNul(v) Then Return DBNull.Value
-            If String.IsNullOrEmpty(mask) Then Return CStr(v)
-            If mask.IndexOf("@"c) >= 0 Then
-                ' @ は右から 1 文字ずつ埋め、足りない分は空白。余った文字は先頭に付ける
-                Dim s As String = CStr(v)
-                Dim chars As Char() = mask.ToCharArray()
-                Dim p As Integer = s.Length - 1
-                For i As Integer = chars.Length - 1 To 0 Step -1
-                    If chars(i) = "@"c Then
-                        chars(i) = If(p >= 0, s(p), " "c)
-                        p -= 1
-                    End If
-                Next
-                Return If(p >= 0, s.Substring(0, p + 1), "") & New String(chars)
-            End If
-            If IsDateMask(mask) Then
-                Return CDate(v).ToString(NetDateMask(mask), CultureInfo.InvariantCulture)
-            End If
-            If IsNumeric(v) Then
-                Return CDec(v).ToString(mask, CultureInfo.InvariantCulture)
-            End If
-            Return CStr(v)
-        End Function
-
-        Private Function IsDateMask(ByVal mask As String) As Boolean
-            Dim hasPart As Boolean = False
-            For Each c As Char In mask.ToLowerInvariant()
-                If "ymdhns".IndexOf(c) >= 0 Then
-                    hasPart = True
-                ElseIf "/:-. 年月日時分秒".IndexOf(c) < 0 Then
-                    Return False
-                End If
-            Next
-            Return hasPart
-        End Function
-
-        ' VB6 の日付書式 → .NET（n は分、h の後の m も分）
-        Private Function NetDateMask(ByVal mask As String) As String
-            Dim sb As New System.Text.StringBuilder
-            Dim afterHour As Boolean = False
-            Dim i As Integer = 0
-            While i < mask.Length
-                Dim c As Char = Char.ToLowerInvariant(mask(i))
-                Dim n As Integer = 1
-                While i + n < mask.Length AndAlso Char.ToLowerInvariant(mask(i + n)) = c
-                    n += 1
-                End While
-                Select Case c
-                    Case "y"c
-                        sb.Append(If(n >= 3, "yyyy", "yy"))
-                    Case "m"c
-                        If afterHour AndAlso n <= 2 Then
-                            sb.Append(New String("m"c, n))
-                        Else
-                            sb.Append(New String("M"c, Math.Min(n, 4)))
-                        End If
-                    Case "d"c
-                        sb.Append(New String("d"c, Math.Min(n, 4)))
-                    Case "h"c
-                        sb.Append(New String("H"c, Math.Min(n, 2)))
-                    Case "n"c
-                        sb.Append(New String("m"c, Math.Min(n, 2)))
-                    Case "s"c
-                        sb.Append(New String("s"c, Math.Min(n, 2)))
-                    Case Else
-                        For j As Integer = 1 To n
-                            sb.Append("\").Append(mask(i))
-                        Next
-                End Select
-                If "ymdhns".IndexOf(c) >= 0 Then afterHour = (c = "h"c)
-                i += n
-            End While
-            Dim r As String = sb.ToString()
-            Return If(r.Length = 1, "%" & r, r)
+            Return Microsoft.VisualBasic.Compatibility.VB6.Support.Format(v, mask)
         End Function
 
         Friend Function Truth(ByVal v As Object) As Boolean
