@@ -579,6 +579,26 @@ pffs_CngAnsyo_Err:
     End Function
 
     '************************************************************************************************
+    '*　関数名：pffs_SyoninDataSyu / pffs_SyoninService
+    '*　機能　：承認する合計報告の通信データ種別（合計報告TBL の行が持つ 11 給与 / 12 賞与 / 21 総合）と、
+    '*　　　　　その承認のサービス番号（照会 224 / 234 / 214 の次）を返します
+    '*　備考　：結果画面 FM_IKM09・FM_IKM10 の承認が使う（Telmeza の cdz_GSM は同じ名前で 99 と 255）
+    '************************************************************************************************
+    Public Function pffs_SyoninDataSyu() As String
+        Dim rs As FTRLibrary.PCBank.FBWCommon.DB.Recordset = cdz_Common.vgo_DB.Execute("SELECT 通信データ種別 FROM 合計報告TBL")
+        pffs_SyoninDataSyu = CStr(rs.Fields("通信データ種別").Value)
+        rs.Close()
+    End Function
+
+    Public Function pffs_SyoninService() As Integer
+        Select Case pffs_SyoninDataSyu()
+            Case "11" : Return 225
+            Case "12" : Return 235
+            Case Else : Return 215
+        End Select
+    End Function
+
+    '************************************************************************************************
     '*　関数名：pffs_SyokaiToken
     '*　機能　：読込んだFRectiveファイルのレコードをﾚｲｱｳﾄに退避します
     '*　戻り値：True or False

@@ -683,6 +683,7 @@ Friend Class FM_SIM10
 
         otxt_Syonin.Text = ""
         otxt_Tusin.Text = ""
+        olbl_Furikomi.Text = "［" & cdz_GSM.vgs_FuriSyu & "］"
 
         'クエリーを作る関数
         Call pnfs_MakeQuery()
@@ -1101,7 +1102,7 @@ Friend Class FM_SIM10
 
         With cdz_GSM.vgu_Tusin
 
-            .ServiceNum = 255
+            .ServiceNum = cdz_GSM.pffs_SyoninService()
             ' date3 is 8 characters: the year, then the month and day, of NofuKigen. date2 is the
             ' month and day of SosinBi.
             .date3 = CType(VB6.Format(cdz_GSM.vgu_GouIch.NofuKigen, "yyyy") & VB6.Format(cdz_GSM.vgu_GouIch.NofuKigen, "mmdd"), Char())
@@ -1175,7 +1176,7 @@ Friend Class FM_SIM10
         With Bdat
 
             .DataKu = "1"
-            .SoDataSyu = "99"
+            .SoDataSyu = cdz_GSM.pffs_SyoninDataSyu()
             .CodeKu = "0"
             ' Text fields are cut or space-padded to fixed byte widths, e.g. a 3-byte code becomes
             ' the code plus 7 spaces in the 10-byte field.

@@ -10,6 +10,7 @@ Partial Class FM_SIM11
         '合計報告表示FormのStart3プロシージャ
         otxt_Syonin.Text = ""
         otxt_Tusin.Text = ""
+        olbl_Furikomi.Text = "［" & vgs_FuriSyu & "］"
         '各種データをForm上に表示する。
         Call pnfs_MakeQuery()
         Call pnfs_AddMeisai()
@@ -388,7 +389,7 @@ Partial Class FM_SIM11
 
         ' 通信用電文作成
         With vgu_Tusin
-            .ServiceNum = 255   '(処理概要)
+            .ServiceNum = pffs_SyoninService()   '(処理概要)
             ' Eight characters in yyyymmdd form, taken from vgu_GouIch.NofuKigen.
             .date3 = (VB6.Format(vgu_GouIch.NofuKigen, "yyyy") & VB6.Format(vgu_GouIch.NofuKigen, "mmdd")).ToCharArray()
             ' Four characters in mmdd form.

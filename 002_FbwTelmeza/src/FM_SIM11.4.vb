@@ -47,7 +47,7 @@ Partial Friend Class FM_SIM11
 
             'レコードを作成する
             vlu_UnchinIriData.DataKu = "1"
-            vlu_UnchinIriData.SoDataSyu = "99"
+            vlu_UnchinIriData.SoDataSyu = pffs_SyoninDataSyu()
             vlu_UnchinIriData.CodeKu = "0"
             ' Text fields are padded with spaces and then cut, so each one fills its fixed width
             ' exactly. Longer values are truncated.

@@ -320,6 +320,7 @@ Friend Class FM_SIM12
         '画面に情報を表示
         With cdz_GSM.vgu_GouIch
             olbl_KaisyaCd.Text = .KaisyaCd
+            olbl_Furikomi.Text = "［" & cdz_GSM.vgs_FuriSyu & "］"
             olbl_IraiNin.Text = .Irainin
             olbl_KouGin.Text = .KouGin
             olbl_Siten.Text = .Siten

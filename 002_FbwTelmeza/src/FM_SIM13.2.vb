@@ -165,6 +165,7 @@ Partial Friend Class FM_SIM13
 	Public Sub pfss_Start5()
 		TraceLog.DebugLog(vgs_UserID, "開始")
 		olbl_KaisyaCd.Text = vgu_GouMei.KaisyaCd
+		olbl_Furikomi.Text = "［" & vgs_FuriSyu & "］"
 		Call pnfs_MakeQuery() '押下指示書用のSQL文の作成
 		Call pnfs_AddMeisai()
 		With vmo_rsHokoku

@@ -1,6 +1,6 @@
 ' FileSend: the programs' exchange with the bank's centre (written here, linked into Kyuyo's build).
 ' pffs_FileSend hands the centre (stubs/BankCenter) the request for its service number, with the records of
-' FSEND where the service sends some (送信 221/231/251/257, 承認 255), writes what comes back to FRECEIVE
+' FSEND where the service sends some (送信 221/231/251/257, 承認 215/225/235/255), writes what comes back to FRECEIVE
 ' (照会 222/223/232/233/252/253, 合計報告 214/224/234/254), records the exchange in 通信履歴TBL and sets
 ' vgs_Date / vgs_EndTime, by which pfss_AutoPrint finds those rows.
 Imports FTRLibrary.PCBank.FBWCommon.DB
@@ -37,7 +37,7 @@ Public Module FileSend
             If IO.File.Exists(vgs_Path & "FRECEIVE") Then Kill(vgs_Path & "FRECEIVE")
 
             Select Case vli_Service
-                Case 221, 231, 251, 257, 255
+                Case 221, 231, 251, 257, 215, 225, 235, 255
                     vli_File = FreeFile()
                     FileOpen(vli_File, vgs_Path & "FSEND", OpenMode.Input)
                     Do Until EOF(vli_File)
@@ -90,7 +90,7 @@ Public Module FileSend
             End Using
 
             rs = vgo_DB.Execute("SELECT * FROM 通信履歴TBL WHERE 0=1")
-            If vli_Rtn = 0 AndAlso vli_Service <> 255 Then
+            If vli_Rtn = 0 AndAlso vli_Service Mod 10 <> 5 Then    '承認（215/225/235/255）はファイルの送信でない
                 For Each vls_Rec As String In vll_Send
                     If vls_Rec.StartsWith("1") Then
                         vls_Head = vls_Rec

@@ -15,6 +15,7 @@ Module cdz_GSM
     Public PassCmdFlg As Boolean
     Public vgs_Mdb As String '2009.09.10
     Public vgs_RpName As String '2009.09.10
+    Public vgs_FuriSyu As String = "個人地方税納付" '結果画面の種別表示（Kyuyo では利用者の照会内容）
 
     '合計報告書限定の項目
     Public Structure GOUKEIHOUKOKU
@@ -651,6 +652,15 @@ PF_ERR:
 
         End Select
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
+    End Function
+
+    '合計報告の承認の通信データ種別とサービス番号（照会 254 の次）。Kyuyo の cdz_GOM が同じ名前で給与・賞与のものを返す
+    Public Function pffs_SyoninDataSyu() As String
+        Return "99"
+    End Function
+
+    Public Function pffs_SyoninService() As Integer
+        Return 255
     End Function
 
     Public Sub pfss_GSM_Update(ByRef Wk_Form As Form)

@@ -5,9 +5,9 @@
 '                 (the last three: the company's withdrawal account, which the 個人地方税 file does not carry and the
 '                 total report gives back)
 '   <当方センター確認コード>\<yyyyMMdd>\<系>_<HHmmssfff>.dat   each file received that day, as sent (系 = サービス番号 \ 10)
-'   <当方センター確認コード>\承認.txt                          the approvals received, one 200-byte record a line
+'   <当方センター確認コード>\承認.txt                          the approvals received, one 200-byte record and its service a line
 ' Services: 221/231/251/257 send, 222/232/252 inquiry (全明細), 223/233/253 inquiry (合計のみ),
-' 214/224/234/254 total report, 255 approval.
+' 214/224/234/254 total report, 215/225/235/255 approval (総合・給与・賞与・個人地方税).
 Imports System.Text
 
 Public Class Center
@@ -32,7 +32,7 @@ Public Class Center
             Case 222, 232, 252 : kind = 2           '照会（全明細）
             Case 223, 233, 253 : kind = 3           '照会（合計のみ）
             Case 214, 224, 234, 254 : kind = 4      '合計報告
-            Case 255 : kind = 5                     '承認
+            Case 215, 225, 235, 255 : kind = 5      '承認
             Case Else : Return -1
         End Select
 
@@ -58,7 +58,7 @@ Public Class Center
             Case 5
                 If recs.Count = 0 Then Return -1
                 Directory.CreateDirectory(home)
-                File.AppendAllText(Path.Combine(home, "承認.txt"), recs(0) & vbCrLf)
+                File.AppendAllText(Path.Combine(home, "承認.txt"), recs(0) & " " & service & vbCrLf)
         End Select
         Return 0
     End Function

@@ -1,0 +1,37 @@
+' 合計報告の承認: 結果画面 FM_IKM09（= FM_SIM10）からの承認は報告の種別とその承認のサービスでセンターへ行く
+Imports System.IO
+Imports Fbw_Kyuyo
+Imports Fbw_Kyuyo.My.MyProject
+
+Public Class ApprovalTests
+
+    Private ReadOnly DbFile As String = NewFilesDb()
+
+    ' 賞与ファイルの合計報告を照会して承認すると、センターの承認記録は種別 12 とサービス 235（照会 234 の次）
+    <Fact>
+    Public Sub BonusReportIsApprovedAsBonus()
+        Dim home As String = Path.Combine(Path.GetDirectoryName(DbFile), "001")
+        Directory.CreateDirectory(Path.Combine(home, Now.ToString("yyyyMMdd")))
+        File.WriteAllLines(Path.Combine(home, Now.ToString("yyyyMMdd"), "23_000000000.dat"), {
+            "1120" & "0000012345" & "ABC SHOJI".PadRight(40) & "0628" & "0009" & "FBW BANK".PadRight(15) & "123" & "HONTEN".PadRight(15) & "1" & "1234567" & Space(17),
+            "8" & "000001" & "000000300000" & Space(101)})
+        Forms.FM_KYM01.Show()
+        Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
+        Dim f As FM_IKM08 = Forms.FM_IKM08
+        f.ocob_Sikibetu.SelectedIndex = 0
+        f.ocbo_Toho.SelectedIndex = 0
+        f.ocob_Kaisya.SelectedIndex = 0
+        f.ocob_Syokai.SelectedIndex = 1     '賞与振込
+        f.otxt_Ansyo.Text = "111111"
+        Click(f, "ocsc_Access_0_Click")
+        Dim l As FM_SIM10 = Forms.FM_SIM10
+        l.otxt_DataNo.Text = "1"
+        l.otxt_Tusin.Text = "111111"
+        l.otxt_Syonin.Text = "333333"
+        Click(l, "ocsc_Access_0_Click")
+        Dim approval As String = File.ReadAllLines(Path.Combine(home, "承認.txt")).Single()
+        Assert.StartsWith("112", approval)
+        Assert.EndsWith(" 235", approval)
+    End Sub
+
+End Class
