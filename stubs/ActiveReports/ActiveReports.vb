@@ -1,8 +1,9 @@
 ' Stand-in for GrapeCity ActiveReports (commercial report engine): section reports run over their
-' DataSource (a DataTable) record by record, raising the sections' events in the engine's order, and
-' lay the visible labels and text boxes out on pages as plain text. Print writes the pages' text to a
-' file in SectionDocument.PrintFolder; PreviewForm shows it. Page settings, styles, borders, lines,
-' shapes and pictures are kept as properties and not drawn. Only the members the programs use.
+' DataSource (a DataTable, read through its DefaultView: the filter and sort the recordset set) record
+' by record, raising the sections' events in the engine's order, and lay the visible labels and text
+' boxes out on pages as plain text. Print writes the pages' text to a file in SectionDocument.PrintFolder;
+' PreviewForm shows it. Page settings, styles, borders, lines, shapes and pictures are kept as
+' properties and not drawn. Only the members the programs use.
 Imports System.Linq
 Imports GrapeCity.ActiveReports.Document
 Imports GrapeCity.ActiveReports.Document.Section
@@ -100,7 +101,7 @@ Namespace GrapeCity.ActiveReports
 
             Dim rows As New List(Of DataRow)
             Dim table As DataTable = TryCast(DataSource, DataTable)
-            If table IsNot Nothing Then rows.AddRange(table.Rows.Cast(Of DataRow)())
+            If table IsNot Nothing Then rows.AddRange(table.DefaultView.Cast(Of DataRowView)().Select(Function(v) v.Row))
             If rows.Count > 0 Then SetRow(rows(0))
 
             If Not PrintSection(SectionOf(Of ReportHeader)()) Then Return
@@ -119,7 +120,7 @@ Namespace GrapeCity.ActiveReports
                     Bind(detail)
                     detail.OnFormat()
                     If mb_Stop Then Return
-                    If (detail.NewPage = NewPage.Before OrElse detail.NewPage = NewPage.BeforeAfter) AndAlso mo_Page IsNot Nothing Then
+                    If (detail.NewPage = NewPage.Before OrElse detail.NewPage = NewPage.BeforeAfter) AndAlso mo_Page IsNot Nothing AndAlso mo_Page.HasBody Then
                         mb_PageBreak = True
                     End If
                     If Not Place(detail) Then Return
@@ -167,7 +168,7 @@ Namespace GrapeCity.ActiveReports
             If mb_Stop Then Return False
             Render(sec, mf_Y)
             mf_Y += sec.Height
-            mo_Page.HasBody = True
+            If sec.Height > 0 Then mo_Page.HasBody = True
             Return True
         End Function
 

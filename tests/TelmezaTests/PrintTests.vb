@@ -1,0 +1,22 @@
+' 印刷: 選んだファイルだけを印字する（レコードセットの Filter）、合計報告一覧（AR_IK008）の見出しと総合計
+Imports System.IO
+Imports Fbw_Telmeza
+
+Public Class PrintTests
+
+    ' 2ファイルのうち A だけをプリント（全明細）すると、A の納付先だけが載る
+    <Fact>
+    Public Sub PrintOfOneFileHoldsOnlyItsPayees()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
+        AddFile("BB", 1, "1", {11002, 2, 2000})
+        Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        OnDialog(Of FMZ_0004)(Sub(d) Run(d, "ocsc_ToolButton_Click", 0))
+        Run(f, "ocsc_ToolButton_Click", 4)
+        Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath).Single())
+        Assert.Contains("131016", text)
+        Assert.DoesNotContain("011002", text)
+    End Sub
+End Class
