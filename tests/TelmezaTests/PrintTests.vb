@@ -19,4 +19,19 @@ Public Class PrintTests
         Assert.Contains("131016", text)
         Assert.DoesNotContain("011002", text)
     End Sub
+
+    ' 合計報告一覧は欄ごとの見出し、行の納付期限（年から）、pfss_GSM_Update が求めた総合計を印字する
+    <Fact>
+    Public Sub TotalReportListHasHeadingsAndGrandTotal()
+        Boot()
+        Sql("INSERT INTO W合計報告表示TBL (番号,照会内容,振込依頼人名,振込指定年,振込指定日,振込口数,振込金額) VALUES ('01','市町村','ｴｰ','26','0710',1,1000),('02','市町村','ﾋﾞｰ','26','0710',2,2500)")
+        Dim owner As Form = New Form
+        cdz_GSM.pfss_GSM_Update(owner)
+        Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_IK008_*").Single())
+        Assert.Contains("振込依頼人名", text)
+        Assert.Contains("納付期限", text)
+        Assert.Contains("26/07/10", text)
+        Assert.Contains("3件", text)
+        Assert.Contains("3,500円", text)
+    End Sub
 End Class
