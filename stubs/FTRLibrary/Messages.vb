@@ -12,7 +12,7 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
 
         ' 呼び出し元が はい/いいえ/キャンセル で分ける番号と、はい/いいえ で分ける番号。他は OK だけ。
         Private Shared ReadOnly YesNoCancelIds As Integer() = {4107}
-        Private Shared ReadOnly YesNoIds As Integer() = {4015, 4019, 4031, 4054, 4059, 4064, 4074}
+        Private Shared ReadOnly YesNoIds As Integer() = {4015, 4019, 4031, 4054, 4059, 4064, 4074, 7003}
         Private Shared s_Title As String
 
         Public Shared Sub MsgInit()
