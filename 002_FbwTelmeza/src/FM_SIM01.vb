@@ -1231,7 +1231,9 @@ Partial Friend Class FM_SIM01
                 ' text are posted and requeried.
                 If odbg_Ichiran.CurrentRow.Cells("CS転送状態内容").Value & "" <> "" Then
                     If pffs_Post_HTBL(99, vgs_FileNO, 0) = True Then
+                        Dim vcurSerialNo As Integer = vgs_FileNO
                         rec_ichiran.Requery()
+                        vgs_FileNO = vcurSerialNo
                     End If
                 End If
                 vgs_jyotai_10 = 2
