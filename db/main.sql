@@ -346,7 +346,7 @@ CREATE TABLE W個税DTBL (
     DID INTEGER,
     ID INTEGER PRIMARY KEY AUTOINCREMENT,
     データ区分2 INTEGER,
-    市町村コード TEXT,
+    市町村コード INTEGER,
     市町村名 TEXT,
     指定番号 TEXT,
     給与所得者異動コード INTEGER DEFAULT 0,
