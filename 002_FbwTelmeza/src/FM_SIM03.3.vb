@@ -408,6 +408,13 @@ Partial Friend Class FM_SIM03
         ' the current record.
         Select Case ln_Ans
             Case 6      ' 「はい」ボタンがクリックされた場合
+                '入力項目のロストフォーカス処理を行う（メニューからはフォーカスが移らない）
+                For ln_Ctl_Index As Integer = 0 To 1
+                    otxt_Ken_Leave(otxt_Ken(ln_Ctl_Index), New System.EventArgs())
+                Next
+                For ln_zei_index As Integer = 0 To 3
+                    otxt_Zei_LostFocus(ln_zei_index)
+                Next
                 vms_Err = 0
                 pnfs_Date_Check()
                 If vms_Err = 1 Then

@@ -1,4 +1,4 @@
-' 使って見つかった誤った結果（issue 19）: 一覧の 2 行目の修正、照会結果の市町村コード
+' 使って見つかった誤った結果（issue 19）: 一覧の 2 行目の修正、照会結果の市町村コード、メニューからの明細の保存
 Imports FTRLibrary.PCBank.FBWCommon
 Imports Fbw_Telmeza
 
@@ -38,6 +38,20 @@ Public Class WrongResultTests
         Run(q, "ocsc_ToolButton_Click", 0)
         Run(Forms.FM_SIM07, "ocsc_ToolButton_Click", 0)
         Assert.Equal("011002", Forms.FM_SIM08.odbg_Ichiran.Rows(0).Cells("市町村コード").FormattedValue)
+    End Sub
+
+    ' 納付先明細: 給与税額を 24,000 → 25,000 にして 編集 > 次明細、[4107] に はい: 合計金額 も 25,000 で保存される
+    <Fact>
+    Public Sub NextPayeeFromMenuSavesRecomputedTotal()
+        Boot()
+        Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 24000}, {11002, 1, 9000}))
+        Pick(m.odbg_Meisai, "市町村コード", 131016)
+        Run(m, "ocsc_ToolButton_Click", 3)
+        Dim e As FM_SIM03 = Forms.FM_SIM03
+        e.otxt_Zei_0.Text = "25000"
+        MessageService.Answers.Enqueue(MsgBoxResult.Yes)
+        e.m_Next_Click(Nothing, EventArgs.Empty)
+        Assert.Equal("25000|25000", Sql("SELECT 給与金額||'|'||合計金額 FROM 個税DTBL WHERE 市町村コード=131016"))
     End Sub
 
 End Class
