@@ -370,13 +370,13 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon.DB
             _adding = Nothing
         End Sub
 
-        ''' <summary>カレントから skip 行先（direction が負なら前へ）を探し、見つかった行の位置を返す。なければ -1（EOF/BOF へ）。</summary>
+        ''' <summary>skip 0 は先頭から（direction が負なら末尾から前へ）、skip 1 以上はカレントから skip 行先から探し、見つかった行の位置を返す。なければ -1（EOF/BOF へ）。</summary>
         Public Function Find(ByVal criteria As String, ByVal skip As Integer, ByVal direction As FTRLibrary.mdlEnum.SearchDirectionEnum) As Integer
             Flush()
             Dim hits As New HashSet(Of DataRow)(_tbl.Select(JetSql.Criteria(criteria)))
             Dim v As DataView = _tbl.DefaultView
             Dim stp As Integer = If(CInt(direction) < 0, -1, 1)
-            Dim i As Integer = _pos + skip * stp
+            Dim i As Integer = If(skip = 0, If(stp > 0, 0, v.Count - 1), _pos + skip * stp)
             While i >= 0 AndAlso i < v.Count
                 If hits.Contains(v(i).Row) Then
                     _pos = i

@@ -1,4 +1,4 @@
-' 使って見つかった誤った結果（issue 19）: 一覧の 2 行目の修正、照会結果の市町村コード、メニューからの明細の保存
+' 使って見つかった誤った結果（issue 19）: 一覧の 2 行目の修正、照会結果の市町村コード、メニューからの明細の保存、2 つの納期限の合計報告
 Imports FTRLibrary.PCBank.FBWCommon
 Imports Fbw_Telmeza
 
@@ -52,6 +52,27 @@ Public Class WrongResultTests
         MessageService.Answers.Enqueue(MsgBoxResult.Yes)
         e.m_Next_Click(Nothing, EventArgs.Empty)
         Assert.Equal("25000|25000", Sql("SELECT 給与金額||'|'||合計金額 FROM 個税DTBL WHERE 市町村コード=131016"))
+    End Sub
+
+    ' 合計報告（FM_SIM09）: 納期限の違う 2 ファイルを送った会社でも、各組の承認状況を探して結果画面（FM_SIM10）が開く
+    <Fact>
+    Public Sub TotalReportOfTwoDueDatesOpensResult()
+        Boot()
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,支店コード,科目コード,口座番号) VALUES ('1','00000000000001','0009','001',1,'0000012345')")
+        Sql("INSERT INTO 会社コードTBL VALUES (1,'1234567890','TEST')")
+        Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
+        Sql("UPDATE 個税HTTBL SET 納期限='260810'")
+        Send(AddFile("A", 2, "1", {131016, 1, 1000}), b)
+        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
+        Dim t As FM_SIM09 = Forms.FM_SIM09
+        t.ocob_Sikibetu.SelectedIndex = 0
+        t.ocbo_Toho.SelectedIndex = 0
+        t.ocob_Kaisya.SelectedIndex = 0
+        t.otxt_Ansyo.Text = "111111"
+        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        Assert.Empty(Stray)
+        Assert.True(Forms.FM_SIM10.Visible)
     End Sub
 
 End Class
