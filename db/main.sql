@@ -173,7 +173,7 @@ CREATE TABLE 個税DTBL (
     ファイル識別番号 INTEGER,     -- 0
     ID INTEGER PRIMARY KEY AUTOINCREMENT, -- 1
     データ区分2 INTEGER DEFAULT 2,-- 2
-    市町村コード TEXT,            -- 3
+    市町村コード INTEGER,         -- 3
     市町村名漢字 TEXT,            -- 4
     市町村名カナ TEXT,            -- 5
     指定番号 TEXT,                -- 6
