@@ -2,7 +2,8 @@
 ' pffs_FileSend hands the centre (stubs/BankCenter) the request for its service number, with the records of
 ' FSEND where the service sends some (送信 221/231/251/257, 承認 255), writes what comes back to FRECEIVE
 ' (照会 222/223/232/233/252/253, 合計報告 214/224/234/254), records the exchange in 通信履歴TBL and sets
-' vgs_Date / vgs_EndTime, by which pfss_AutoPrint finds those rows.
+' vgs_Date / vgs_EndTime, by which pfss_AutoPrint finds those rows. When the centre refuses, it tells the user
+' the reason the centre gave.
 Imports FTRLibrary.PCBank.FBWCommon.DB
 Public Module FileSend
     Public Structure Send_Global
@@ -68,6 +69,8 @@ Public Module FileSend
         vgs_Date = Format(vld_Start, "yyyy/MM/dd")
         vgs_EndTime = Format(Now, "HH:mm:ss")
         pfss_TusinRireki(req, vli_Service, vli_Rtn, vld_Start, vll_Send)
+        ' センターが受け付けなかったときは、センターの返した理由を知らせる
+        If vli_Rtn = 1 Then MessageService.DispMsg("センターが受け付けませんでした。" & vbCrLf & String.Join(vbCrLf, vll_Recv), MsgBoxStyle.Exclamation)
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Return vli_Rtn

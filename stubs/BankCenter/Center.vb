@@ -19,8 +19,8 @@ Public Class Center
 
     ''' <summary>
     ''' Serves one request. request holds the records sent (send, approval); answer receives the records the
-    ''' centre returns (inquiry, total report). Returns 0 when served, 1 when refused (unknown centre or
-    ''' company, wrong password), -1 when it cannot be served (unknown service, nothing sent).
+    ''' centre returns (inquiry, total report), or the reason of a refusal. Returns 0 when served, 1 when refused
+    ''' (unknown centre or company, wrong password), -1 when it cannot be served (unknown service, nothing sent).
     ''' </summary>
     Public Shared Function Exchange(ByVal service As Integer, ByVal bankCode As String, ByVal ownCode As String,
                                     ByVal pass1 As String, ByVal pass2 As String, ByVal itakuCode As String,
@@ -38,9 +38,11 @@ Public Class Center
 
         ' 通信暗証はどのサービスでも、送信暗証は送信と照会、承認暗証は承認で照合する
         Dim entry As String() = FindEntry(bankCode, ownCode)
-        If entry Is Nothing OrElse entry(2) <> Trim(pass1) Then Return 1
-        If kind <= 3 AndAlso entry(3) <> Trim(pass2) Then Return 1
-        If kind = 5 AndAlso entry(4) <> Trim(pass2) Then Return 1
+        ' 受け付けないときは、その理由を answer に返す
+        If entry Is Nothing Then answer.Add("センター確認コードが登録されていません") : Return 1
+        If entry(2) <> Trim(pass1) Then answer.Add("通信暗証が違います") : Return 1
+        If kind <= 3 AndAlso entry(3) <> Trim(pass2) Then answer.Add("送信暗証が違います") : Return 1
+        If kind = 5 AndAlso entry(4) <> Trim(pass2) Then answer.Add("承認暗証が違います") : Return 1
 
         Dim home As String = Path.Combine(Folder, entry(1))
         Dim fam As String = CStr(service \ 10)
