@@ -1,9 +1,10 @@
 ' Stand-in for the bank's centre: the host that FileSend hands the programs' files and requests to (in-process,
 ' no network). It keeps its own files in Center.Folder:
 '   centers.txt   its settings, one line per company (当方センター):
-'                 銀行センター確認コード,当方センター確認コード,通信暗証,送信暗証,承認暗証[,銀行コード,預金種目,口座番号]
-'                 (the last three: the company's withdrawal account, which the 個人地方税 file does not carry and the
-'                 total report gives back)
+'                 銀行センター確認コード,当方センター確認コード,通信暗証,送信暗証,承認暗証
+'   accounts.txt  the withdrawal account of each company by its contract, one line per 委託者コード (the 個人地方税 file
+'                 does not carry it; the total report gives it back):
+'                 委託者コード,銀行コード,銀行名カナ,支店名カナ,預金種目,口座番号
 '   <当方センター確認コード>\<yyyyMMdd>\<系>_<HHmmssfff>.dat   each file received that day, as sent (系 = サービス番号 \ 10)
 '   <当方センター確認コード>\承認.txt                          the approvals received, one 200-byte record a line
 ' Services: 221/231/251/257 send, 222/232/252 inquiry (全明細), 223/233/253 inquiry (合計のみ),
@@ -56,7 +57,7 @@ Public Class Center
             Case 2, 3
                 Inquire(Path.Combine(home, Now.ToString("yyyyMMdd")), fam, kind = 3, answer)
             Case 4
-                Report(home, fam, itakuCode, date1, date2, date3, entry, answer)
+                Report(home, fam, itakuCode, date1, date2, date3, answer)
             Case 5
                 If recs.Count = 0 Then Return -1
                 Directory.CreateDirectory(home)
@@ -72,6 +73,17 @@ Public Class Center
             If f.Length >= 5 AndAlso f(0) = Trim(bankCode) AndAlso f(1) = Trim(ownCode) Then Return f
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>accounts.txt の行のうち、委託者コードが合うもの（なければ空）</summary>
+    Private Shared Function FindAccount(ByVal company As String) As String()
+        Dim list As String = Path.Combine(Folder, "accounts.txt")
+        If Not File.Exists(list) Then Return New String() {}
+        For Each line As String In File.ReadAllLines(list)
+            Dim f As String() = line.Split(","c).Select(Function(s) Trim(s)).ToArray()
+            If f(0) = Trim(company) Then Return f
+        Next
+        Return New String() {}
     End Function
 
     ''' <summary>照会：その日に受け付けたファイルのヘッダー・データ・トレーラーを送信順に返し、エンドで締める</summary>
@@ -91,7 +103,7 @@ Public Class Center
     ''' 委託者コード、送信日 date2 (mmdd)、振込指定日 date1 (mmdd) または納期限 date3 で絞る（0 埋めは指定なし）。
     ''' </summary>
     Private Shared Sub Report(ByVal home As String, ByVal fam As String, ByVal itakuCode As String, ByVal date1 As String,
-                              ByVal date2 As String, ByVal date3 As String, ByVal entry As String(), ByVal answer As List(Of String))
+                              ByVal date2 As String, ByVal date3 As String, ByVal answer As List(Of String))
         If Not Directory.Exists(home) Then Exit Sub
         Dim approvals As String() = If(File.Exists(Path.Combine(home, "承認.txt")), File.ReadAllLines(Path.Combine(home, "承認.txt")), New String() {})
         Dim tax As Boolean = (fam = "25")
@@ -118,9 +130,10 @@ Public Class Center
                     Dim rec As New StringBuilder("1")
                     rec.Append(Fit(Mid(head, 2, 2), 2)).Append(Fit(Mid(head, 4, 1), 1)).Append(Fit(company, 10)).Append(key)
                     If tax Then
-                        ' 出金口座は設定から（数字の欄は値がなければ 0 埋め）
-                        rec.Append(Fit(Mid(head, 28, 40), 40)).Append(Num(Val(Setting(entry, 5)), 4)).Append(Fit("", 15))
-                        rec.Append(Fit(Mid(head, 15, 3), 4)).Append(Fit("", 15)).Append(Num(Val(Setting(entry, 6)), 1)).Append(Num(Val(Setting(entry, 7)), 8))
+                        ' 出金口座はその委託者の設定 accounts.txt から（数字の欄は値がなければ 0 埋め）
+                        Dim acct As String() = FindAccount(company)
+                        rec.Append(Fit(Mid(head, 28, 40), 40)).Append(Num(Val(Setting(acct, 1)), 4)).Append(Fit(Setting(acct, 2), 15))
+                        rec.Append(Fit(Mid(head, 15, 3), 4)).Append(Fit(Setting(acct, 3), 15)).Append(Num(Val(Setting(acct, 4)), 1)).Append(Num(Val(Setting(acct, 5)), 8))
                     Else
                         rec.Append(Fit(Mid(head, 15, 40), 40)).Append(Fit(Mid(head, 59, 4), 4)).Append(Fit(Mid(head, 63, 15), 15))
                         rec.Append(Fit(Mid(head, 78, 3), 4)).Append(Fit(Mid(head, 81, 15), 15)).Append(Fit(Mid(head, 96, 1), 1)).Append(Fit(Mid(head, 97, 7), 8))

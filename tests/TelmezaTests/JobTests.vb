@@ -114,7 +114,7 @@ Friend Module Tm
     Friend Sub Centres()
         Sql("INSERT INTO 通信情報TBL (センター識別,銀行センター確認コード,相手センター名,使用電話番号) VALUES (1,'1','FBWセンター','0312345678'),(5,'5','旧センター','0399999999')")
         Directory.CreateDirectory(cdz_Common.vgs_CenterPath)
-        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333,0009,1,00012345", "5,00000000000001,111111,222222,333333,0009,1,00012345"})
+        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333", "5,00000000000001,111111,222222,333333"})
     End Sub
 
     ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
@@ -469,6 +469,7 @@ Public Class JobTests
     ''' <summary>送信済みの1ファイルをセンターに置き、合計報告タブ（FM_SIM09）で合計報告対象を照会する。</summary>
     Private Function Report() As Form
         Centres()
+        File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "accounts.txt"), {"1234567890,0009,ﾃｽﾄｷﾞﾝｺｳ,ﾎﾝﾃﾝ,1,0012345"})
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
         Sql("INSERT INTO 会社コードTBL VALUES (1,'1234567890','TEST')")
         Send(AddFile("A", 2, "1", {131016, 3, 4500}))
