@@ -125,7 +125,8 @@ Public Class Center
                                            CStr(If(due < day.ToString("MMdd"), day.Year + 1, day.Year)) & due) & day.ToString("yyyyMMdd")
                     Dim count As Decimal = CDec(Val(If(tax, Mid(r, 38, 7), Mid(r, 2, 6))))
                     Dim amount As Decimal = CDec(Val(If(tax, Mid(r, 45, 11), Mid(r, 8, 12))))
-                    Dim approved As Boolean = approvals.Any(Function(a) Trim(Bytes(a, 5, 10)) = Trim(company) AndAlso Bytes(a, 15, 16) = key)
+                    ' 承認レコードは振込指定日・納期限を yymmdd と空白 2 桁で持つ
+                    Dim approved As Boolean = approvals.Any(Function(a) Trim(Bytes(a, 5, 10)) = Trim(company) AndAlso Bytes(a, 15, 16) = If(tax, key, Mid(key, 3, 6) & "  " & Mid(key, 9)))
 
                     Dim rec As New StringBuilder("1")
                     rec.Append(Fit(Mid(head, 2, 2), 2)).Append(Fit(Mid(head, 4, 1), 1)).Append(Fit(company, 10)).Append(key)

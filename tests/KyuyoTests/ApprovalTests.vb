@@ -32,6 +32,8 @@ Public Class ApprovalTests
         Dim approval As String = File.ReadAllLines(Path.Combine(home, "承認.txt")).Single()
         Assert.StartsWith("112", approval)
         Assert.EndsWith(" 235", approval)
+        Click(f, "ocsc_Access_0_Click")     '承認の後の合計報告は承認済
+        Assert.Equal("1", CStr(Scalar(DbFile, "SELECT 報告状況 FROM 合計報告TBL")))
     End Sub
 
 End Class
