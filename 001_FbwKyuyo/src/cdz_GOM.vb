@@ -598,6 +598,11 @@ pffs_CngAnsyo_Err:
         End Select
     End Function
 
+    '合計報告一覧（Ｗ合計報告表示TBL）の照会内容は利用者の照会内容（結果画面 FM_IKM11・FM_IKM12 が使う。Telmeza の cdz_GSM は "市町村"）
+    Public Function pffs_SyokaiNaiyo() As String
+        Return vgs_FuriSyu
+    End Function
+
     '************************************************************************************************
     '*　関数名：pffs_SyokaiToken
     '*　機能　：読込んだFRectiveファイルのレコードをﾚｲｱｳﾄに退避します

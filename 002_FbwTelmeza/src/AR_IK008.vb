@@ -50,7 +50,7 @@ Public Class AR_IK008
         Me.otxt_Siten = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Siten", .DataField = "支店名", .Left = 5.9!, .Top = 0.0!, .Width = 1.4!, .Height = 0.2!}
         Me.otxt_Yokin = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Yokin", .DataField = "預金種目", .Left = 7.3!, .Top = 0.0!, .Width = 0.6!, .Height = 0.2!}
         Me.otxt_Kouza = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Kouza", .DataField = "口座番号", .Left = 7.9!, .Top = 0.0!, .Width = 0.9!, .Height = 0.2!}
-        Me.otxt_Sitei = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Sitei", .DataField = "振込指定日2", .Left = 8.8!, .Top = 0.0!, .Width = 0.8!, .Height = 0.2!}
+        Me.otxt_Sitei = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Sitei", .DataField = "振込指定月日", .Left = 8.8!, .Top = 0.0!, .Width = 0.8!, .Height = 0.2!}
         Me.otxt_Kuchi = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Kuchi", .DataField = "振込口数", .Left = 9.6!, .Top = 0.0!, .Width = 0.7!, .Height = 0.2!}
         Me.otxt_Kingaku = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Kingaku", .DataField = "振込金額", .Left = 10.3!, .Top = 0.0!, .Width = 1.3!, .Height = 0.2!}
         Me.otxt_Syounin = New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "otxt_Syounin", .DataField = "承認状況", .Left = 11.6!, .Top = 0.0!, .Width = 0.6!, .Height = 0.2!}
@@ -94,7 +94,7 @@ Public Class AR_IK008
             Case "11" : olbl_Title.Text = "合計報告一覧（給与振込）"
             Case "12" : olbl_Title.Text = "合計報告一覧（賞与振込）"
             Case "21" : olbl_Title.Text = "合計報告一覧（総合振込）"
-            Case "99" : olbl_Title.Text = "合計報告一覧（個人地方税）" : olbl_Sitei.Text = "納付期限"
+            Case "99" : olbl_Title.Text = "合計報告一覧（個人地方税）" : olbl_Sitei.Text = "納付期限" : otxt_Sitei.DataField = "振込指定日2"
         End Select
         '総合計（印刷の前に pfss_GSM_Update が求めた口数・金額）
         otxt_GoukeiKuchi.Text = cdz_GSM.vgs_GoukeiKuchi

@@ -513,7 +513,7 @@ Friend Class FM_SIM12
                     ' The time is taken per row at insert, so rows written across a minute
                     ' boundary can differ.
                     .Fields("印刷時刻").Value = VB6.Format(Now, "hh:nn")
-                    .Fields("照会内容").Value = "市町村"
+                    .Fields("照会内容").Value = cdz_GSM.pffs_SyokaiNaiyo()
                     ' Only 0 and 1 are mapped. Any other value leaves 承認状況 unset.
                     Select Case vmo_rsGouMei.Fields("報告状況").Value
                         Case 0

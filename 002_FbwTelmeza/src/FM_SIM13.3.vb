@@ -205,7 +205,7 @@ Partial Friend Class FM_SIM13
 					lo_DstFld.Value = VB6.Format(Now, "hh:nn")
 
 					lo_DstFld = .Fields("照会内容")
-                    lo_DstFld.Value = "市町村" ' 市町村名
+                    lo_DstFld.Value = pffs_SyokaiNaiyo()
 					
 					' 0 shows 未済 and 1 shows 済; any other status leaves 承認状況 unset.
 					Select Case vmo_rsGouMei.Fields("報告状況").Value

@@ -663,6 +663,11 @@ PF_ERR:
         Return 255
     End Function
 
+    '合計報告一覧（Ｗ合計報告表示TBL）の照会内容。Kyuyo の cdz_GOM が同じ名前で利用者の照会内容（vgs_FuriSyu）を返す
+    Public Function pffs_SyokaiNaiyo() As String
+        Return "市町村"
+    End Function
+
     Public Sub pfss_GSM_Update(ByRef Wk_Form As Form)
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "開始")
 

@@ -1,0 +1,38 @@
+' 合計報告のプリント: 結果画面 FM_IKM11（= FM_SIM12）のプリントは利用者の照会内容で合計報告一覧（AR_IK008）を印刷する
+Imports System.IO
+Imports Fbw_Kyuyo
+Imports Fbw_Kyuyo.My.MyProject
+
+Public Class TotalReportPrintTests
+
+    Private ReadOnly DbFile As String = NewFilesDb()
+
+    ' 賞与振込の合計報告を承認した結果画面でプリントすると、賞与振込の行が振込指定日と総合計付きで載る
+    <Fact>
+    Public Sub ApprovedBonusReportPrintsItsRow()
+        Dim home As String = Path.Combine(Path.GetDirectoryName(DbFile), "001")
+        Directory.CreateDirectory(Path.Combine(home, Now.ToString("yyyyMMdd")))
+        File.WriteAllLines(Path.Combine(home, Now.ToString("yyyyMMdd"), "23_000000000.dat"), {
+            "1120" & "0000012345" & "ABC SHOJI".PadRight(40) & "0628" & "0009" & "FBW BANK".PadRight(15) & "123" & "HONTEN".PadRight(15) & "1" & "1234567" & Space(17),
+            "8" & "000001" & "000000300000" & Space(101)})
+        Forms.FM_KYM01.Show()
+        Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
+        Dim f As FM_IKM08 = Forms.FM_IKM08
+        f.ocob_Sikibetu.SelectedIndex = 0
+        f.ocbo_Toho.SelectedIndex = 0
+        f.ocob_Kaisya.SelectedIndex = 0
+        f.ocob_Syokai.SelectedIndex = 1     '賞与振込
+        f.otxt_Ansyo.Text = "111111"
+        Click(f, "ocsc_Access_0_Click")
+        Dim l As FM_SIM10 = Forms.FM_SIM10
+        l.otxt_DataNo.Text = "1"
+        l.otxt_Tusin.Text = "111111"
+        l.otxt_Syonin.Text = "333333"
+        Click(l, "ocsc_Access_0_Click")
+        Click(Forms.FM_SIM12, "ossc_TotalReport_0_Click")
+        Dim text As String = Printed()
+        Assert.Contains("賞与振込 0000012345 ABC SHOJI FBW BANK HONTEN 普通 1234567 06/28 1 300,000 済", text)
+        Assert.Contains("合計 1件 300,000円", text)
+    End Sub
+
+End Class
