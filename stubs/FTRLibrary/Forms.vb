@@ -9,24 +9,60 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
         ' (Mono の DataGridView は後から来たデータの列を DataPropertyName の列に結び付けないため)。
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             pnss_BindGrids(Me)
+            pnss_ClipCaptions(Me)
             MyBase.OnLoad(e)
         End Sub
 
         ' モーダル表示。Mono は閉じたときにしか他の画面を使用可に戻さないので、Hide で終わるダイアログの後も
-        ' 表示前に使用可だった画面を使用可に戻す。
+        ' 表示前に使用可だった画面を使用可に戻す。Windows のとおり前回の DialogResult は消して表示し、
+        ' 表示中に Dispose された画面は ShowDialog が戻るときに捨てる。
         Public Shadows Function ShowDialog() As DialogResult
             Dim enabledForms As New List(Of Form)
             For Each frm As Form In Application.OpenForms
                 If frm.Enabled Then enabledForms.Add(frm)
             Next
+            Me.DialogResult = DialogResult.None
             Try
                 Return MyBase.ShowDialog()
             Finally
                 For Each frm As Form In enabledForms
                     If Not frm.IsDisposed Then frm.Enabled = True
                 Next
+                If m_DisposeAfterDialog Then Me.Dispose()
             End Try
         End Function
+
+        ' 表示中のモーダル画面の Dispose は、隠して ShowDialog が戻るまで待つ (Mono は表示中に捨てられた画面の
+        ' ShowDialog から、その後の DoEvents が終わりの知らせを取ってしまうと戻らない)。
+        Private m_DisposeAfterDialog As Boolean
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Me.Modal Then
+                m_DisposeAfterDialog = True
+                Me.Hide()
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        ' Windows は使用不可の画面も Close で閉じる (Mono は使用不可の画面の WM_CLOSE を捨てる)。
+        Public Shadows Sub Close()
+            Dim enabled As Boolean = Me.Enabled
+            Me.Enabled = True
+            MyBase.Close()
+            If Not Me.IsDisposed Then Me.Enabled = enabled
+        End Sub
+
+        ' Windows はモーダル画面を Hide や DialogResult で終えるとき CloseReason.None を渡す (Mono は UserClosing)。
+        ' 表示中の画面の × と Close は UserClosing のまま。
+        Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
+            If Me.Modal AndAlso e.CloseReason = CloseReason.UserClosing AndAlso (Not Me.Visible OrElse Me.DialogResult <> DialogResult.None) Then
+                Dim args As New FormClosingEventArgs(CloseReason.None, e.Cancel)
+                MyBase.OnFormClosing(args)
+                e.Cancel = args.Cancel
+            Else
+                MyBase.OnFormClosing(e)
+            End If
+        End Sub
 
         Private Shared Sub pnss_BindGrids(ByVal parent As Control)
             For Each ctl As Control In parent.Controls
@@ -41,6 +77,19 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
                                                          End Sub
                 End If
                 pnss_BindGrids(ctl)
+            Next
+        End Sub
+
+        ' Mono は文字の１行が入りきらない Label・ボタンには何も描かない (Label の StringFormat の LineLimit、
+        ' ボタンの TextFormatFlags.TextBoxControl)。Windows のとおり、入りきらない行も切って描かせる。
+        Private Shared Sub pnss_ClipCaptions(ByVal parent As Control)
+            Dim labelFormat As Reflection.FieldInfo = GetType(Label).GetField("string_format", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim buttonFlags As Reflection.FieldInfo = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            For Each ctl As Control In parent.Controls
+                Dim format As StringFormat = If(TypeOf ctl Is Label AndAlso labelFormat IsNot Nothing, TryCast(labelFormat.GetValue(ctl), StringFormat), Nothing)
+                If format IsNot Nothing Then format.FormatFlags = format.FormatFlags And Not StringFormatFlags.LineLimit
+                If TypeOf ctl Is ButtonBase AndAlso buttonFlags IsNot Nothing Then buttonFlags.SetValue(ctl, CType(buttonFlags.GetValue(ctl), TextFormatFlags) And Not TextFormatFlags.TextBoxControl)
+                pnss_ClipCaptions(ctl)
             Next
         End Sub
 
