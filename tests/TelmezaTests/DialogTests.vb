@@ -28,8 +28,11 @@ Public Class DialogTests
                                      Console.Error.WriteLine("TransferReturnsToTheList: ShowDialog of FM_SIS07 never returned")
                                      Environment.Exit(1)
                                  End Sub)
-        Run(f, "ocsc_ToolButton_Click", 8)
-        returned.Set()
+        Try
+            Run(f, "ocsc_ToolButton_Click", 8)
+        Finally
+            returned.Set()
+        End Try
         Assert.Equal("転送済", f.odbg_Ichiran.Rows(0).Cells("CS転送状態内容").Value)
     End Sub
 
