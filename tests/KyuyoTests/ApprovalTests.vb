@@ -1,4 +1,5 @@
-' 合計報告の承認: 結果画面 FM_IKM09（= FM_SIM10）からの承認は報告の種別とその承認のサービスでセンターへ行く
+' 合計報告の承認: 結果画面 FM_IKM09（= FM_SIM10）からの承認は報告の種別とその承認のサービスでセンターへ行き、
+' 承認後の結果画面 FM_IKM11（= FM_SIM12）のプリントは利用者の照会内容で合計報告一覧（AR_IK008）を印刷する
 Imports System.IO
 Imports Fbw_Kyuyo
 Imports Fbw_Kyuyo.My.MyProject
@@ -7,7 +8,8 @@ Public Class ApprovalTests
 
     Private ReadOnly DbFile As String = NewFilesDb()
 
-    ' 賞与ファイルの合計報告を照会して承認すると、センターの承認記録は種別 12 とサービス 235（照会 234 の次）
+    ' 賞与ファイルの合計報告を照会して承認すると、センターの承認記録は種別 12 とサービス 235（照会 234 の次）。
+    ' 結果画面のプリントには賞与振込の行が振込指定日と総合計付きで載る
     <Fact>
     Public Sub BonusReportIsApprovedAsBonus()
         Dim home As String = Path.Combine(Path.GetDirectoryName(DbFile), "001")
@@ -32,6 +34,10 @@ Public Class ApprovalTests
         Dim approval As String = File.ReadAllLines(Path.Combine(home, "承認.txt")).Single()
         Assert.StartsWith("112", approval)
         Assert.EndsWith(" 235", approval)
+        Click(Forms.FM_SIM12, "ossc_TotalReport_0_Click")
+        Dim text As String = Printed()
+        Assert.Contains("賞与振込 0000012345 ABC SHOJI FBW BANK HONTEN 普通 1234567 06/28 1 300,000 済", text)
+        Assert.Contains("合計 1件 300,000円", text)
         Click(f, "ocsc_Access_0_Click")     '承認の後の合計報告は承認済
         Assert.Equal("1", CStr(Scalar(DbFile, "SELECT 報告状況 FROM 合計報告TBL")))
     End Sub
