@@ -389,11 +389,11 @@ Public Class JobTests
         Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
     End Sub
 
-    ''' <summary>送信済みの1ファイル（給与3件 4,500円）をセンターに置き、照会タブ（FM_SIM06）で全明細を照会する。</summary>
-    Private Function Inquire() As FM_SIM07
+    ''' <summary>送信済みの1ファイル（市町村 code に給与3件 4,500円）をセンターに置き、照会タブ（FM_SIM06）で全明細を照会する。</summary>
+    Friend Function Inquire(Optional ByVal code As Integer = 131016) As FM_SIM07
         Centres()
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
-        Send(AddFile("A", 2, "1", {131016, 3, 4500}))
+        Send(AddFile("A", 2, "1", {code, 3, 4500}))
         Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
         Dim q As FM_SIM06 = Forms.FM_SIM06
         q.ocbo_Center.SelectedIndex = 0

@@ -25,17 +25,7 @@ Public Class WrongResultTests
     <Fact>
     Public Sub InquiryDetailShowsMunicipalityCodeWithLeadingZero()
         Boot()
-        Centres()
-        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,支店コード,科目コード,口座番号) VALUES ('1','00000000000001','0009','001',1,'0000012345')")
-        Send(AddFile("A", 2, "1", {11002, 3, 4500}))
-        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
-        Dim q As FM_SIM06 = Forms.FM_SIM06
-        q.ocbo_Center.SelectedIndex = 0
-        q.ocbo_TouCenter.SelectedIndex = 0
-        q.ocbo_How.SelectedIndex = 1
-        q.otxt_TsuushinPass.Text = "111111"
-        q.otxt_SoushinPass.Text = "222222"
-        Run(q, "ocsc_ToolButton_Click", 0)
+        Call New JobTests().Inquire(11002)
         Run(Forms.FM_SIM07, "ocsc_ToolButton_Click", 0)
         Assert.Equal("011002", Forms.FM_SIM08.odbg_Ichiran.Rows(0).Cells("市町村コード").FormattedValue)
     End Sub
