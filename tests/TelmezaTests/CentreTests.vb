@@ -37,13 +37,7 @@ Public Class CentreTests
         Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
         Sql("UPDATE 個税HTTBL SET 委託者コード=CASE ファイル識別番号 WHEN " & a & " THEN '0000077777' ELSE '0000088888' END")
         Send(a, b)
-        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
-        Dim t As FM_SIM09 = Forms.FM_SIM09
-        t.ocob_Sikibetu.SelectedIndex = 0
-        t.ocbo_Toho.SelectedIndex = 0
-        t.ocob_Kaisya.SelectedIndex = 1
-        t.otxt_Ansyo.Text = "111111"
-        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        AskTotalReport(1)
         Assert.Equal("0000088888|0009|ﾃｽﾄｷﾞﾝｺｳ|001|ﾎﾝﾃﾝ|2|00011223|2000", Sql("SELECT 委託者コード||'|'||仕向銀行コード||'|'||仕向銀行名||'|'||仕向支店コード||'|'||仕向支店名||'|'||預金種目||'|'||口座番号||'|'||合計報告金額 FROM 合計報告TBL"))
         Assert.Empty(Stray)
     End Sub

@@ -117,6 +117,17 @@ Friend Module Tm
         File.WriteAllLines(Path.Combine(cdz_Common.vgs_CenterPath, "centers.txt"), {"1,00000000000001,111111,222222,333333", "5,00000000000001,111111,222222,333333"})
     End Sub
 
+    ''' <summary>合計報告タブ（FM_SIM09）で、会社コード一覧の company 番目の会社の合計報告対象を照会する。</summary>
+    Friend Sub AskTotalReport(ByVal company As Integer)
+        Run(Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
+        Dim t As FM_SIM09 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM09
+        t.ocob_Sikibetu.SelectedIndex = 0
+        t.ocbo_Toho.SelectedIndex = 0
+        t.ocob_Kaisya.SelectedIndex = company
+        t.otxt_Ansyo.Text = "111111"
+        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+    End Sub
+
     ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
     Friend Function Send(ParamArray files() As Integer) As String()
         Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
@@ -473,13 +484,7 @@ Public Class JobTests
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
         Sql("INSERT INTO 会社コードTBL VALUES (1,'1234567890','TEST')")
         Send(AddFile("A", 2, "1", {131016, 3, 4500}))
-        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
-        Dim t As FM_SIM09 = Forms.FM_SIM09
-        t.ocob_Sikibetu.SelectedIndex = 0
-        t.ocbo_Toho.SelectedIndex = 0
-        t.ocob_Kaisya.SelectedIndex = 0
-        t.otxt_Ansyo.Text = "111111"
-        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        AskTotalReport(0)
         Return Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Visible AndAlso (TypeOf f Is FM_SIM10 OrElse TypeOf f Is FM_SIM11))
     End Function
 

@@ -54,13 +54,7 @@ Public Class WrongResultTests
         Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
         Sql("UPDATE 個税HTTBL SET 納期限='260810'")
         Send(AddFile("A", 2, "1", {131016, 1, 1000}), b)
-        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 5)
-        Dim t As FM_SIM09 = Forms.FM_SIM09
-        t.ocob_Sikibetu.SelectedIndex = 0
-        t.ocbo_Toho.SelectedIndex = 0
-        t.ocob_Kaisya.SelectedIndex = 0
-        t.otxt_Ansyo.Text = "111111"
-        Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
+        AskTotalReport(0)
         Assert.Empty(Stray)
         Assert.True(Forms.FM_SIM10.Visible)
     End Sub
