@@ -519,7 +519,9 @@ Public Class JobTests
         Run(r, "ossc_TotalReport_0_Click", Nothing, EventArgs.Empty)
         Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath, "AR_IK008_*").Single())
         Assert.Contains("ﾃｽﾄ ｼｮｳｼﾞ", text)
-        Assert.Contains("4,500", text)
+        Assert.Contains("振込依頼人名", text)        '欄の見出し、年からの納期限、総合計
+        Assert.Contains("26/07/10", text)
+        Assert.Contains("合計 1件 4,500円", text)
         Assert.Empty(Stray)
     End Sub
 
@@ -541,11 +543,12 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J8: プリント（全明細）は AR_SI001 に納付先ごとの行と合計を印字する
+    ' J8: プリント（全明細）は AR_SI001 に選んだファイルの納付先ごとの行と合計を印字する
     <Fact>
     Public Sub J8_PrintDetailList()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
+        AddFile("BB", 1, "1", {12025, 1, 500})
         Dim f As FM_SIM01 = Forms.FM_SIM01
         f.Show()
         Pick(f.odbg_Ichiran, "ファイル識別番号", a)
@@ -554,6 +557,7 @@ Public Class JobTests
         Dim text As String = File.ReadAllText(Directory.GetFiles(cdz_Common.vgs_PrintPath).Single())
         Assert.Contains("131016", text)
         Assert.Contains("011002", text)
+        Assert.DoesNotContain("012025", text)      '選んだファイルの納付先だけ
         Assert.Contains("3,000", text)
     End Sub
 End Class
