@@ -5,7 +5,7 @@ Imports Fbw_Kyuyo.My.MyProject
 
 Public Class ReuseTests
 
-    ' [7003] は はい/いいえ の問い: Silent の既定の答え（はい）で、夏季は作成中（1）に戻り詳細画面が開く
+    ' [7003] は はい/いいえ の問い: Silent の既定の答え（はい）で、ファイルは作成中（1）に戻り詳細画面が開く
     <Fact>
     Public Sub EditOfSentFileReusesItOnYes()
         RunSql(NewFilesDb(), "UPDATE 振込HTTBL SET 処理状態 = 4 WHERE ファイル識別番号 = 2")
