@@ -14,14 +14,12 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
         End Sub
 
         ' モーダル表示。Mono は閉じたときにしか他の画面を使用可に戻さないので、Hide で終わるダイアログの後も
-        ' 表示前に使用可だった画面を使用可に戻す。Windows のとおり前回の DialogResult は消して表示し、
-        ' 表示中に Dispose された画面は ShowDialog が戻るときに捨てる。
+        ' 表示前に使用可だった画面を使用可に戻す。表示中に Dispose された画面は ShowDialog が戻るときに捨てる。
         Public Shadows Function ShowDialog() As DialogResult
             Dim enabledForms As New List(Of Form)
             For Each frm As Form In Application.OpenForms
                 If frm.Enabled Then enabledForms.Add(frm)
             Next
-            Me.DialogResult = DialogResult.None
             Try
                 Return MyBase.ShowDialog()
             Finally
@@ -52,10 +50,10 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             If Not Me.IsDisposed Then Me.Enabled = enabled
         End Sub
 
-        ' Windows はモーダル画面を Hide や DialogResult で終えるとき CloseReason.None を渡す (Mono は UserClosing)。
+        ' Windows はモーダル画面を Hide で終えるとき CloseReason.None を渡す (Mono は UserClosing)。
         ' 表示中の画面の × と Close は UserClosing のまま。
         Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
-            If Me.Modal AndAlso e.CloseReason = CloseReason.UserClosing AndAlso (Not Me.Visible OrElse Me.DialogResult <> DialogResult.None) Then
+            If Me.Modal AndAlso e.CloseReason = CloseReason.UserClosing AndAlso Not Me.Visible Then
                 Dim args As New FormClosingEventArgs(CloseReason.None, e.Cancel)
                 MyBase.OnFormClosing(args)
                 e.Cancel = args.Cancel
