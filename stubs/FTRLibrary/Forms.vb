@@ -11,6 +11,20 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             pnss_BindGrids(Me)
             pnss_ClipCaptions(Me)
             MyBase.OnLoad(e)
+            m_Loaded = True
+        End Sub
+
+        ' Windows は最初の表示で Load の後に VisibleChanged を出す (画面はそこで一覧を読む)。Mono は Load の中で
+        ' Visible を切り替えた画面には、時により Load の後に出さない: そのときはここで一度出す。
+        Private m_Loaded As Boolean
+        Private m_ShownAfterLoad As Boolean
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            If m_Loaded AndAlso Me.Visible Then m_ShownAfterLoad = True
+            MyBase.OnVisibleChanged(e)
+        End Sub
+        Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+            MyBase.SetVisibleCore(value)
+            If value AndAlso m_Loaded AndAlso Me.Visible AndAlso Not m_ShownAfterLoad Then OnVisibleChanged(EventArgs.Empty)
         End Sub
 
         ' モーダル表示。Mono は閉じたときにしか他の画面を使用可に戻さないので、Hide で終わるダイアログの後も
@@ -80,9 +94,9 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
 
         ' Mono は文字の１行が入りきらない Label・ボタンには何も描かない (Label の StringFormat の LineLimit、
         ' ボタンの TextFormatFlags.TextBoxControl)。Windows のとおり、入りきらない行も切って描かせる。
+        Private Shared ReadOnly labelFormat As Reflection.FieldInfo = GetType(Label).GetField("string_format", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Private Shared ReadOnly buttonFlags As Reflection.FieldInfo = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Private Shared Sub pnss_ClipCaptions(ByVal parent As Control)
-            Dim labelFormat As Reflection.FieldInfo = GetType(Label).GetField("string_format", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-            Dim buttonFlags As Reflection.FieldInfo = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
             For Each ctl As Control In parent.Controls
                 Dim format As StringFormat = If(TypeOf ctl Is Label AndAlso labelFormat IsNot Nothing, TryCast(labelFormat.GetValue(ctl), StringFormat), Nothing)
                 If format IsNot Nothing Then format.FormatFlags = format.FormatFlags And Not StringFormatFlags.LineLimit
