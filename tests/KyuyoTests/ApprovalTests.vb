@@ -17,12 +17,7 @@ Public Class ApprovalTests
         File.WriteAllLines(Path.Combine(home, Now.ToString("yyyyMMdd"), "23_000000000.dat"), {
             "1120" & "0000012345" & "ABC SHOJI".PadRight(40) & "0628" & "0009" & "FBW BANK".PadRight(15) & "123" & "HONTEN".PadRight(15) & "1" & "1234567" & Space(17),
             "8" & "000001" & "000000300000" & Space(101)})
-        Forms.FM_KYM01.Show()
-        Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
-        Dim f As FM_IKM08 = Forms.FM_IKM08
-        f.ocob_Sikibetu.SelectedIndex = 0
-        f.ocbo_Toho.SelectedIndex = 0
-        f.ocob_Kaisya.SelectedIndex = 0
+        Dim f As FM_IKM08 = TotalReportScreen()
         f.ocob_Syokai.SelectedIndex = 1     '賞与振込
         f.otxt_Ansyo.Text = "111111"
         Click(f, "ocsc_Access_0_Click")

@@ -41,6 +41,17 @@ Friend Module Kyuyo
         AddHandler Application.Idle, h
     End Sub
 
+    ''' <summary>一覧から合計報告（FM_IKM08）を開き、センター・当方・会社コードの最初を選ぶ。</summary>
+    Function TotalReportScreen() As Fbw_Kyuyo.FM_IKM08
+        Fbw_Kyuyo.My.MyProject.Forms.FM_KYM01.Show()
+        Click(Fbw_Kyuyo.My.MyProject.Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
+        Dim f As Fbw_Kyuyo.FM_IKM08 = Fbw_Kyuyo.My.MyProject.Forms.FM_IKM08
+        f.ocob_Sikibetu.SelectedIndex = 0
+        f.ocbo_Toho.SelectedIndex = 0
+        f.ocob_Kaisya.SelectedIndex = 0
+        Return f
+    End Function
+
     ''' <summary>SQL 文を順にデータベースファイルへ流す（テストの入力データ）。</summary>
     Sub RunSql(ByVal file As String, ByVal ParamArray statements() As String)
         Using con As New SqliteConnection("Data Source=" & file)

@@ -121,12 +121,7 @@ Public Class SendTests
     <InlineData(True, "FM_SIM11")>
     Public Sub J17_TotalReportFillsTableAndOpensResultScreen(ByVal dates As Boolean, ByVal result As String)
         CentreHasSalaryFile()
-        Forms.FM_KYM01.Show()
-        Click(Forms.FM_KYM01, "ocmd_GamenStatus_5_Click")
-        Dim f As FM_IKM08 = Forms.FM_IKM08
-        f.ocob_Sikibetu.SelectedIndex = 0
-        f.ocbo_Toho.SelectedIndex = 0
-        f.ocob_Kaisya.SelectedIndex = 0
+        Dim f As FM_IKM08 = TotalReportScreen()
         If dates Then
             f.otxt_SiteiTuki.Text = "4" : f.otxt_SiteiBi.Text = "25"
             f.otxt_SosinTuki.Text = CStr(Today.Month) : f.otxt_SosinBi.Text = CStr(Today.Day)
