@@ -4,6 +4,7 @@ Imports Mono.Data.Sqlite
 ' The program's forms keep one default instance each and share the module globals (cdz_Common),
 ' so the tests of this assembly run one after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: KyuyoTests.StrayMessageBoxes>
 
 ''' <summary>
 ''' テストから画面を動かす：画面自身のハンドラーを名前で呼び、モーダル画面には画面のボタン処理で答える。
@@ -109,6 +110,11 @@ Friend Module Kyuyo
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If f.GetType().Assembly Is GetType(Fbw_Kyuyo.FM_KYM01).Assembly Then f.Dispose()    '共有の起動画面 FM_KYM02.start_form は残す
         Next
+        ' 起動テストの ExitThread は開いている画面を捨てる: 画面が共有で持つ起動画面・並べ替え画面を作り直す
+        If Fbw_Kyuyo.FM_KYM02.start_form.IsDisposed Then Fbw_Kyuyo.FM_KYM02.start_form = New FTRLibrary.PCBank.FBWCommon.FMZ_0001
+        If Fbw_Kyuyo.FM_KYM03.start_form.IsDisposed Then Fbw_Kyuyo.FM_KYM03.start_form = New FTRLibrary.PCBank.FBWCommon.FMZ_0001
+        Dim sortForm As FieldInfo = GetType(Fbw_Kyuyo.FM_KYM02).GetField("sortForm", Members)
+        If DirectCast(sortForm.GetValue(Nothing), Form).IsDisposed Then sortForm.SetValue(Nothing, New FTRLibrary.PCBank.FBWCommon.FMZ_0005(1))
         Dim file As String = TestDb.NewMainDb()
         RunSql(file, "INSERT INTO 口座名義TBL VALUES (1,'0001','001','0009','FBW BANK','FBW銀行','123','HONTEN','本店',1,'0001234567','ABC SHOJI','ABC商事')",
                   "INSERT INTO 会社コードTBL VALUES (1,'0000012345','月次')",
@@ -129,3 +135,31 @@ Friend Module Kyuyo
         Return String.Join(vbLf, IO.Directory.GetFiles(folder).OrderBy(Function(f) f).Select(Function(f) IO.File.ReadAllText(f)))
     End Function
 End Module
+
+''' <summary>
+''' 思わぬ MsgBox（画面の Catch が出す）はテストを待たせずに閉じ、そのテストを中身とともに失敗にする。
+''' </summary>
+Public Class StrayMessageBoxes
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+    Private Shared ReadOnly Stray As New List(Of String)
+    Private Shared Guarded As Boolean
+
+    Public Overrides Sub Before(ByVal methodUnderTest As MethodInfo)
+        If Not Guarded Then AddHandler Application.Idle, AddressOf CloseStrayBoxes
+        Guarded = True
+        Stray.Clear()
+    End Sub
+
+    Public Overrides Sub After(ByVal methodUnderTest As MethodInfo)
+        Assert.Empty(Stray)
+    End Sub
+
+    Private Shared Sub CloseStrayBoxes(ByVal s As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Stray.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
+End Class
