@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ' The program's forms keep one default instance each and share the module globals (cdz_Common),
@@ -135,31 +135,3 @@ Friend Module Kyuyo
         Return String.Join(vbLf, IO.Directory.GetFiles(folder).OrderBy(Function(f) f).Select(Function(f) IO.File.ReadAllText(f)))
     End Function
 End Module
-
-''' <summary>
-''' 思わぬ MsgBox（画面の Catch が出す）はテストを待たせずに閉じ、そのテストを中身とともに失敗にする。
-''' </summary>
-Public Class StrayMessageBoxes
-    Inherits Xunit.Sdk.BeforeAfterTestAttribute
-    Private Shared ReadOnly Stray As New List(Of String)
-    Private Shared Guarded As Boolean
-
-    Public Overrides Sub Before(ByVal methodUnderTest As MethodInfo)
-        If Not Guarded Then AddHandler Application.Idle, AddressOf CloseStrayBoxes
-        Guarded = True
-        Stray.Clear()
-    End Sub
-
-    Public Overrides Sub After(ByVal methodUnderTest As MethodInfo)
-        Assert.Empty(Stray)
-    End Sub
-
-    Private Shared Sub CloseStrayBoxes(ByVal s As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If f.GetType().Name = "MessageBoxForm" Then
-                Stray.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                f.Close()
-            End If
-        Next
-    End Sub
-End Class

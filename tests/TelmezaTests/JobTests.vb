@@ -7,22 +7,14 @@ Imports FTRLibrary.PCBank.FBWCommon
 Imports Fbw_Telmeza
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TelmezaTests.StrayMessageBoxes>
 
 ''' <summary>共通の下ごしらえ: DBの作成、起動処理、行の投入、画面の非公開処理の呼び出し。</summary>
 Friend Module Tm
     Friend Db As String
-    ''' <summary>思わぬ MsgBox（画面の Catch が出す）は閉じて中身を残す。テストは Stray が空であることを確かめる。</summary>
-    Friend Stray As New List(Of String)
+    ''' <summary>思わぬ MsgBox（画面の Catch が出す、StrayMessageBoxes が閉じる）と処理されない例外の中身。テストは Stray が空であることを確かめる。</summary>
+    Friend ReadOnly Stray As List(Of String) = StrayMessageBoxes.Stray
     Private Guarded As Boolean
-
-    Private Sub CloseStrayBoxes(ByVal s As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If f.GetType().Name = "MessageBoxForm" Then
-                Stray.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                f.Close()
-            End If
-        Next
-    End Sub
 
     ''' <summary>設定の作業フォルダ（Data）に出荷スクリプトの新しいDBを置き、Main と同じ順に起動処理を通す（画面は出さない）。</summary>
     Friend Sub Boot()
@@ -42,7 +34,6 @@ Friend Module Tm
         Db = Path.Combine(bin, "Data", "FBW.mdb")
         File.Copy(TestDb.NewMainDb(), Db)
         If Not Guarded Then
-            AddHandler Application.Idle, AddressOf CloseStrayBoxes
             AddHandler Application.ThreadException, Sub(o, ea) Stray.Add(ea.Exception.ToString())
             Guarded = True
         End If
