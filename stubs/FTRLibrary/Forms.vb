@@ -11,20 +11,6 @@ Namespace Global.FTRLibrary.PCBank.FBWCommon
             pnss_BindGrids(Me)
             pnss_ClipCaptions(Me)
             MyBase.OnLoad(e)
-            m_Loaded = True
-        End Sub
-
-        ' Windows は最初の表示で Load の後に VisibleChanged を出す (画面はそこで一覧を読む)。Mono は Load の中で
-        ' Visible を切り替えた画面には、時により Load の後に出さない: そのときはここで一度出す。
-        Private m_Loaded As Boolean
-        Private m_ShownAfterLoad As Boolean
-        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
-            If m_Loaded AndAlso Me.Visible Then m_ShownAfterLoad = True
-            MyBase.OnVisibleChanged(e)
-        End Sub
-        Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
-            MyBase.SetVisibleCore(value)
-            If value AndAlso m_Loaded AndAlso Me.Visible AndAlso Not m_ShownAfterLoad Then OnVisibleChanged(EventArgs.Empty)
         End Sub
 
         ' モーダル表示。Mono は閉じたときにしか他の画面を使用可に戻さないので、Hide で終わるダイアログの後も
