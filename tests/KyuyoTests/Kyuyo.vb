@@ -1,4 +1,4 @@
-﻿Imports System.Reflection
+Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ' The program's forms keep one default instance each and share the module globals (cdz_Common),

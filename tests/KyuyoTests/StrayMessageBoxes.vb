@@ -1,4 +1,4 @@
-﻿' 思わぬ MsgBox の見張り: 両テストプロジェクトがアセンブリ属性として付ける（TelmezaTests はこのファイルを取り込む）。
+' 思わぬ MsgBox の見張り: 両テストプロジェクトがアセンブリ属性として付ける（TelmezaTests はこのファイルを取り込む）。
 Imports System.Linq
 Imports System.Reflection
 
