@@ -119,6 +119,22 @@ Friend Module Tm
         Run(t, "ocsc_Access_0_Click", Nothing, EventArgs.Empty)
     End Sub
 
+    ''' <summary>送信済みの1ファイル（市町村 code に給与3件 4,500円）をセンターに置き、照会タブ（FM_SIM06）で全明細を照会する。</summary>
+    Friend Function Inquire(Optional ByVal code As Integer = 131016) As FM_SIM07
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        Send(AddFile("A", 2, "1", {code, 3, 4500}))
+        Run(Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
+        Dim q As FM_SIM06 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM06
+        q.ocbo_Center.SelectedIndex = 0
+        q.ocbo_TouCenter.SelectedIndex = 0
+        q.ocbo_How.SelectedIndex = 1
+        q.otxt_TsuushinPass.Text = "111111"
+        q.otxt_SoushinPass.Text = "222222"
+        Run(q, "ocsc_ToolButton_Click", 0)
+        Return Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM07
+    End Function
+
     ''' <summary>送信タブ（FM_SIM05）でファイルを選び、暗証とサイクル番号を入れて送信する。センターが受けた記録を返す。</summary>
     Friend Function Send(ParamArray files() As Integer) As String()
         Dim f As FM_SIM01 = Global.Fbw_Telmeza.My.MyProject.Forms.FM_SIM01
@@ -390,22 +406,6 @@ Public Class JobTests
         Assert.Equal({"AR_TU002", "AR_TU004"}, printed.Select(Function(p) p.Substring(0, 8)).OrderBy(Function(n) n))
         Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
     End Sub
-
-    ''' <summary>送信済みの1ファイル（市町村 code に給与3件 4,500円）をセンターに置き、照会タブ（FM_SIM06）で全明細を照会する。</summary>
-    Friend Function Inquire(Optional ByVal code As Integer = 131016) As FM_SIM07
-        Centres()
-        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
-        Send(AddFile("A", 2, "1", {code, 3, 4500}))
-        Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
-        Dim q As FM_SIM06 = Forms.FM_SIM06
-        q.ocbo_Center.SelectedIndex = 0
-        q.ocbo_TouCenter.SelectedIndex = 0
-        q.ocbo_How.SelectedIndex = 1
-        q.otxt_TsuushinPass.Text = "111111"
-        q.otxt_SoushinPass.Text = "222222"
-        Run(q, "ocsc_ToolButton_Click", 0)
-        Return Forms.FM_SIM07
-    End Function
 
     ' J12: 照会の受信ファイル（ヘッダー・データ・トレーラー・エンド）は照会用の表の各列に入り、照会結果（FM_SIM07）が開く
     <Fact>

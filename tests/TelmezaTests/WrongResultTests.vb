@@ -25,7 +25,7 @@ Public Class WrongResultTests
     <Fact>
     Public Sub InquiryDetailShowsMunicipalityCodeWithLeadingZero()
         Boot()
-        Call New JobTests().Inquire(11002)
+        Inquire(11002)
         Run(Forms.FM_SIM07, "ocsc_ToolButton_Click", 0)
         Assert.Equal("011002", Forms.FM_SIM08.odbg_Ichiran.Rows(0).Cells("市町村コード").FormattedValue)
     End Sub
