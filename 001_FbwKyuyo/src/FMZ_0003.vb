@@ -110,6 +110,7 @@ Partial Friend Class FMZ_0003
             ocsc_ToolButton(0).Visible = False
             ocsc_ToolButton_1.Focus()
         Else
+            ocsc_ToolButton(0).Visible = True
             'フォーカス設定
             odbg_koza.Focus()
         End If
@@ -212,6 +213,7 @@ Partial Friend Class FMZ_0003
             odbg_koza.CurrentCell = odbg_koza.Rows(0).Cells(2)
             odbg_koza.CurrentCell = odbg_koza.Rows(0).Cells(1)
         End If
+        vmo_RS1.Close()
         Me.Hide()
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -273,7 +275,7 @@ Partial Friend Class FMZ_0003
         ' on it. It is left-padded to 10 digits, e.g. "1234567" becomes "0001234567".
         vgu_Com_K.vgs_KouzaNo = CType(odbg_koza.CurrentRow.Cells("口座番号").Value.PadLeft(10, "0"), String)
         vgu_Com_K.vgs_KouzaNmKanji = CType(IIf(IsDBNull(odbg_koza.CurrentRow.Cells("口座名漢字").Value), "", odbg_koza.CurrentRow.Cells("口座名漢字").Value), String)
-        vgu_Com_K.vgs_KouzaNmKana = CType(odbg_koza.CurrentRow.Cells("口座名カナ").Value, String)
+        vgu_Com_K.vgs_KouzaNmKana = CType(odbg_koza.CurrentRow.Cells("口座名カナ").Value & "", String)
         vgu_Com_K.vgs_BankKakuninCd = CType(odbg_koza.CurrentRow.Cells("銀行センター確認コード").Value, String)
         vgu_Com_K.vgs_kamokuNaiyo = CType(odbg_koza.CurrentRow.Cells("内容").Value, String)
         vgu_Com_K.vgs_TohoKakuninCd = CType(odbg_koza.CurrentRow.Cells("当方確認コード").Value & "", String)
