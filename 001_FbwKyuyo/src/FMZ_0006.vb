@@ -325,8 +325,9 @@ Friend Class FMZ_0006
         'SQL文に合致するレコードの検索
         Select Case Index
             Case 0 '"先頭明細
-                ' Only the skip count differs between the first-row search (0) and the next-row
-                ' search (1).
+                ' The first-row search starts from the top row with a skip count of 0; the
+                ' next-row search starts from the current row with a skip count of 1.
+                vl_Find.RecordPostion = 0
                 Call vl_Find.Find(i_sql, 0, FTRLibrary.mdlEnum.SearchDirectionEnum.adSearchForward)
             Case 1 '"前明細
                 Call vl_Find.Find(i_sql, 1, FTRLibrary.mdlEnum.SearchDirectionEnum.adSearchBackward)
@@ -341,7 +342,7 @@ Friend Class FMZ_0006
             If CDbl(Me.olbl_shubetu.Text) = 0 Then
                 FM_KYM02.odat_Meisai_KYM2.Position = idx
             Else
-                FM_KYM03.odat_Meisai_KYM21.Position = idx
+                FM_KYM03.vmo_rs_Orign.RecordPostion = idx
             End If
             TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
             Exit Sub
