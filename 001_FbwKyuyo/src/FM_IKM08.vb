@@ -718,7 +718,7 @@ Err_Renamed:
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "開始")
 
         ' vgo_Tusin stays open until pnss_End1 closes it. Every navigation path calls pnss_End1
-        ' before closing the form.
+        ' before closing the form, except pnss_ShowSyokai, which closes vgo_Tusin itself.
         cdz_GOM.vgo_Tusin = cdz_Common.vgo_DB.Execute("通信情報TBL")
 
         '2000/07/02 検索時、口座名義テーブルの当方センター確認コードを条件に追加する
@@ -1129,7 +1129,7 @@ Err_Renamed:
         ' False, so the caller logs ResultID "9" and no follow-up screen opens.
         Rs.Requery()
 
-        Rs.MoveFirst()
+        If Not Rs.EOF Then Rs.MoveFirst()
 
         If Rs.RecordCount <= 0 Then
             Call cdz_Common.pfss_ErrMsg(7051)
@@ -1219,6 +1219,8 @@ Err_Renamed_2:
                 cdz_GOM.vgu_GouIch.QueryName = ""
             End If
         End If
+
+        cdz_GOM.vgo_Tusin.Close()
 
         If cdz_GOM.vgu_GouIch.QueryName = "" Then
             Me.closeBtn = True
