@@ -172,7 +172,9 @@ Partial Friend Class FM_KYM01
 
             '該当ファイルが無い場合もコミット
             If rst_KYM1.RecordCount = 0 Then
+                rst_KYM1.Close()
             Else
+                rst_KYM1.Close()
 
                 ' The insert runs only when the source has detail rows; with none, the header copy
                 ' is still committed.
