@@ -351,8 +351,8 @@ Friend Class FM_KYM02
             Catch excpError As Exception
                 TraceLog.ErrorLog(cdz_Common.vgs_UserID, excpError)
                 vgo_DB.RollbackTrans()
-                ' The exception goes back to ocsc_ToolButton_Click, which only logs it. The reload
-                ' below is skipped on failure.
+                ' The exception goes back to ocsc_ToolButton_Click, which shows it and reloads. The
+                ' reload below is skipped on failure.
                 Throw excpError
             End Try
 
@@ -1004,8 +1004,8 @@ Friend Class FM_KYM02
         PCBank.FBWCommon.TraceLog.InfoLog(cdz_Common.vgs_UserID, "終了")
     End Sub
     ''' <summary>
-    ''' Both menu items and tool buttons route through here by index. Exceptions are only logged and
-    ''' never shown to the user.
+    ''' Both menu items and tool buttons route through here by index. Exceptions are logged, shown to
+    ''' the user, and the list is reloaded.
     ''' </summary>
     Private Sub ocsc_ToolButton_Click(ByRef vms_Index As Integer)
 
@@ -1103,6 +1103,12 @@ Friend Class FM_KYM02
 
         Catch excpError As Exception
             TraceLog.ErrorLog(cdz_Common.vgs_UserID, excpError)
+            MsgBox(excpError.Message)
+            Try
+                Call GridRequery()
+            Catch excpReload As Exception
+                TraceLog.ErrorLog(cdz_Common.vgs_UserID, excpReload)
+            End Try
 
         End Try
 
@@ -1391,10 +1397,11 @@ Friend Class FM_KYM02
         Dim vms_KeyAscii As Integer
 
         vms_KeyAscii = Asc(e.KeyChar)
-        e.KeyChar = Chr(vms_KeyAscii)
         If vms_KeyAscii = System.Windows.Forms.Keys.Return Then
             vms_KeyAscii = 0
+            e.Handled = True
         End If
+        e.KeyChar = Chr(vms_KeyAscii)
         PCBank.FBWCommon.TraceLog.InfoLog(cdz_Common.vgs_UserID, "終了")
     End Sub
 
