@@ -199,9 +199,8 @@ Partial Friend Class FM_KYM05
             With RirekiInfo
                 .FurikomiDate = CDate(odbg_Ichiran_KYM4.CurrentRow.Cells("振込日").Value)
                 .TotalCount = Me.odbg_Ichiran_KYM4.CurrentRow.Cells("データ送信件数").Value
-                ' Only the leading Len-1 characters of 合計金額 are converted, so the last character
-                ' is always dropped. For example, an 8-character value keeps its first 7. An empty
-                ' value makes the length argument -1.
+                ' 合計金額 holds a Decimal (a CURRENCY column), and Len of a Decimal gives its storage
+                ' size, 16, not its digits, so Left keeps the whole amount.
                 .TotalValue = CDec(Strings.Left(Me.odbg_Ichiran_KYM4.CurrentRow.Cells("合計金額").Value, _
                                               Len(odbg_Ichiran_KYM4.CurrentRow.Cells("合計金額").Value) - 1))
                 .OtherInfo = Me.odbg_Ichiran_KYM4.CurrentRow.Cells("ファイル内容").Value & "," & _
@@ -306,6 +305,7 @@ Partial Friend Class FM_KYM05
                 ' only shows state 2, so these rows drop out of the list.
                 work_rec.Fields("処理状態").Value = 9
                 work_rec.Update()
+                work_rec.Close()
                 Call pffs_Post_HTBL(11, iRow.Cells("ファイル識別番号").Value, 0)
             Next
 
