@@ -45,6 +45,7 @@ Friend Class FM_KYM07
 		' When there is no current record there is nothing to print, and the dialog is never
 		' shown.
 		If vpo_RS_Ichiran.EOF = True Then
+			otxt_CallStatus.Text = 0
             TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 			Exit Sub
 		End If
