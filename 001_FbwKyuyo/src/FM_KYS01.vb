@@ -377,6 +377,7 @@ Friend Class FM_KYS01
                         rs.Update()
                     End If
                 End If
+                rs.Close()
                 'レコードセットオブジェクトを生成
                 vms_SQL_Head = "SELECT DISTINCTROW "
                 vms_SQL_Head = vms_SQL_Head & "CS預金種目.内容, "
@@ -594,6 +595,7 @@ Friend Class FM_KYS01
             Me.ocbo_KaishaCode.Text = ""
             Me.ocbo_KaishaCode.Items.Add(Me.ocbo_KaishaCode.Text)
             '2014/02/06 --- ADD END
+            rs.Close()
             TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
             Exit Sub
         End If
@@ -1324,6 +1326,7 @@ Friend Class FM_KYS01
         Dim rs_Head As New Recordset
         Dim rs_Kyuyo_D As New Recordset
         Dim rs_kyuyo_M As New Recordset
+        Dim inTrans As Boolean = False
 
         Try
             Dim vls_SQL As String
@@ -1354,6 +1357,7 @@ Friend Class FM_KYS01
                     ' Each source file is copied and committed on its own. A failure part-way
                     ' leaves the files already copied in the merged file.
                     cdz_Common.vgo_DB.BeginTrans()
+                    inTrans = True
 
                     vls_SQL = ""
                     vls_SQL = vls_SQL & "Insert Into "
@@ -1406,6 +1410,7 @@ Friend Class FM_KYS01
                     vls_SQL = vls_SQL & "WHERE(((給賞ＤTBL.ファイル識別番号)=" & vli_FileNo & "));"
                     cdz_Common.vgo_DB.ExecuteNonQuery(vls_SQL, True)
                     cdz_Common.vgo_DB.CommitTrans()
+                    inTrans = False
                 End If
                 rs_Kyuyo_D.Close()
 
@@ -1427,7 +1432,9 @@ Friend Class FM_KYS01
             ' close the form.
             TraceLog.ErrorLog(cdz_Common.vgs_UserID, ex)
             MsgBox(ErrorToString(), MsgBoxStyle.OkOnly)
-            cdz_Common.vgo_DB.RollbackTrans()
+            If inTrans Then
+                cdz_Common.vgo_DB.RollbackTrans()
+            End If
         End Try
 
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
