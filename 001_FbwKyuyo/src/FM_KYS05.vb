@@ -7,6 +7,7 @@ Friend Partial Class FM_KYS05
     Inherits PCBank.FBWCommon.BaseForm
 
     Private vms_ToolButtonIndex As Integer
+    Private vmb_ButtonClosing As Boolean
     Private rec_ichiran_KYS42 As Recordset = New Recordset
 
 	'UPGRADE_WARNING: イベント CSCmdBtn1_0.Click は、フォーム初期化中にトリガーされることがあります。 詳しくは、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"' をクリックしてください。
@@ -22,7 +23,9 @@ Friend Partial Class FM_KYS05
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "開始")
 
         vms_ToolButtonIndex = 999
+        vmb_ButtonClosing = True
 		Me.Close()
+        vmb_ButtonClosing = False
 
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
 	End Sub
@@ -121,14 +124,16 @@ Friend Partial Class FM_KYS05
 
             '///// フォームのシステムメニューから終了処理  閉じるボタンでの終了(厳禁です！！！！) /////
             'フォームのシステムメニューから終了処理
-            Case System.Windows.Forms.CloseReason.None
+            Case System.Windows.Forms.CloseReason.UserClosing
 
-                '終了メッセージの表示
-                pfss_UnloadMSG()
+                If vmb_ButtonClosing = False Then
+                    '終了メッセージの表示
+                    pfss_UnloadMSG()
 
-                ' A close with reason None shows the message and is then refused. Every other
-                ' close reason goes ahead.
-                Cancel = True
+                    ' A user close that did not come from the close button on the form shows the
+                    ' message and is then refused. Every other close goes ahead.
+                    Cancel = True
+                End If
 
         End Select
 
