@@ -557,6 +557,13 @@ Err_Trap:
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
         MsgBox(ErrorToString())
 
+        'レコードクローズ
+        If ordr_box IsNot Nothing AndAlso Not ordr_box.IsClosed Then ordr_box.Close()
+        ors_Furidemo.Close()
+        ors_PostPM.Close()
+        ors_KyuyoD.Close()
+        ors_Kyuyo.Close()
+
         'ボックス用マスターをロールバック
         vgo_DB_BOX.RollbackTrans()
 
