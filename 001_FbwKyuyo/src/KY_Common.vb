@@ -291,6 +291,7 @@ Friend Module KY_Common
         vlo_RS2 = vgo_DB.Execute(vls_SQL2)
 
         '-----ヘッダーレコードの更新
+        Dim vlb_Committed As Boolean = False
 
         Try
             ' The header field assignments and Update are committed as one transaction. They are
@@ -306,6 +307,7 @@ Friend Module KY_Common
             vao_Header.Update()
 
             vgo_DB.CommitTrans()
+            vlb_Committed = True
 
             ' vgs_FileNO is saved before the list requery and put back after it, so the current
             ' file number is the same after the call as before.
@@ -315,7 +317,11 @@ Friend Module KY_Common
         Catch ex As Exception
             TraceLog.ErrorLog(cdz_Common.vgs_UserID, ex)
             MsgBox(ErrorToString)
-            vgo_DB.RollbackTrans()
+            If Not vlb_Committed Then
+                vgo_DB.RollbackTrans()
+            End If
+            vlo_RS2.Close()
+            vlo_RS1.Close()
             Throw ex
         End Try
 
