@@ -353,6 +353,9 @@ Module cdz_GOM
             cdz_AcRp.pfss_PrintReport(mo_Rp, RS_Tusin, "21", 0)
         End If
 
+        RS_Gokei.Close()
+        RS_Tusin.Close()
+
         Wk_Form.Enabled = Enable_Bak               'フォームの入力を有効にするか？ 2005/02/23 @自動加算 請求部 SS)
         Wk_Form.Cursor = System.Windows.Forms.Cursors.Default
 
@@ -367,6 +370,9 @@ pfss_GOM2_Update_Err:
         Wk_Form.Enabled = Enable_Bak               'フォームの入力を有効にするか？ 2005/02/23 @自動加算 請求部 SS)
         Wk_Form.Cursor = System.Windows.Forms.Cursors.Default
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+
+        If RS_Gokei IsNot Nothing Then RS_Gokei.Close()
+        If RS_Tusin IsNot Nothing Then RS_Tusin.Close()
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
@@ -569,6 +575,8 @@ pfss_GOM2_Update_Err:
         Exit Function
 
 pffs_CngAnsyo_Err:
+
+        If wk_FileNo > 0 Then FileClose(wk_FileNo)
 
         pffs_CngAnsyo = False
 
