@@ -185,7 +185,7 @@ Module cdz_PrintOut
             Wk_Form.Enabled = False     '入力制限
 
             '印刷実行開始
-            Wk_Form.Cursor = Cursors.Default    'カーソルを変更
+            Wk_Form.Cursor = Cursors.WaitCursor    'カーソルを変更
             'ヘッダー部の無い帳票のため
             'ここでカーソルを止めるとエラー時、後処理出来ないため
 
@@ -201,6 +201,7 @@ Module cdz_PrintOut
             pfss_PrintReport(report, x_rs, "", 0)
 
             Wk_Form.Enabled = oldFEnabled                         '入力制限
+            Wk_Form.Cursor = Cursors.Default        'カーソルを元に戻す
 
         Catch ex As Exception
 
