@@ -146,7 +146,7 @@ Partial Public Class AR_TU004
             ' A Null account number prints as blank.
             otxt_KozaNo.Value = ""
         ElseIf Trim(otxt_KozaNo.Value) <> "" Then
-            If IsNumeric(otxt_KozaNo) Then
+            If IsNumeric(otxt_KozaNo.Value) Then
                 ' Converting to Long drops leading zeros, e.g. "0012345" prints as 12345.
                 otxt_KozaNo.Value = CType(otxt_KozaNo.Value, Long)
             End If
