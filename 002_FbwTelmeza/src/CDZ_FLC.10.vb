@@ -87,6 +87,7 @@ Partial Module CDZ_FLC
 		End While
 
 		wis.Close()
+		wis = Nothing
 
 		' These fixed columns are set after the loop, so they replace anything the layout mapped
 		' into them.
@@ -115,14 +116,20 @@ Partial Module CDZ_FLC
 
 		wis_data.Update()
 		wis_data.Close()
+		wcon.Close()
 
 		Exit Function
-' The error text names the layout row that was current when the error was raised.
+' The error text names the layout row that was current when the error was raised, while the layout is open.
 L0:
 		pnfs_makeD_ZENtoDB77 = 5999 'SYSTEM ERROR
-		vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wis.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(wis.Fields("サイズ").Value, "000") & ")  " & wis.Fields("項目名").Value & " : " & Err.Description
-		wis.Close()
-		wis_data.Close()
+		If wis IsNot Nothing Then
+			vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wis.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(wis.Fields("サイズ").Value, "000") & ")  " & wis.Fields("項目名").Value & " : " & Err.Description
+			wis.Close()
+		Else
+			vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+		End If
+		If wis_data IsNot Nothing Then wis_data.Close()
+		If wcon IsNot Nothing Then wcon.Close()
 		PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
 
 	End Function
@@ -187,6 +194,7 @@ L0:
 		End While
 
 		wis.Close()
+		wis = Nothing
 
 		wis_data.Fields("ファイル識別番号").Value = vru_Info.DBfno          ' ファイル識別番号
 		wis_data.Fields("市町村名漢字").Value = Nothing                     ' 市町村名（漢字）
@@ -209,13 +217,19 @@ L0:
 
 		wis_data.Update()
 		wis_data.Close()
+		wcon.Close()
 
 		Exit Function
 L0:
 		pnfs_makeD_ZENtoDB87 = 5999 'SYSTEM ERROR
-		vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wis.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(wis.Fields("サイズ").Value, "000") & ")  " & wis.Fields("項目名").Value & " : " & Err.Description
-		wis.Close()
-		wis_data.Close()
+		If wis IsNot Nothing Then
+			vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wis.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(wis.Fields("サイズ").Value, "000") & ")  " & wis.Fields("項目名").Value & " : " & Err.Description
+			wis.Close()
+		Else
+			vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+		End If
+		If wis_data IsNot Nothing Then wis_data.Close()
+		If wcon IsNot Nothing Then wcon.Close()
 		PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
 
 	End Function
@@ -460,6 +474,8 @@ L4:
 		End While
 
 		wis.Close()
+		wis = Nothing
+		wcon.Close()
 
 		PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
 
@@ -470,6 +486,8 @@ L5:
 
 		vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeH_ZENtoTXT : システムエラー"
 
+		If wis IsNot Nothing Then wis.Close()
+		If wcon IsNot Nothing Then wcon.Close()
 		PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
 		PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
 
