@@ -453,6 +453,7 @@ SYSTEM_ERROR_HANDLER:
 
         Loop
         mf_RSHKHjc11.Close()
+        mf_DtaBase.Close()
 
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -464,6 +465,7 @@ SYSTEM_ERROR_HANDLER:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    " & "makeH_TXTtoZEN : システムエラー"
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
+        If Not mf_DtaBase Is Nothing Then mf_DtaBase.Close()
     End Function
 
     '''
@@ -855,6 +857,7 @@ SYSTEM_ERROR_HANDLER:
 
         Loop
         mf_RSHKHjc11.Close()
+        mf_DtaBase.Close()
 
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -867,6 +870,7 @@ SYSTEM_ERROR_HANDLER:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    " & "makeT_TXTtoZEN : システムエラー"
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
+        If Not mf_DtaBase Is Nothing Then mf_DtaBase.Close()
     End Function
 
 End Module
