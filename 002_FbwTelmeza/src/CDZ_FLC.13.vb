@@ -145,6 +145,8 @@ pnfs_makeE_TXTtoZEN_Err:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & CStr(Err.Number) & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeE_TXTtoZEN : システムエラー"
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        pnfs_CloseRsQuiet(wru_Rs)
+        pnfs_CloseDBQuiet(wru_DB)
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         Return 5999
     End Function
@@ -268,6 +270,7 @@ pnfs_makeE_TXTtoZEN_Err:
         End While
 
         wru_Rs.Close()
+        wru_Rs = Nothing
 
         wru_Rs1.Fields("種別名").Value = pnfs_GetSyubetumei(vru_Info.DBName, vru_Info.Syubetu)
         wru_Rs1.Fields("ファイル内容").Value = Nothing
@@ -314,6 +317,7 @@ pnfs_makeE_TXTtoZEN_Err:
 
         wru_Rs1.Update()
         wru_Rs1.Close()
+        wru_DB.Close()
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         Return pnfs_makeH_TXTtoDB21
@@ -324,16 +328,21 @@ pnfs_makeH_TXTtoDB21_Err:
         ' layout-row message and returns 5010 instead of 5999.
         If pnfs_makeH_TXTtoDB21 <> 5010 Then
             pnfs_makeH_TXTtoDB21 = 5999
-            ' The message names the layout field being processed when the error was raised.
-            ' Position and size are padded to 3 digits, so 7 becomes "007".
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wru_Rs.Fields("開始位置").Value, "000") & _
-                                       ",サイズ=" & VB6.Format(wru_Rs.Fields("サイズ").Value, "000") & ")  " & wru_Rs.Fields("項目名").Value & " : " & Err.Description
+            If Not wru_Rs Is Nothing Then
+                ' The message names the layout field being processed when the error was raised.
+                ' Position and size are padded to 3 digits, so 7 becomes "007".
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wru_Rs.Fields("開始位置").Value, "000") & _
+                                           ",サイズ=" & VB6.Format(wru_Rs.Fields("サイズ").Value, "000") & ")  " & wru_Rs.Fields("項目名").Value & " : " & Err.Description
 
-            wru_Rs.Close()
+                wru_Rs.Close()
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            End If
         End If
 
-        wru_Rs1.Close()
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        pnfs_CloseRsQuiet(wru_Rs1)
+        pnfs_CloseDBQuiet(wru_DB)
         Return pnfs_makeH_TXTtoDB21
 
     End Function
@@ -441,6 +450,7 @@ pnfs_makeH_TXTtoDB21_Err:
         End While
 
         wru_Rs.Close()
+        wru_Rs = Nothing
 
         wru_Rs1.Fields("ファイル識別番号").Value = vru_Info.DBfno
         wru_Rs1.Fields("被仕向銀行名漢字").Value = Nothing
@@ -506,6 +516,7 @@ pnfs_makeH_TXTtoDB21_Err:
         End If
         wru_Rs1.Update()
         wru_Rs1.Close()
+        wru_DB.Close()
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         Return pnfs_makeD_TXTtoDB21
@@ -513,12 +524,17 @@ pnfs_makeH_TXTtoDB21_Err:
 pnfs_makeD_TXTtoDB21_Err:
         ' Any runtime error returns 5999, which replaces a 104 set earlier.
         pnfs_makeD_TXTtoDB21 = 5999
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wru_Rs.Fields("開始位置").Value, "000") & _
-                                   ",サイズ=" & VB6.Format(wru_Rs.Fields("サイズ").Value, "000") & ")  " & wru_Rs.Fields("項目名").Value & " : " & Err.Description
+        If Not wru_Rs Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(wru_Rs.Fields("開始位置").Value, "000") & _
+                                       ",サイズ=" & VB6.Format(wru_Rs.Fields("サイズ").Value, "000") & ")  " & wru_Rs.Fields("項目名").Value & " : " & Err.Description
 
-        wru_Rs.Close()
-        wru_Rs1.Close()
+            wru_Rs.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        End If
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        pnfs_CloseRsQuiet(wru_Rs1)
+        pnfs_CloseDBQuiet(wru_DB)
         Return pnfs_makeD_TXTtoDB21
 
     End Function
@@ -570,5 +586,23 @@ pnfs_makeD_TXTtoDB21_Err:
     End Function
 
 #End Region
+
+    '既に閉じている場合の例外は無視する
+    Private Sub pnfs_CloseRsQuiet(ByVal vru_Rs As DB.Recordset)
+        If vru_Rs Is Nothing Then Return
+        Try
+            vru_Rs.Close()
+        Catch
+        End Try
+    End Sub
+
+    '既に閉じている場合の例外は無視する
+    Private Sub pnfs_CloseDBQuiet(ByVal vru_DB As DB.Database)
+        If vru_DB Is Nothing Then Return
+        Try
+            vru_DB.Close()
+        Catch
+        End Try
+    End Sub
 
 End Module
