@@ -173,6 +173,7 @@ Partial Module CDZ_FLC
             lngCnt = lngCnt + 1
         End While
         rs1.Close()
+        rs1 = Nothing
 
         Select Case vru_Info.Syubetu
             Case 11, 12
@@ -199,6 +200,7 @@ Partial Module CDZ_FLC
         ' Update must come before Close, or the values set above are not written.
         rs.Update()
         rs.Close()
+        rs = Nothing
 
         ''2021/8/13 明細CSV対応（追加）
         Select Case vru_Info.Syubetu
@@ -215,19 +217,25 @@ Partial Module CDZ_FLC
 
         End Select
 
+        objDB.Close()
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         Exit Function
 
-' The message names the definition row being handled when the error happened. Unlike
+' The message names the definition row being handled when the error happened, if any. Unlike
 ' pnfs_CheckZENGIN2H, this function appends to vrs_ErrMsg and keeps earlier text.
 ERR_Renamed:
         pnfs_makeT_TXTtoDB = 5999
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf & _
-                     "*エラー" & "  (開始位置=" & VB6.Format(rs1.Fields("開始位置").Value, "000") & _
-                     ",サイズ=" & VB6.Format(rs1.Fields("サイズ").Value, "000") & ")  " & rs1.Fields("項目名").Value & " : " & Err.Description
+        If rs1 IsNot Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & _
+                         "*エラー" & "  (開始位置=" & VB6.Format(rs1.Fields("開始位置").Value, "000") & _
+                         ",サイズ=" & VB6.Format(rs1.Fields("サイズ").Value, "000") & ")  " & rs1.Fields("項目名").Value & " : " & Err.Description
 
-        rs1.Close()
-        rs.Close()
+            rs1.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー" & "  " & Err.Description
+        End If
+        If rs IsNot Nothing Then rs.Close()
+        If objDB IsNot Nothing Then objDB.Close()
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -480,6 +488,7 @@ ERR_Renamed:
         End While
 
         rs.Close()
+        objDB.Close()
 
 
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -492,6 +501,7 @@ ERR_Renamed:
                      ",サイズ=" & VB6.Format(rs.Fields("サイズ").Value, "000") & ")  " & rs.Fields("項目名").Value & " : " & Err.Description
 
         rs.Close()
+        If objDB IsNot Nothing Then objDB.Close()
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
     End Function
