@@ -270,6 +270,7 @@ Partial Module CDZ_FLC
         Loop
 
 		rsMain.Close()
+		DBD.Close()
 
 		Exit Function
 
@@ -279,12 +280,21 @@ Err_Renamed: 'エラートラップ
 		' read when the error occurred.
 		pnfs_CheckZENGIN2D = 5999
 
-		vrs_ErrMsg = "*エラー  " & "(開始位置=" & VB6.Format(rsMain.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(rsMain.Fields("サイズ").Value, "000") & ")  " & rsMain.Fields("項目名").Value & " : " & VB.Err.Description
-
-		rsMain.Close()
+		If rsMain Is Nothing Then
+			vrs_ErrMsg = "*エラー  " & " : " & VB.Err.Description
+		Else
+			vrs_ErrMsg = "*エラー  " & "(開始位置=" & VB6.Format(rsMain.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(rsMain.Fields("サイズ").Value, "000") & ")  " & rsMain.Fields("項目名").Value & " : " & VB.Err.Description
+		End If
 
 		'エラーログ出力
 		PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, VB.Err.Description)
+
+		If Not rsMain Is Nothing Then
+			rsMain.Close()
+		End If
+		If Not DBD Is Nothing Then
+			DBD.Close()
+		End If
 
 	End Function
 
