@@ -200,7 +200,7 @@ Partial Module CDZ_FLC
                 vro_RS.Fields("依頼人明細").Value = vr_TORI2
                 vro_RS.Fields("付加位置").Value = 0
 
-                If IsDBNull(vr_TORI2) Then
+                If vr_TORI2 Is Nothing Then
                     vro_RS.Fields("識別コード").Value = " "
                 End If
 
@@ -211,7 +211,7 @@ Partial Module CDZ_FLC
                 vro_RS.Fields("依頼人明細").Value = vr_TORI2
                 vro_RS.Fields("付加位置").Value = 1
 
-                If IsDBNull(vr_TORI2) Then
+                If vr_TORI2 Is Nothing Then
                     vro_RS.Fields("識別コード").Value = " "
                     vro_RS.Fields("付加位置").Value = 0
                 End If
