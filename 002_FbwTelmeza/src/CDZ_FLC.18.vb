@@ -267,6 +267,7 @@ pnfs_CheckTXTinfo_Err:
             lri_index = lri_index + 1
         Loop
         lro_fsdb.Close()
+        lro_fsdb = Nothing
 
         lro_db.Fields("種別名").Value = pnfs_GetSyubetumei(vru_Info.DBName, vru_Info.Syubetu)
         lro_db.Fields("ファイル内容").Value = Nothing
@@ -311,6 +312,7 @@ pnfs_CheckTXTinfo_Err:
 
         lro_db.Update()
         lro_db.Close()
+        lro_database.Close()
         Exit Function
 
 pnfs_makeH_TXTtoDB_11_Err:
@@ -321,14 +323,23 @@ pnfs_makeH_TXTtoDB_11_Err:
             pnfs_makeH_TXTtoDB11 = 5999
             ' The item named is the layout row being read when the error was raised, with start
             ' position and size padded to three digits, e.g. 開始位置=005,サイズ=010.
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-            & "*エラー  (開始位置=" & VB6.Format(lro_fsdb.Fields("開始位置").Value, "000") _
-            & ",サイズ=" & VB6.Format(lro_fsdb.Fields("サイズ").Value, "000") & ")  " _
-            & lro_fsdb.Fields("項目名").Value & " : " & Err.Description
+            If lro_fsdb IsNot Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                & "*エラー  (開始位置=" & VB6.Format(lro_fsdb.Fields("開始位置").Value, "000") _
+                & ",サイズ=" & VB6.Format(lro_fsdb.Fields("サイズ").Value, "000") & ")  " _
+                & lro_fsdb.Fields("項目名").Value & " : " & Err.Description
 
-            lro_fsdb.Close()
+                lro_fsdb.Close()
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & Err.Description
+            End If
         End If
-        lro_db.Close()
+        If lro_db IsNot Nothing Then
+            lro_db.Close()
+        End If
+        If lro_database IsNot Nothing Then
+            lro_database.Close()
+        End If
         PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
         Exit Function
     End Function
@@ -412,6 +423,7 @@ pnfs_makeH_TXTtoDB_11_Err:
             lri_index = lri_index + 1
         Loop
         lro_fsdb.Close()
+        lro_fsdb = Nothing
 
         lro_db.Fields("種別名").Value = pnfs_GetSyubetumei(vru_Info.DBName, vru_Info.Syubetu)
         lro_db.Fields("ファイル内容").Value = Nothing
@@ -446,6 +458,7 @@ pnfs_makeH_TXTtoDB_11_Err:
 
         lro_db.Update()
         lro_db.Close()
+        lro_database.Close()
         Exit Function
 
 pnfs_makeH_TXTtoDB_91_Err:
@@ -453,14 +466,23 @@ pnfs_makeH_TXTtoDB_91_Err:
         ' is not closed again here.
         If pnfs_makeH_TXTtoDB91 <> 5010 Then
             pnfs_makeH_TXTtoDB91 = 5999
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-            & "*エラー  (開始位置=" & VB6.Format(lro_fsdb.Fields("開始位置").Value, "000") _
-            & ",サイズ=" & VB6.Format(lro_fsdb.Fields("サイズ").Value, "000") & ")  " _
-            & lro_fsdb.Fields("項目名").Value & " : " & Err.Description
+            If lro_fsdb IsNot Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                & "*エラー  (開始位置=" & VB6.Format(lro_fsdb.Fields("開始位置").Value, "000") _
+                & ",サイズ=" & VB6.Format(lro_fsdb.Fields("サイズ").Value, "000") & ")  " _
+                & lro_fsdb.Fields("項目名").Value & " : " & Err.Description
 
-            lro_fsdb.Close()
+                lro_fsdb.Close()
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & Err.Description
+            End If
         End If
-        lro_db.Close()
+        If lro_db IsNot Nothing Then
+            lro_db.Close()
+        End If
+        If lro_database IsNot Nothing Then
+            lro_database.Close()
+        End If
         PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
         Exit Function
     End Function
