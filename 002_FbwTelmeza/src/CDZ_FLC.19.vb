@@ -121,9 +121,10 @@ Partial Module CDZ_FLC
             WorkDataStartIndex = WorkDataStartIndex + 1
 
         Loop
-        ' Closed before the check, so the handler may read it only while the return value is not
-        ' 5010.
+        ' Closed and cleared before the check, so the handler may read it only while it is still
+        ' set.
         writeDBKankeku.Close()
+        writeDBKankeku = Nothing
 
         ' The 76 and 77 layouts both store 新種別コード 77. Only the 86 layout also writes 種別コード.
         writeDB.Fields("新種別コード").Value = 77
@@ -170,6 +171,7 @@ Partial Module CDZ_FLC
         writeDB.Fields("ソート順").Value = 0
         writeDB.Update()
         writeDB.Close()
+        pnfs_CloseHTXTtoDB(wrc_DB)
 
         Exit Function
 
@@ -177,7 +179,11 @@ ErrorHandler:
         ' A failed check comes after the layout recordset is closed, so keeping 5010 here skips
         ' the position message that would read it. A later error then only closes the row and
         ' logs.
-        If pnfs_makeH_TXTtoDB76 <> 5010 Then
+        If pnfs_makeH_TXTtoDB76 <> 5010 AndAlso writeDBKankeku Is Nothing Then
+            pnfs_makeH_TXTtoDB76 = 5999
+            vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  " & Err.Description
+        End If
+        If pnfs_makeH_TXTtoDB76 <> 5010 AndAlso writeDBKankeku IsNot Nothing Then
             pnfs_makeH_TXTtoDB76 = 5999
             ' Gives the failing layout row's start position and size padded to three digits, e.g.
             ' 5 and 12 become 005 and 012, plus the item name, so the bad record field can be
@@ -188,10 +194,11 @@ ErrorHandler:
             writeDBKankeku.Close()
         End If
 
-        writeDB.Close()
+        If writeDB IsNot Nothing Then writeDB.Close()
 
         ' Every pass through the handler is logged, including errors raised after a failed check.
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        pnfs_CloseHTXTtoDB(wrc_DB)
     End Function
 
     '********************************************************************************
@@ -297,6 +304,7 @@ ErrorHandler:
 
         Loop
         writeDBKankeku.Close()
+        writeDBKankeku = Nothing
 
         '種別コード
         writeDB.Fields("種別コード").Value = 76
@@ -343,13 +351,18 @@ ErrorHandler:
 
         writeDB.Update()
         writeDB.Close()
+        pnfs_CloseHTXTtoDB(wrc_DB)
 
         Exit Function
 
 ErrorHandler:
         ' As above: with 5010 already set, the layout recordset is closed and must not be read
         ' here.
-        If pnfs_makeH_TXTtoDB86 <> 5010 Then
+        If pnfs_makeH_TXTtoDB86 <> 5010 AndAlso writeDBKankeku Is Nothing Then
+            pnfs_makeH_TXTtoDB86 = 5999
+            vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  " & Err.Description
+        End If
+        If pnfs_makeH_TXTtoDB86 <> 5010 AndAlso writeDBKankeku IsNot Nothing Then
             pnfs_makeH_TXTtoDB86 = 5999
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(writeDBKankeku.Fields("開始位置").Value, "000") & _
             ",サイズ=" & VB6.Format(writeDBKankeku.Fields("サイズ").Value, "000") & ")  " & _
@@ -357,9 +370,10 @@ ErrorHandler:
             writeDBKankeku.Close()
         End If
 
-        writeDB.Close()
+        If writeDB IsNot Nothing Then writeDB.Close()
 
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        pnfs_CloseHTXTtoDB(wrc_DB)
     End Function
 
     '********************************************************************************
@@ -455,6 +469,7 @@ ErrorHandler:
 
         Loop
         writeDBKankeku.Close()
+        writeDBKankeku = Nothing
 
         writeDB.Fields("新種別コード").Value = 77
         '退職年金サイン
@@ -521,13 +536,18 @@ ErrorHandler:
         writeDB.Fields("ソート順").Value = 0
         writeDB.Update()
         writeDB.Close()
+        pnfs_CloseHTXTtoDB(wrc_DB)
 
         Exit Function
 
 ErrorHandler:
         ' As above: with 5010 already set, the layout recordset is closed and must not be read
         ' here.
-        If pnfs_makeH_TXTtoDB77 <> 5010 Then
+        If pnfs_makeH_TXTtoDB77 <> 5010 AndAlso writeDBKankeku Is Nothing Then
+            pnfs_makeH_TXTtoDB77 = 5999
+            vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  " & Err.Description
+        End If
+        If pnfs_makeH_TXTtoDB77 <> 5010 AndAlso writeDBKankeku IsNot Nothing Then
             pnfs_makeH_TXTtoDB77 = 5999
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(writeDBKankeku.Fields("開始位置").Value, "000") & _
             ",サイズ=" & VB6.Format(writeDBKankeku.Fields("サイズ").Value, "000") & ")  " & _
@@ -535,8 +555,18 @@ ErrorHandler:
             writeDBKankeku.Close()
         End If
 
-        writeDB.Close()
+        If writeDB IsNot Nothing Then writeDB.Close()
 
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        pnfs_CloseHTXTtoDB(wrc_DB)
     End Function
+
+    ' Closes the connection opened by the mapping functions, if any.
+    Private Sub pnfs_CloseHTXTtoDB(ByVal vrc_DB As DB.Database)
+        If vrc_DB Is Nothing Then Exit Sub
+        Try
+            vrc_DB.Close()
+        Catch
+        End Try
+    End Sub
 End Module
