@@ -126,6 +126,7 @@ Partial Module CDZ_FLC
         Loop
         rs_HTbl.Close()
         Rs_FldTbl.Close()
+        dbregulation.Close()
 
         If vru_Info.flgCRLF = 1 Then                   'ＣＲＬＦ付き
             ' Shorter records are padded with spaces and longer ones are cut to RecSize. For
@@ -161,6 +162,9 @@ errHandle:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeT_DBtoZEN : システムエラー"
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        Call pnss_CloseRs(rs_HTbl)
+        Call pnss_CloseRs(Rs_FldTbl)
+        Call pnss_CloseDB(dbregulation)
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
         Exit Function
@@ -271,6 +275,7 @@ errHandle:
         Loop
         rs_HTbl.Close()
         Rs_FldTbl.Close()
+        dbregulation.Close()
 
         If vru_Info.flgCRLF = 1 Then                   'ＣＲＬＦ付き
             If vru_Info.RecSize > Len(Wk_Gyo) Then
@@ -309,6 +314,9 @@ errHandle:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeE_DBtoZEN : システムエラー"
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        Call pnss_CloseRs(rs_HTbl)
+        Call pnss_CloseRs(Rs_FldTbl)
+        Call pnss_CloseDB(dbregulation)
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
         Exit Function
@@ -507,6 +515,7 @@ errHandle:
         Loop
         rs_HTbl.Close()
         Rs_FldTbl.Close()
+        dbregulation.Close()
 
 
         '処理内容 テキストファイルに１レコード出力
@@ -525,6 +534,9 @@ errHandle:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeT_DBtoTXT : システムエラー"
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        Call pnss_CloseRs(rs_HTbl)
+        Call pnss_CloseRs(Rs_FldTbl)
+        Call pnss_CloseDB(dbregulation)
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
         Exit Function
@@ -549,7 +561,7 @@ errHandle:
 
         On Error Resume Next
 
-        If vrs_Value = "" Then
+        If CStr(vrs_Value) = "" Then
             vrs_ReturnString = ","
             pnfs_FormatN2 = 0
             Exit Function
@@ -606,6 +618,22 @@ errHandle:
 
 
     End Function
+
+    Private Sub pnss_CloseRs(ByRef vro_Rs As DB.Recordset)
+        If vro_Rs Is Nothing Then Exit Sub
+        Try
+            vro_Rs.Close()
+        Catch
+        End Try
+    End Sub
+
+    Private Sub pnss_CloseDB(ByRef vro_Db As DB.Database)
+        If vro_Db Is Nothing Then Exit Sub
+        Try
+            vro_Db.Close()
+        Catch
+        End Try
+    End Sub
 
 #End Region
 
