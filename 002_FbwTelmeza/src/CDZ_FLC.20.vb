@@ -131,6 +131,7 @@ Partial Module CDZ_FLC
         Loop
 
         wrs_SakuKomoku.Close()
+        wrs_SakuKomoku = Nothing
 
         ' These values are written after the definition loop, so they replace anything the loop
         ' put in the same columns. The same holds for the null and zero defaults below.
@@ -175,11 +176,10 @@ Partial Module CDZ_FLC
 
         Exit Function
 Err_Renamed:
-        ' The 5010 code is only set after the definition recordset has been closed, so this branch
-        ' skips the position message and the second Close in that case, and the return value and
-        ' confirmation message stay as they were.
-        If pnfs_makeH_TXTtoDB87 <> 5010 Then   '12/21
-            pnfs_makeH_TXTtoDB87 = 5999
+        ' Any error returns 5999. Once the definition recordset has been closed, the position
+        ' message and the second Close are skipped, and any confirmation message stays as it was.
+        pnfs_makeH_TXTtoDB87 = 5999
+        If Not wrs_SakuKomoku Is Nothing Then   '12/21
             ' Position and size are printed with three digits, so a field at 5 with size 12 shows
             ' "(開始位置=005,サイズ=012)".
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
@@ -187,6 +187,8 @@ Err_Renamed:
                          "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
                          wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
             wrs_SakuKomoku.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
         End If                                                      '12/21
         urs_OUTdb.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
@@ -291,6 +293,7 @@ Err_Renamed:
         Loop
 
         wrs_SakuKomoku.Close()
+        wrs_SakuKomoku = Nothing
 
         urs_OUTdb.Fields("種別名").Value = pnfs_GetSyubetumei(vru_Info.DBName, vru_Info.Syubetu)
         urs_OUTdb.Fields("ファイル内容").Value = Nothing
@@ -314,15 +317,19 @@ Err_Renamed:
 
         Exit Function
 Err_Renamed:
-        ' As in the city header loader, a 5010 result keeps its code and message, and the already
+        ' A 5010 result keeps its code and message, and the already
         ' closed definition recordset is not touched again.
         If pnfs_makeH_TXTtoDB99 <> 5010 Then   '12/21
             pnfs_makeH_TXTtoDB99 = 5999
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
-                         "(開始位置=" & VB6.Format(wrs_SakuKomoku.Fields("開始位置").Value, "000") & "," &
-                         "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
-                         wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
-            wrs_SakuKomoku.Close()
+            If Not wrs_SakuKomoku Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
+                             "(開始位置=" & VB6.Format(wrs_SakuKomoku.Fields("開始位置").Value, "000") & "," &
+                             "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
+                             wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
+                wrs_SakuKomoku.Close()
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            End If
         End If
         urs_OUTdb.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
@@ -428,6 +435,7 @@ Err_Renamed:
             i = i + 1
         Loop
         wrs_SakuKomoku.Close()
+        wrs_SakuKomoku = Nothing
 
         ' Links this detail row to the header whose number a header loader placed in
         ' vru_Info.DBfno.
@@ -456,8 +464,6 @@ Err_Renamed:
         Select Case wi_Rtn
             Case -1
                 urs_OUTdb.Fields("振込手数料").Value = wd_tesuryo                       '金額があり手数料が取得できた
-                '20030206 add
-                vms_TohoTesuryo = vms_TohoTesuryo + wd_tesuryo
             Case Else
                 urs_OUTdb.Fields("振込手数料").Value = 0
                 vrs_ErrMsg = vrs_ErrMsg & vbCrLf & MessageService.GetMsg(2168, "")
@@ -466,6 +472,10 @@ Err_Renamed:
 
         urs_OUTdb.Fields("明細作成日").Value = Now
         urs_OUTdb.Update()
+        If wi_Rtn = -1 Then
+            '20030206 add
+            vms_TohoTesuryo = vms_TohoTesuryo + wd_tesuryo
+        End If
 
         urs_OUTdb.Close()
         'end 20020207
@@ -481,11 +491,15 @@ Err_Renamed:
         ' This handler always returns 5999, replacing a 104 set earlier for a fee that could not
         ' be obtained.
         pnfs_makeD_TXTtoDB11 = 5999
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
-                     "(開始位置=" & VB6.Format(wrs_SakuKomoku.Fields("開始位置").Value, "000") & "," &
-                     "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
-                     wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
-        wrs_SakuKomoku.Close()
+        If Not wrs_SakuKomoku Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
+                         "(開始位置=" & VB6.Format(wrs_SakuKomoku.Fields("開始位置").Value, "000") & "," &
+                         "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
+                         wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
+            wrs_SakuKomoku.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        End If
         urs_OUTdb.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
         Exit Function
