@@ -130,7 +130,7 @@ Partial Module CDZ_FLC
             ' nothing, so later fields stay aligned.
             idxK = idxK + 1
         Loop
-        Rs_Info.Close()
+        Call pnfs_CloseDBObj(Rs_Info)
 
         ' ファイル識別番号
         Rs_Data.Fields("ファイル識別番号").Value = vru_Info.DBfno
@@ -172,23 +172,30 @@ Partial Module CDZ_FLC
         ' is left unsaved.
         Call Rs_Data.Update()   '更新
         Call Rs_Data.Close() 'データセットを閉じる
+        Rs_Data = Nothing
+        Call pnfs_CloseDBObj(Db_DATA)
 
         Exit Function
 
         '********** エラー処理 **********
 ERR_PROC:
         ' The message reads 開始位置, サイズ and 項目名 from the layout row being processed when the error
-        ' occurred.
+        ' occurred, if the layout recordset is still open.
         pnfs_makeD_TXTtoDB91 = 5999
         'ファイルを閉じる
-        vrs_ErrMsg = vrs_ErrMsg &
+        If Not Rs_Info Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg &
                      vbCrLf & "*エラー  (開始位置=" & VB6.Format(Rs_Info.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(Rs_Info.Fields("サイズ").Value, "000") & ")  " & Rs_Info.Fields("項目名").Value & " : " & Err.Description
-
-        Call Rs_Info.Close()
-        Call Rs_Data.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+        End If
 
         'TRACE出力
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
+
+        Call pnfs_CloseDBObj(Rs_Info)
+        Call pnfs_CloseDBObj(Rs_Data)
+        Call pnfs_CloseDBObj(Db_DATA)
     End Function
 
     '************************************************************************************************
@@ -272,6 +279,7 @@ ERR_PROC:
                             ' shows the layout row that is still current.
                             GoTo ERR_PROC
                         End If
+                        Call pnfs_CloseDBObj(wv_SQL)
                     End If
                     Rs_Data.Fields(Rs_Info.Fields("DB番号").ToString).Value = Val(wv_Work)
 
@@ -300,7 +308,7 @@ ERR_PROC:
             Rs_Info.MoveNext()
             idxK = idxK + 1
         Loop
-        Rs_Info.Close()
+        Call pnfs_CloseDBObj(Rs_Info)
 
         ' The column at ordinal position 9 of 法税都ＤTBL is copied by position rather than by name,
         ' so reordering that table's columns changes what lands in 法事所得割額. This must run after the
@@ -339,6 +347,8 @@ ERR_PROC:
 
         Call Rs_Data.Update()   '更新
         Call Rs_Data.Close() 'データセットを閉じる
+        Rs_Data = Nothing
+        Call pnfs_CloseDBObj(Db_DATA)
 
         Exit Function
 
@@ -346,14 +356,20 @@ ERR_PROC:
 ERR_PROC:
         pnfs_makeD_TXTtoDB76 = 5999
         'ファイルを閉じる
-        vrs_ErrMsg = vrs_ErrMsg &
+        If Not Rs_Info Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg &
                      vbCrLf & "*エラー  (開始位置=" & VB6.Format(Rs_Info.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(Rs_Info.Fields("サイズ").Value, "000") & ")  " & Rs_Info.Fields("項目名").Value & " : " & Err.Description
-
-        Call Rs_Info.Close()
-        Call Rs_Data.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+        End If
 
         'TRACE出力
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
+
+        Call pnfs_CloseDBObj(wv_SQL)
+        Call pnfs_CloseDBObj(Rs_Info)
+        Call pnfs_CloseDBObj(Rs_Data)
+        Call pnfs_CloseDBObj(Db_DATA)
     End Function
 
     '************************************************************************************************
@@ -461,7 +477,7 @@ ERR_PROC:
             Rs_Info.MoveNext()
             idxK = idxK + 1
         Loop
-        Rs_Info.Close()
+        Call pnfs_CloseDBObj(Rs_Info)
 
         ' ファイル識別番号
         Rs_Data.Fields("ファイル識別番号").Value = vru_Info.DBfno
@@ -488,6 +504,8 @@ ERR_PROC:
 
         Call Rs_Data.Update()   '更新
         Call Rs_Data.Close() 'データセットを閉じる
+        Rs_Data = Nothing
+        Call pnfs_CloseDBObj(Db_DATA)
 
         Exit Function
 
@@ -495,14 +513,31 @@ ERR_PROC:
 ERR_PROC:
         pnfs_makeD_TXTtoDB86 = 5999
         'ファイルを閉じる
-        vrs_ErrMsg = vrs_ErrMsg &
+        If Not Rs_Info Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg &
                      vbCrLf & "*エラー  (開始位置=" & VB6.Format(Rs_Info.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(Rs_Info.Fields("サイズ").Value, "000") & ")  " & Rs_Info.Fields("項目名").Value & " : " & Err.Description
-
-        Call Rs_Info.Close()
-        Call Rs_Data.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+        End If
 
         'TRACE出力
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
+
+        Call pnfs_CloseDBObj(Rs_Info)
+        Call pnfs_CloseDBObj(Rs_Data)
+        Call pnfs_CloseDBObj(Db_DATA)
     End Function
+
+    '************************************************************************************************
+    '　機能　DBオブジェクト(接続・レコードセット)を閉じる
+    '************************************************************************************************
+    Private Sub pnfs_CloseDBObj(ByRef vr_Obj As Object)
+        If vr_Obj Is Nothing Then Exit Sub
+        Try
+            vr_Obj.Close()
+        Catch
+        End Try
+        vr_Obj = Nothing
+    End Sub
 
 End Module
