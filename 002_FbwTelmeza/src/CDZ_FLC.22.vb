@@ -107,6 +107,7 @@ Partial Module CDZ_FLC
 
         Loop
         recTmpD.Close()
+        recTmpD = Nothing
 
         ' These columns are set after the definition loop, so they override anything a definition
         ' row wrote to the same column.
@@ -125,6 +126,7 @@ Partial Module CDZ_FLC
         ' AddNew only stages the row; it is stored only once Update runs.
         wrR_main.Update()
         wrR_main.Close()
+        wrDB.Close()
 
         Return wrc
 
@@ -134,16 +136,21 @@ Err_pnfs_makeD_TXTtoDB77:
         '******************************************
         wrc = 5999
 
-        ' recTmpD still points at the definition row being processed, so the message names that
+        ' When recTmpD still points at the definition row being processed, the message names that
         ' item. Example: 開始位置 7 and サイズ 12 appear as "007" and "012".
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                        & "*エラー  " & "(開始位置=" & VB6.Format(recTmpD.Fields("開始位置").Value, "000") _
-                        & ",サイズ=" & VB6.Format(recTmpD.Fields("サイズ").Value, "000") & ")  " _
-                        & recTmpD.Fields("項目名").Value & " : " & Err.Description
+        If recTmpD IsNot Nothing AndAlso Not recTmpD.EOF Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                            & "*エラー  " & "(開始位置=" & VB6.Format(recTmpD.Fields("開始位置").Value, "000") _
+                            & ",サイズ=" & VB6.Format(recTmpD.Fields("サイズ").Value, "000") & ")  " _
+                            & recTmpD.Fields("項目名").Value & " : " & Err.Description
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        End If
 
-        recTmpD.Close()
+        If recTmpD IsNot Nothing Then recTmpD.Close()
 
-        wrR_main.Close()
+        If wrR_main IsNot Nothing Then wrR_main.Close()
+        If wrDB IsNot Nothing Then wrDB.Close()
 
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
@@ -263,6 +270,7 @@ Err_pnfs_makeD_TXTtoDB77:
 
         wrR_main.Update()
         wrR_main.Close()
+        wrDB.Close()
 
         Return wrc
 
@@ -280,6 +288,7 @@ Err_pnfs_makeD_TXTtoDB87:
         recTmpD.Close()
 
         wrR_main.Close()
+        wrDB.Close()
 
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
@@ -400,6 +409,7 @@ Err_pnfs_makeD_TXTtoDB87:
 
         wrR_main.Update()
         wrR_main.Close()
+        wrDB.Close()
 
         Return wrc
 
@@ -417,6 +427,7 @@ Err_pnfs_makeD_TXTtoDB99:
         recTmpD.Close()
 
         wrR_main.Close()
+        wrDB.Close()
 
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
@@ -604,7 +615,7 @@ Err_pffs_ChangeMAStoDB:
             ' wc2 holds the type of the last accepted record and drives the order rules below.
             wc2 = Left(wc1, 1)
 
-            Do While EOF(wfno)
+            Do Until EOF(wfno)
                 FileGet(wfno, wc1)
 
                 Select Case Left(wc1, 1)
