@@ -440,6 +440,7 @@ kccheckdata_err:                            ' エラー
         Loop
 
         vle_RS.Close()
+        vle_DB.Close()
 
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
         Return vlen_ReturnCode          ' この関数の処理結果を返す
@@ -448,11 +449,16 @@ kccheck_err:
         vlen_ReturnCode = 5999
         ' Reports the definition row being checked when the error occurred. Positions are
         ' zero-padded to three digits, so position 5 becomes "005".
-        vrs_ErrMsg = "*エラー  (開始位置=" & VB6.Format(vle_RS.Fields("開始位置").Value, "000") & _
-                    ",サイズ=" & VB6.Format(vle_RS.Fields("サイズ").Value, "000") & ")  " & _
-                    vle_RS.Fields("項目名").Value & " : " & Err.Description
+        If vle_RS Is Nothing Then
+            vrs_ErrMsg = "*エラー  : " & Err.Description
+        Else
+            vrs_ErrMsg = "*エラー  (開始位置=" & VB6.Format(vle_RS.Fields("開始位置").Value, "000") & _
+                        ",サイズ=" & VB6.Format(vle_RS.Fields("サイズ").Value, "000") & ")  " & _
+                        vle_RS.Fields("項目名").Value & " : " & Err.Description
 
-        vle_RS.Close()
+            vle_RS.Close()
+        End If
+        If vle_DB IsNot Nothing Then vle_DB.Close()
         PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
         Return vlen_ReturnCode          ' この関数の処理結果を返す
