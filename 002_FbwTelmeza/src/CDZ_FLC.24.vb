@@ -22,6 +22,7 @@ Partial Module CDZ_FLC
         Dim lrs_Start2 As Integer
         Dim lrs_Size2 As Integer
         Dim lrs_KigoName As String
+        Dim cn As FTRLibrary.PCBank.FBWCommon.DB.Database = Nothing
 
         'エラーの場合、エラー番号を、戻り値として返す
         '正常の場合エラー番号はｾｯﾄしない
@@ -63,7 +64,6 @@ Partial Module CDZ_FLC
 
             Dim db_pass As String
             db_pass = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vru_Info.DBName & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-            Dim cn As FTRLibrary.PCBank.FBWCommon.DB.Database
             cn = New FTRLibrary.PCBank.FBWCommon.DB.Database
             cn.ConnectionString = db_pass
             cn.Open()
@@ -408,12 +408,19 @@ ErrorHandler:
         pnfs_CheckTEXT2D = 5999
         'エラーをログファイルへ書込み
 
-        vrs_ErrMsg = "*エラー  (開始位置=" &
-                VB6.Format(vao_RSZengin.Fields("開始位置").Value, "000") & ",サイズ=" &
-                VB6.Format(vao_RSZengin.Fields("サイズ").Value, "000") & ")  " &
-                vao_RSZengin.Fields("項目名").Value & " : " & Err.Description
+        If vms_RSZengen_Flag Then
+            vrs_ErrMsg = "*エラー  (開始位置=" &
+                    VB6.Format(vao_RSZengin.Fields("開始位置").Value, "000") & ",サイズ=" &
+                    VB6.Format(vao_RSZengin.Fields("サイズ").Value, "000") & ")  " &
+                    vao_RSZengin.Fields("項目名").Value & " : " & Err.Description
+        Else
+            vrs_ErrMsg = "*エラー  : " & Err.Description
+        End If
         ' The error is also written to the log under vgs_UserID.
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If vms_RSZengen_Flag = False AndAlso cn IsNot Nothing Then
+            cn.Close()
+        End If
         'プログラムの終了
     End Function
 
