@@ -188,6 +188,7 @@ Partial Module CDZ_FLC
 
         Loop
         vorsrs_Koumoku.Close()
+        vols_db.Close()
 
         '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         ' ルーチン正常終了                                                *
@@ -217,6 +218,9 @@ pnfs_CheckTEXT2T_ERR_:
                          vorsrs_Koumoku.Fields("項目名").Value & _
                          " : " & Err.Description
             vorsrs_Koumoku.Close()
+        End If
+        If Not vols_db Is Nothing Then
+            vols_db.Close()
         End If
 
         'エラーログ出力
