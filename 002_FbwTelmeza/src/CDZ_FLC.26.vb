@@ -69,6 +69,7 @@ Partial Module CDZ_FLC
         End If
 
         rsData.Close()
+        appDB.Close()
 
         'SQLコマンド作成
         Select Case vrs_InfoSyubetu
@@ -163,6 +164,7 @@ ERR_PROC:
         '   エラー時の処理
         pnfs_SortSQL = ""
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not appDB Is Nothing Then appDB.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
 
@@ -316,6 +318,7 @@ ERR_PROC:
                 vrs_tesuryo = 0
             End If
             rsT.Close()
+            wv_AppDB.Close()
         End If
 
         TraceLog.DebugLog(vgs_UserID, "終了")
@@ -326,6 +329,8 @@ PROC_ERR:
         vrs_tesuryo = 0
         pnfs_CalcChargeKS = 0
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not rsT Is Nothing Then rsT.Close()
+        If Not wv_AppDB Is Nothing Then wv_AppDB.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
 
@@ -454,6 +459,7 @@ PROC_ERR:
                 Next
             End If
             rsT.Close()
+            wv_AppDB.Close()
         End If
 
         TraceLog.DebugLog(vgs_UserID, "終了")
@@ -465,6 +471,9 @@ PROC_ERR:
         vru_Info.tesuryoJ = 0
         pnfs_CalcChargeIK = 0
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not rs1 Is Nothing Then rs1.Close()
+        If Not rsT Is Nothing Then rsT.Close()
+        If Not wv_AppDB Is Nothing Then wv_AppDB.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
 
@@ -583,6 +592,7 @@ PROC_ERR:
         End If
 
         rsT.Close()
+        wv_AppDB.Close()
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
@@ -590,6 +600,8 @@ PROC_ERR:
 PROC_ERR:
         pnfs_GetKakunin3 = 5999
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not rsT Is Nothing Then rsT.Close()
+        If Not wv_AppDB Is Nothing Then wv_AppDB.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
 
@@ -664,6 +676,7 @@ PROC_ERR:
                 wv_SQL = "Delete * From 個税ＤTBL where [ファイル識別番号] = " & vrs_DBfno
         End Select
         ' The detail delete opens a fresh connection with the same connection string.
+        db.Close()
         db = New FTRLibrary.PCBank.FBWCommon.DB.Database
         db.ConnectionString = strDB_PW
         db.Open()
@@ -673,6 +686,7 @@ PROC_ERR:
         cm.Execute()
 
         db.DropQuerydef("CleanUp")
+        db.Close()
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Sub
@@ -684,6 +698,7 @@ PROC_ERR:
         '   エラーは無視し、処理を継続する
         MsgBox("CleanUp データベース関連エラー")
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not db Is Nothing Then db.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
 
     End Sub
