@@ -435,6 +435,7 @@ pffs_CheckZENtoDB_Err:
             RecDat.MoveNext()
         Loop
         RecDat.Close()
+        dbCon.Close()
 
 pnfs_CheckZENtoDBH_Exit:
 
@@ -450,8 +451,15 @@ pnfs_CheckZENtoDBH_Err:
         pnfs_CheckZENtoDBH = 5999
 
         'エラーメッセージ追加
-        vrs_ErrMsg = "*エラー  (開始位置=" & VB6.Format(RecDat.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(RecDat.Fields("サイズ").Value, "000") & ")  " & RecDat.Fields("項目名").Value & " : " & Err.Description
-        RecDat.Close()
+        If RecDat Is Nothing Then
+            vrs_ErrMsg = "*エラー  : " & Err.Description
+        Else
+            vrs_ErrMsg = "*エラー  (開始位置=" & VB6.Format(RecDat.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(RecDat.Fields("サイズ").Value, "000") & ")  " & RecDat.Fields("項目名").Value & " : " & Err.Description
+            RecDat.Close()
+        End If
+        If Not dbCon Is Nothing Then
+            dbCon.Close()
+        End If
 
         'ログ出力
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
