@@ -489,6 +489,8 @@ Partial Module CDZ_FLC
             wRecordset.Close()
         End If
 
+        wDb.Close()
+
         ' Keeps the normal path out of the handler, which would overwrite the result with 5999.
         Exit Function
 
@@ -506,6 +508,9 @@ pnfs_CheckZENtoDBD_Error:
             wRecordset.Close()
         End If
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        If Not wDb Is Nothing Then
+            wDb.Close()
+        End If
     End Function
 
 End Module
