@@ -107,6 +107,7 @@ Partial Module CDZ_FLC
 
         'クローズ
         Lrs.Close()
+        lds.Close()
 
         ' ログ出力
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -128,6 +129,9 @@ SystemError:
         Lrs.Close()
     End If
     Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+    If Not lds Is Nothing Then
+        lds.Close()
+    End If
 
     ' ログ出力
     Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
