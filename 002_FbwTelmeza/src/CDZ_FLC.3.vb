@@ -239,6 +239,7 @@ Partial Module CDZ_FLC
 
         lo_Header.Close()
         lo_Structure.Close()
+        ln_Record.Close()
 
         Exit Function
 
@@ -252,6 +253,7 @@ DB_Error_Rtn:
         vrs_ErrMsg = vrs_ErrMsg & vbNewLine & _
                         "    makeD_DBtoTXT : システムエラー"
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not ln_Record Is Nothing Then ln_Record.Close()
 
     End Function
 
@@ -415,6 +417,7 @@ DB_Error_Rtn:
         '  *** Write TextFile ***
         PrintLine(vrs_FileNo, ls_Work1)
 
+        ln_Record.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
 
         Exit Function
@@ -427,6 +430,9 @@ DB_Error_Rtn:
         vrs_ErrMsg = vrs_ErrMsg & vbNewLine & _
                         "    makeH_DBtoTXT : システムエラー"
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not lo_Header Is Nothing Then lo_Header.Close()
+        If Not lo_Structure Is Nothing Then lo_Structure.Close()
+        If Not ln_Record Is Nothing Then ln_Record.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
 
     End Function
@@ -589,6 +595,7 @@ DB_Error_Rtn:
         '  *** Write TextFile ***
         PrintLine(vrs_FileNo, ls_Work1)
 
+        ln_Record.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
 
         Exit Function
@@ -601,6 +608,9 @@ DB_Error_Rtn:
         vrs_ErrMsg = vrs_ErrMsg & vbNewLine & _
                         "    makeE_DBtoTXT : システムエラー"
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not lo_Header Is Nothing Then lo_Header.Close()
+        If Not lo_Structure Is Nothing Then lo_Structure.Close()
+        If Not ln_Record Is Nothing Then ln_Record.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
 
     End Function
