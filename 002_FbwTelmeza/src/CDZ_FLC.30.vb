@@ -261,19 +261,25 @@ Partial Module CDZ_FLC
             nChk = nChk + 1
         Loop
         rs.Close()
+        db.Close()
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
 
 ERR_TABLE:
         pnfs_CheckTXTtoDBH = 5999
-        ' The message takes the form "*エラー  (開始位置=005,サイズ=010)  項目名 : description", using the row
+        ' When a row is being checked, the message takes the form "*エラー  (開始位置=005,サイズ=010)  項目名 : description", using the row
         ' being checked when the error occurred.
-        vrs_ErrMsg = "*エラー  (開始位置=" _
-                     & VB6.Format(rs.Fields("開始位置").Value, "000") & ",サイズ=" _
-                     & VB6.Format(rs.Fields("サイズ").Value, "000") & ")  " _
-                     & rs.Fields("項目名").Value & " : " & Err.Description
-        rs.Close()
+        If rs Is Nothing OrElse rs.EOF Then
+            vrs_ErrMsg = "*エラー  : " & Err.Description
+        Else
+            vrs_ErrMsg = "*エラー  (開始位置=" _
+                         & VB6.Format(rs.Fields("開始位置").Value, "000") & ",サイズ=" _
+                         & VB6.Format(rs.Fields("サイズ").Value, "000") & ")  " _
+                         & rs.Fields("項目名").Value & " : " & Err.Description
+        End If
+        If rs IsNot Nothing Then rs.Close()
+        If db IsNot Nothing Then db.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
