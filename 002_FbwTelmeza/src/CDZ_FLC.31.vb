@@ -387,6 +387,7 @@ Partial Module CDZ_FLC
         ' This runs on both normal completion and Exit While, so the first recordset is always
         ' closed before the cross-check.
         wob_Records.Close()
+        wob_Records = Nothing
 
 
         '------------------------------------------------
@@ -479,7 +480,9 @@ Partial Module CDZ_FLC
                 nfs_intIdx = nfs_intIdx + 1
             End While
             wob_Records.Close()
+            wob_Records = Nothing
         End If
+        wob_dbCon.Close()
         ' This return keeps the normal path from falling into the error handler below.
         Return pnfs_CheckTXTtoDBD
 
@@ -489,13 +492,20 @@ Ersyori:
         pnfs_CheckTXTtoDBD = 5999
         ' The message shows the layout row that was current when the error occurred, so it points
         ' at the field being checked.
-        vrs_ErrMsg = "*エラー  " & "(開始位置=" & VB6.Format(wob_Records.Fields("開始位置").Value, "000") & _
-        ",サイズ=" & VB6.Format(wob_Records.Fields("サイズ").Value, "000") & ")  " & _
-        wob_Records.Fields("項目名").Value & " : " & Err.Description
+        If wob_Records Is Nothing Then
+            vrs_ErrMsg = "*エラー  " & Err.Description
+        Else
+            vrs_ErrMsg = "*エラー  " & "(開始位置=" & VB6.Format(wob_Records.Fields("開始位置").Value, "000") & _
+            ",サイズ=" & VB6.Format(wob_Records.Fields("サイズ").Value, "000") & ")  " & _
+            wob_Records.Fields("項目名").Value & " : " & Err.Description
 
-        wob_Records.Close()
+            wob_Records.Close()
+        End If
         '  エラーログ
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        If wob_dbCon IsNot Nothing Then
+            wob_dbCon.Close()
+        End If
         Return pnfs_CheckTXTtoDBD
     End Function
 #End Region
