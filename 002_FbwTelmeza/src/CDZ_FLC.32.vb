@@ -183,6 +183,7 @@ Partial Module CDZ_FLC
 
         'DBTのクローズ
         FtrRS.Close()
+        FtrDB.Close()
         ' Waits for pending finalizers so objects released above are finalized before returning.
         System.GC.Collect()
         System.GC.WaitForPendingFinalizers()
@@ -196,12 +197,17 @@ SYSTEM_ERR:
         intRetCode = 5999
         ' Names the definition row current at the failure, so the message points at the field
         ' being checked.
-        vrs_ErrMsg = "*エラー  " & _
-                     "(開始位置=" & VB6.Format(FtrRS.Fields("開始位置").Value, "000") & _
-                     ",サイズ=" & VB6.Format(FtrRS.Fields("サイズ").Value, "000") & _
-                     ")  " & FtrRS.Fields("項目名").Value & " : " & Err().Description
+        If FtrRS Is Nothing Then
+            vrs_ErrMsg = "*エラー  " & Err().Description
+        Else
+            vrs_ErrMsg = "*エラー  " & _
+                         "(開始位置=" & VB6.Format(FtrRS.Fields("開始位置").Value, "000") & _
+                         ",サイズ=" & VB6.Format(FtrRS.Fields("サイズ").Value, "000") & _
+                         ")  " & FtrRS.Fields("項目名").Value & " : " & Err().Description
+        End If
 
-        FtrRS.Close()
+        If FtrRS IsNot Nothing Then FtrRS.Close()
+        If FtrDB IsNot Nothing Then FtrDB.Close()
         TraceLog.ErrorLog(vgs_UserID, Err().Description)
         TraceLog.DebugLog(vgs_UserID, "終了")
         Return intRetCode
@@ -274,6 +280,9 @@ SYSTEM_ERR:
                             ' other value ends the run with 1001.
                             If Val(strCHECK_KOUMOKU(4)) <> 1 And Val(strCHECK_KOUMOKU(4)) <> 2 Then
                                 'エラー  内容　：　「詰替種別区分」の値が不正です。( )
+                                strERRメッセージ = "*エラー  「詰替種別区分」の値が不正です。(" & strCHECK_KOUMOKU(4) & ")"
+                                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & strERRメッセージ
+                                PrintLine(lFileNumLOG, strERRメッセージ)
                                 intRetCode = 1001       '構成エラー
                                 Exit Do
                             End If
@@ -293,6 +302,9 @@ SYSTEM_ERR:
                         Case 76 'Add 2016/11/10 K27_36
                             If Val(strCHECK_KOUMOKU(4)) <> 1 And Val(strCHECK_KOUMOKU(4)) <> 2 Then
                                 'エラー  内容　：　「詰替種別区分」の値が不正です。( )
+                                strERRメッセージ = "*エラー  「詰替種別区分」の値が不正です。(" & strCHECK_KOUMOKU(4) & ")"
+                                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & strERRメッセージ
+                                PrintLine(lFileNumLOG, strERRメッセージ)
                                 intRetCode = 1001       '構成エラー
                                 Exit Do
                             End If
