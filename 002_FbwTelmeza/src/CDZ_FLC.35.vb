@@ -71,7 +71,7 @@ Partial Module CDZ_FLC
                 ' With vrs_NoufuChk set, only rows whose old-format flag is 1 are counted, so a
                 ' code held only in new-format rows reports False.
                 str_SQL = "SELECT COUNT(*) AS KENSU FROM CS納付 " & _
-                    "WHERE コード=" & vrs_strNoufu & "AND 旧フォーマットフラグ=1;"
+                    "WHERE コード=" & vrs_strNoufu & " AND 旧フォーマットフラグ=1;"
             Else
                 str_SQL = "SELECT COUNT(*) AS KENSU FROM CS納付 " & _
                     "WHERE コード=" & vrs_strNoufu & ";"
