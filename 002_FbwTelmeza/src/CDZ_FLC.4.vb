@@ -223,12 +223,12 @@ system_err:
 
         ' 口座振替（委託）新規追加
         vla_RecLen(8, 1) = 200
-        vla_RecLen(4, 2) = 200
+        vla_RecLen(8, 2) = 200
 
         '７変更点 20070507
         ' 口座振替（請求）新規追加
         vla_RecLen(9, 1) = 200
-        vla_RecLen(5, 2) = 121
+        vla_RecLen(9, 2) = 121
 
         pffs_GetRecLen = 0
 
@@ -493,6 +493,7 @@ system_err:
             vlr_Info.MoveNext()
         Loop
         vlr_Info.Close()
+        vlr_Info = Nothing
         vlr_Head.Fields("種別名").Value = pnfs_GetSyubetumei(vru_Info.DBName, vru_Info.Syubetu)
         vlr_Head.Fields("ファイル内容").Value = Nothing
         vlr_Head.Fields("作成者").Value = Nothing
@@ -510,6 +511,7 @@ system_err:
             pnfs_makeH_ZENtoDB21 = 5010
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & MessageService.GetMsg(2160, "")
             vlr_Head.Close()
+            vlo_DB.Close()
             Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
             Exit Function
         End If
@@ -535,6 +537,7 @@ system_err:
         vms_KariTesuryo = 0
         vlr_Head.Update()
         vlr_Head.Close()
+        vlo_DB.Close()
         Exit Function
 
 system_err:
@@ -543,12 +546,17 @@ system_err:
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & MessageService.GetMsg(2166, "")
         Else
             pnfs_makeH_ZENtoDB21 = 5999
-            ' This message names the layout row that was current when the error occurred, with its
-            ' start position and size as three digits.
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(vlr_Info.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(vlr_Info.Fields("サイズ").Value, "000") & ")  " & vlr_Info.Fields("項目名").Value & " : " & Err.Description
-            vlr_Info.Close()
+            ' While the layout query is open, this message names the layout row that was current
+            ' when the error occurred, with its start position and size as three digits.
+            If vlr_Info Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(vlr_Info.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(vlr_Info.Fields("サイズ").Value, "000") & ")  " & vlr_Info.Fields("項目名").Value & " : " & Err.Description
+                vlr_Info.Close()
+            End If
         End If
-        vlr_Head.Close()
+        If Not vlr_Head Is Nothing Then vlr_Head.Close()
+        vlo_DB.Close()
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
     End Function
 
@@ -577,6 +585,7 @@ system_err:
             pnfs_GetSyubetumei = CStr(vlr_Syubetu.Fields("内容").Value)
         End If
         vlr_Syubetu.Close()
+        vlo_DB.Close()
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         Exit Function
 
@@ -586,6 +595,8 @@ system_err:
         ' from an unknown code.
         MsgBox("GetSyubetumei データベース関連エラー", MsgBoxStyle.OkOnly)
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
+        If Not vlr_Syubetu Is Nothing Then vlr_Syubetu.Close()
+        vlo_DB.Close()
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
     End Function
 
