@@ -44,7 +44,7 @@ Partial Module CDZ_FLC
 
         If DBSnap.EOF = False Then
             '当方なら相手方支払時確認コード
-            vrs_Kakunin = DBSnap.Fields("銀行センター確認コード").Value
+            vrs_Kakunin = DBSnap.Fields("銀行センター確認コード").Value & ""
 
             ' Appending "" turns a DBNull into an empty string.
             vms_TouhouSenter = DBSnap.Fields("当方センター確認コード").Value & ""
@@ -53,6 +53,8 @@ Partial Module CDZ_FLC
             pnfs_GetKakunin = 5010
         End If
         DBSnap.Close()
+        DBSnap = Nothing
+        DBJet1.Close()
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
@@ -60,7 +62,9 @@ Partial Module CDZ_FLC
 
 ERR_Renamed:
         pnfs_GetKakunin = 5999
+        If Not DBSnap Is Nothing Then DBSnap.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not DBJet1 Is Nothing Then DBJet1.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
     End Function
 
@@ -133,6 +137,7 @@ ERR_Renamed:
             DBSnap.MoveNext()
         End While
         DBSnap.Close()
+        DBSnap = Nothing
 
         DBSnapTBL.Fields("ファイル識別番号").Value = vru_Info.DBfno
         DBSnapTBL.Fields("被仕向銀行名漢字").Value = vbNullString
@@ -231,6 +236,8 @@ ERR_Renamed:
         DBSnapTBL.Update()
 
         DBSnapTBL.Close()
+        DBSnapTBL = Nothing
+        DBJet1.Close()
         Exit Function
 
 
@@ -238,10 +245,15 @@ ERR_Renamed:
         pnfs_makeD_ZENtoDB21 = 5999
         ' Formats position and size to three digits (5 becomes "005") and names the layout field
         ' being read.
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(DBSnap.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(DBSnap.Fields("サイズ").Value, "000") & ")  " & DBSnap.Fields("項目名").Value & " : " & Err.Description
-        DBSnap.Close()
-        DBSnapTBL.Close()
+        If Not DBSnap Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(DBSnap.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(DBSnap.Fields("サイズ").Value, "000") & ")  " & DBSnap.Fields("項目名").Value & " : " & Err.Description
+            DBSnap.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+        End If
+        If Not DBSnapTBL Is Nothing Then DBSnapTBL.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not DBJet1 Is Nothing Then DBJet1.Close()
     End Function
     ''' <summary>
     ''' Fills the existing header/trailer row for file DBfno from the 種類 = 3 layout. Returns 0, or
@@ -357,6 +369,7 @@ ERR_Renamed:
             DBSnap.MoveNext()
         End While
         DBSnap.Close()
+        DBSnap = Nothing
 
         Select Case vru_Info.Syubetu
             Case 11, 12
@@ -387,6 +400,8 @@ ERR_Renamed:
 
         DBSnapTBL.Update()
         DBSnapTBL.Close()
+        DBSnapTBL = Nothing
+        DBJet1.Close()
 
         If vrs_MasFlg = 0 Then
             '    必須項目の処理
@@ -408,10 +423,15 @@ ERR_Renamed:
 
 ERR_Renamed:
         pnfs_makeT_ZENtoDB = 5999
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(DBSnap.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(DBSnap.Fields("サイズ").Value, "000") & ")  " & DBSnap.Fields("項目名").Value & " : " & Err.Description
-        DBSnap.Close()
-        DBSnapTBL.Close()
+        If Not DBSnap Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  (開始位置=" & VB6.Format(DBSnap.Fields("開始位置").Value, "000") & "," & "サイズ=" & VB6.Format(DBSnap.Fields("サイズ").Value, "000") & ")  " & DBSnap.Fields("項目名").Value & " : " & Err.Description
+            DBSnap.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  : " & Err.Description
+        End If
+        If Not DBSnapTBL Is Nothing Then DBSnapTBL.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        If Not DBJet1 Is Nothing Then DBJet1.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
     End Function
 
