@@ -139,6 +139,7 @@ Partial Module CDZ_FLC
         End While
 
         rsInfo.Close()
+        rsInfo = Nothing
 
         '----------------------------------------------------------------------
         '　追加処理
@@ -172,7 +173,7 @@ Partial Module CDZ_FLC
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & PCBank.FBWCommon.MessageService.GetMsg(cDBMessage_StandardCodeIsNothing, "")
             rsOut11.Close()
             PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
-            Exit Function
+            GoTo Exit_Renamed
         End If
 
         rsOut11.Fields("処理状態").Value = C_FBW_SHORI_JOTAI_DATA_TORIKOMI   'データ取込済
@@ -214,6 +215,7 @@ Partial Module CDZ_FLC
 
 Exit_Renamed:
 
+        If Not MyDB Is Nothing Then MyDB.Close()
         Exit Function
 
 Err_Renamed:
@@ -225,18 +227,23 @@ Err_Renamed:
         If vl_iFileFlag = 1 Then
             pnfs_makeH_ZENtoDB11 = C_ERR_WRONG_FILE
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & PCBank.FBWCommon.MessageService.GetMsg(cDBMessage_WrongFile, "")
+            rsInfo.Close()
         Else
             pnfs_makeH_ZENtoDB11 = C_ERR_GENERAL
-            ' The error text names the layout row current when the error occurred. It gives its
+            ' When a layout row is still open, the error text names the current row. It gives its
             ' start position and size as three digits, for example "(開始位置=005,サイズ=010)".
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                & "*エラー  (開始位置=" & VB6.Format(rsInfo.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(rsInfo.Fields("サイズ").Value, "000") & ")  " _
-                & rsInfo.Fields("項目名").Value & " : " & Err.Description
+            If rsInfo Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                    & "*エラー  (開始位置=" & VB6.Format(rsInfo.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(rsInfo.Fields("サイズ").Value, "000") & ")  " _
+                    & rsInfo.Fields("項目名").Value & " : " & Err.Description
 
-            rsInfo.Close()
+                rsInfo.Close()
+            End If
         End If
         'FBWサブシステムのデータベースのクローズ
-        rsOut11.Close()
+        If Not rsOut11 Is Nothing Then rsOut11.Close()
 
         ' The error is logged after the message is built and the recordsets are closed. The
         ' function then returns through Exit_Renamed with the error code set above.
@@ -362,6 +369,7 @@ Err_Renamed:
         End While
 
         rsInfo.Close()
+        rsInfo = Nothing
 
         '----------------------------------------------------------------------
         '　追加処理
@@ -435,18 +443,23 @@ Err_Renamed:
 
 Exit_Renamed:
 
+        If Not MyDB Is Nothing Then MyDB.Close()
         Exit Function
 
 Err_Renamed:
 
         pnfs_makeD_ZENtoDB11 = C_ERR_GENERAL
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-            & "*エラー  (開始位置=" & VB6.Format(rsInfo.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(rsInfo.Fields("サイズ").Value, "000") & ")  " _
-            & rsInfo.Fields("項目名").Value & " : " & Err.Description
+        If rsInfo Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                & "*エラー  (開始位置=" & VB6.Format(rsInfo.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(rsInfo.Fields("サイズ").Value, "000") & ")  " _
+                & rsInfo.Fields("項目名").Value & " : " & Err.Description
+        End If
 
         'FBWサブシステムのデータベースのクローズ
-        rsInfo.Close()
-        rsOut11.Close()
+        If Not rsInfo Is Nothing Then rsInfo.Close()
+        If Not rsOut11 Is Nothing Then rsOut11.Close()
 
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
@@ -557,6 +570,7 @@ Err_Renamed:
         End While
 
         rsInfo.Close()
+        rsInfo = Nothing
 
         '----------------------------------------------------------------------
         '　追加処理
@@ -589,7 +603,7 @@ Err_Renamed:
             pnfs_makeH_ZENtoDB91 = C_ERR_GET_KAKUNIN
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & PCBank.FBWCommon.MessageService.GetMsg(cDBMessage_StandardCodeIsNothing, "")
             rsOut11.Close()
-            Exit Function
+            GoTo Exit_Renamed
         End If
 
         rsOut11.Fields("処理状態").Value = C_FBW_SHORI_JOTAI_DATA_TORIKOMI   'データ取込済
@@ -628,6 +642,7 @@ Err_Renamed:
 
 Exit_Renamed:
 
+        If Not MyDB Is Nothing Then MyDB.Close()
         Exit Function
 
 Err_Renamed:
@@ -635,17 +650,22 @@ Err_Renamed:
         If vl_iFileFlag = 1 Then
             pnfs_makeH_ZENtoDB91 = C_ERR_WRONG_FILE
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & PCBank.FBWCommon.MessageService.GetMsg(cDBMessage_WrongFile, "")
+            rsInfo.Close()
         Else
             pnfs_makeH_ZENtoDB91 = C_ERR_GENERAL
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                & "*エラー  (開始位置=" & VB6.Format(rsInfo.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(rsInfo.Fields("サイズ").Value, "000") & ")  " _
-                & rsInfo.Fields("項目名").Value & " : " & Err.Description
+            If rsInfo Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                    & "*エラー  (開始位置=" & VB6.Format(rsInfo.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(rsInfo.Fields("サイズ").Value, "000") & ")  " _
+                    & rsInfo.Fields("項目名").Value & " : " & Err.Description
 
-            rsInfo.Close()
+                rsInfo.Close()
+            End If
         End If
 
         'FBWサブシステムのデータベースのクローズ
-        rsOut11.Close()
+        If Not rsOut11 Is Nothing Then rsOut11.Close()
 
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
