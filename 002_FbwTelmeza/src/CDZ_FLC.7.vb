@@ -94,6 +94,7 @@ Partial Module CDZ_FLC
             adsT.MoveNext()
         Loop
         adsT.Close()
+        adsT = Nothing
         '----------------------------------------
         ' ＤＢデータセット（口振情報以外）
         '----------------------------------------
@@ -135,17 +136,21 @@ Partial Module CDZ_FLC
         '全銀情報
         adsD.Update()
         adsD.Close()
+        vlo_Db.Close()
         Exit Function
 
 PrErr:
         vln_Err = 5999
         ' adsT still points at the format row being processed, so the message names that field.
         ' Position and size are padded to three digits, for example 5 becomes "005".
-        vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(adsT.Fields("開始位置").Value, "000") & _
-                    ",サイズ=" & VB6.Format(adsT.Fields("サイズ").Value, "000") & ")  " & adsT.Fields("項目名").Value & _
-                    " : " & Err.Description
-        adsT.Close()
-        adsD.Close()
+        If Not adsT Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(adsT.Fields("開始位置").Value, "000") & _
+                        ",サイズ=" & VB6.Format(adsT.Fields("サイズ").Value, "000") & ")  " & adsT.Fields("項目名").Value & _
+                        " : " & Err.Description
+            adsT.Close()
+        End If
+        If Not adsD Is Nothing Then adsD.Close()
+        If Not vlo_Db Is Nothing Then vlo_Db.Close()
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
         ' Returns 5999 on any error and 0 on success.
         pnfs_makeD_ZENtoDB91 = vln_Err
@@ -234,6 +239,7 @@ PrErr:
             adsT.MoveNext()
         Loop
         adsT.Close()
+        adsT = Nothing
         '----------------------------------------
         ' ＤＢデータセット（個税情報以外）
         '----------------------------------------
@@ -282,18 +288,22 @@ PrErr:
         '- - - - - - - - - - - - - - - - - - - - - - -
         adsH.Update()
         adsH.Close()
+        vlo_Db.Close()
         Exit Function
 PrErr:
         ' A 5010 result is only set after adsT has been closed, so in that case the handler skips
         ' the message based on adsT and the close, and keeps 5010 as the result.
         If Not (pnfs_makeH_ZENtoDB99 = 5010) Then
             pnfs_makeH_ZENtoDB99 = 5999                                 '全銀レコードフォーマットエラー
-            vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(adsT.Fields("開始位置").Value, "000") & _
-                    ",サイズ=" & VB6.Format(adsT.Fields("サイズ").Value, "000") & ")  " & adsT.Fields("項目名").Value & _
-                    " : " & Err.Description
-            adsT.Close()
+            If Not adsT Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(adsT.Fields("開始位置").Value, "000") & _
+                        ",サイズ=" & VB6.Format(adsT.Fields("サイズ").Value, "000") & ")  " & adsT.Fields("項目名").Value & _
+                        " : " & Err.Description
+                adsT.Close()
+            End If
         End If
         adsH.Close()
+        vlo_Db.Close()
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
     End Function
 
@@ -419,6 +429,7 @@ PrErr:
             adsT.MoveNext()
         Loop
         adsT.Close()
+        adsT = Nothing
         '----------------------------------------
         ' ＤＢデータセット（個税情報以外）
         '----------------------------------------
@@ -437,6 +448,7 @@ PrErr:
         '個税情報
         adsD.Update()
         adsD.Close()
+        vlo_Db.Close()
         Exit Function
 PrErr:
         ' Every failure returns 5999. Errors 1 to 3 replace vrs_ErrMsg with a single message,
@@ -453,7 +465,7 @@ PrErr:
                 If vln_Err = 3 Then
                     vrs_ErrMsg = PCBank.FBWCommon.MessageService.GetMsg(2132, New String() {VB6.Format(adsT.Fields("開始位置").Value, "000"), _
                              VB6.Format(adsT.Fields("サイズ").Value, "000")})
-                Else
+                ElseIf Not adsT Is Nothing Then
                     vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(adsT.Fields("開始位置").Value, "000") & _
                             ",サイズ=" & VB6.Format(adsT.Fields("サイズ").Value, "000") & ")  " & adsT.Fields("項目名").Value & _
                             " : " & Err.Description
@@ -461,8 +473,9 @@ PrErr:
             End If
         End If
 
-        adsT.Close()
+        If Not adsT Is Nothing Then adsT.Close()
         adsD.Close()
+        vlo_Db.Close()
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
     End Function
 End Module
