@@ -82,6 +82,7 @@ Partial Module CDZ_FLC
             GetDBcm.MoveNext()
         Loop
         GetDBcm.Close()
+        GetDBcm = Nothing
 
         SetDBcm.Fields("新種別コード").Value = 77
         SetDBcm.Fields("退職年金サイン").Value = " "
@@ -138,6 +139,7 @@ Partial Module CDZ_FLC
 
         SetDBcm.Update()
         SetDBcm.Close()
+        DB.Close()
 
         pnfs_makeH_ZENtoDB76 = ecode
 
@@ -150,14 +152,19 @@ ErrorHandler:
             ecode = 5999
             ' The message names the layout row that was being processed, padded to three digits.
             ' For example, position 5 with size 12 reads "(開始位置=005,サイズ=012)".
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                       & "*エラー  (開始位置=" & VB6.Format(GetDBcm.Fields("開始位置").Value, "000") & ",サイズ=" _
-                       & VB6.Format(GetDBcm.Fields("サイズ").Value, "000") _
-                       & ")  " & GetDBcm.Fields("項目名").Value & " : " & Err.Description
-            GetDBcm.Close()
+            If GetDBcm IsNot Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                           & "*エラー  (開始位置=" & VB6.Format(GetDBcm.Fields("開始位置").Value, "000") & ",サイズ=" _
+                           & VB6.Format(GetDBcm.Fields("サイズ").Value, "000") _
+                           & ")  " & GetDBcm.Fields("項目名").Value & " : " & Err.Description
+                GetDBcm.Close()
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            End If
         End If
 
         SetDBcm.Close()
+        DB.Close()
 
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
 
@@ -241,6 +248,7 @@ ErrorHandler:
             GetDBcm.MoveNext()
         Loop
         GetDBcm.Close()
+        GetDBcm = Nothing
 
         SetDBcm.Fields("種別コード").Value = 76
         SetDBcm.Fields("新種別コード").Value = 77
@@ -277,6 +285,7 @@ ErrorHandler:
 
         SetDBcm.Update()
         SetDBcm.Close()
+        DB.Close()
 
         pnfs_makeH_ZENtoDB86 = ecode
 
@@ -285,14 +294,19 @@ ErrorHandler:
 
         If ecode <> 5010 Then
             ecode = 5999
-            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                       & "*エラー  (開始位置=" & VB6.Format(GetDBcm.Fields("開始位置").Value, "000") & ",サイズ=" _
-                       & VB6.Format(GetDBcm.Fields("サイズ").Value, "000") _
-                       & ")  " & GetDBcm.Fields("項目名").Value & " : " & Err.Description
-            GetDBcm.Close()
+            If GetDBcm IsNot Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                           & "*エラー  (開始位置=" & VB6.Format(GetDBcm.Fields("開始位置").Value, "000") & ",サイズ=" _
+                           & VB6.Format(GetDBcm.Fields("サイズ").Value, "000") _
+                           & ")  " & GetDBcm.Fields("項目名").Value & " : " & Err.Description
+                GetDBcm.Close()
+            Else
+                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+            End If
         End If
 
         SetDBcm.Close()
+        DB.Close()
 
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
 
@@ -359,6 +373,7 @@ ErrorHandler:
                             If vl_Kazeijimusyo = 0 Then
                                 GoTo ErrorHandler
                             End If
+                            MyReader.Close()
                         End If
                         ' The field is cut again because vl_Value is only set above for item 2.
                         vl_Value = Mid(vrs_Record, GetDBcm.Fields("開始位置").Value, GetDBcm.Fields("サイズ").Value)
@@ -375,6 +390,7 @@ ErrorHandler:
             GetDBcm.MoveNext()
         Loop
         GetDBcm.Close()
+        GetDBcm = Nothing
 
         ' Field 9 is taken by position in SELECT *, so this depends on the column order of
         ' 法税都ＤTBL.
@@ -416,6 +432,7 @@ ErrorHandler:
 
         SetDBcm.Update()
         SetDBcm.Close()
+        DB.Close()
 
         pnfs_makeD_ZENtoDB76 = ecode
 
@@ -423,12 +440,17 @@ ErrorHandler:
 ErrorHandler:
 
         ecode = 5999
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                   & "*エラー  (開始位置=" & VB6.Format(GetDBcm.Fields("開始位置").Value, "000") & ",サイズ=" _
-                   & VB6.Format(GetDBcm.Fields("サイズ").Value, "000") _
-                   & ")  " & GetDBcm.Fields("項目名").Value & " : " & Err.Description
-        GetDBcm.Close()
+        If GetDBcm IsNot Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                       & "*エラー  (開始位置=" & VB6.Format(GetDBcm.Fields("開始位置").Value, "000") & ",サイズ=" _
+                       & VB6.Format(GetDBcm.Fields("サイズ").Value, "000") _
+                       & ")  " & GetDBcm.Fields("項目名").Value & " : " & Err.Description
+            GetDBcm.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        End If
         SetDBcm.Close()
+        DB.Close()
 
         Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
 
