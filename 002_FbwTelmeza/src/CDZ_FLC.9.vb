@@ -24,6 +24,7 @@ Partial Module CDZ_FLC
         Dim vrl_Data As Object
         Dim wl_rsnum As Object
         Dim wl_count As Object
+        Dim wl_dbOpen As Boolean
 
         wl_db = New Database
         pnfs_makeD_ZENtoDB86 = 0
@@ -31,6 +32,7 @@ Partial Module CDZ_FLC
         'DB開く
         wl_db.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vru_Info.DBName & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         wl_db.Open()
+        wl_dbOpen = True
 
         '書き込みテーブル
         wl_wsname = "法税都ＤTBL"
@@ -58,6 +60,7 @@ Partial Module CDZ_FLC
                             ' error. Update is never reached, neither counter is raised, 5999 is
                             ' returned, and the message names this field with an empty error text.
                             If wl_count = 0 Then GoTo Err_Renamed
+                            wl_rsnum.Close()
                         End If
                         '数値
                         wrs_FieldData = Mid(vrs_Record, wl_rs.Fields("開始位置").Value, wl_rs.Fields("サイズ").Value)
@@ -77,6 +80,7 @@ Partial Module CDZ_FLC
         Loop
 
         wl_rs.Close()
+        wl_rs = Nothing
 
         ' Links this detail row to the header whose ファイル識別番号 was put into vru_Info.DBfno by
         ' pnfs_makeH_ZENtoDB77 or pnfs_makeH_ZENtoDB87.
@@ -100,16 +104,20 @@ Partial Module CDZ_FLC
 
         wl_add.Update()
         wl_add.Close()
+        wl_db.Close()
 
         Exit Function
 
 Err_Renamed:
         pnfs_makeD_ZENtoDB86 = 5999
         ' Start and size are padded to three digits, so start 7 and size 12 show as 007 and 012.
-        vrs_ErrMsg = vrs_ErrMsg & ControlChars.CrLf & "*エラー  (開始位置=" & VB6.Format(wl_rs.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(wl_rs.Fields("サイズ").Value, "000") & ")  " & wl_rs.Fields("項目名").Value & " : " & Err.Description
+        If Not wl_rs Is Nothing Then
+            vrs_ErrMsg = vrs_ErrMsg & ControlChars.CrLf & "*エラー  (開始位置=" & VB6.Format(wl_rs.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(wl_rs.Fields("サイズ").Value, "000") & ")  " & wl_rs.Fields("項目名").Value & " : " & Err.Description
 
-        wl_rs.Close()
-        wl_add.Close()
+            wl_rs.Close()
+        End If
+        If Not wl_add Is Nothing Then wl_add.Close()
+        If wl_dbOpen Then wl_db.Close()
 
         'トレース
         PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
@@ -187,6 +195,7 @@ Err_Renamed:
         Loop
 
         wl_rs.Close()
+        wl_rs = Nothing
 
         wl_add.Fields("新種別コード").Value = 77
         wl_add.Fields("退職年金サイン").Value = " "
@@ -237,6 +246,7 @@ Err_Renamed:
 
         wl_add.Update()
         wl_add.Close()
+        wl_db.Close()
 
         Exit Function
 
@@ -245,10 +255,13 @@ Err_Renamed:
         ' already closed before the confirmation code step.
         If pnfs_makeH_ZENtoDB77 <> 5010 Then
             pnfs_makeH_ZENtoDB77 = 5999
-            vrs_ErrMsg = vrs_ErrMsg & ControlChars.CrLf & "*エラー  (開始位置=" & VB6.Format(wl_rs.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(wl_rs.Fields("サイズ").Value, "000") & ")  " & wl_rs.Fields("項目名").Value & " : " & Err.Description
-            wl_rs.Close()
+            If Not wl_rs Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & ControlChars.CrLf & "*エラー  (開始位置=" & VB6.Format(wl_rs.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(wl_rs.Fields("サイズ").Value, "000") & ")  " & wl_rs.Fields("項目名").Value & " : " & Err.Description
+                wl_rs.Close()
+            End If
         End If
         wl_add.Close()
+        wl_db.Close()
 
         'トレース
         PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
@@ -308,7 +321,7 @@ Err_Renamed:
                         If wl_rs.Fields("番号").Value = 15 Then
                             ' For setting 15, any value other than "1", including DBNull, is
                             ' stored as one half-width space.
-                            If IsDBNull(vrl_Data) Or vrl_Data <> "1" Then
+                            If IsDBNull(vrl_Data) OrElse vrl_Data <> "1" Then
                                 vrl_Data = " " '利率 : 未設定時は半角スペース
                             End If
                         End If
@@ -327,6 +340,7 @@ Err_Renamed:
         Loop
 
         wl_rs.Close()
+        wl_rs = Nothing
 
         wl_add.Fields("種別コード").Value = 76
         wl_add.Fields("新種別コード").Value = 77
@@ -366,6 +380,7 @@ Err_Renamed:
 
         wl_add.Update()
         wl_add.Close()
+        wl_db.Close()
 
         Exit Function
 
@@ -374,10 +389,13 @@ Err_Renamed:
         ' already closed before the confirmation code step.
         If pnfs_makeH_ZENtoDB87 <> 5010 Then
             pnfs_makeH_ZENtoDB87 = 5999
-            vrs_ErrMsg = vrs_ErrMsg & ControlChars.CrLf & "*エラー  (開始位置=" & VB6.Format(wl_rs.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(wl_rs.Fields("サイズ").Value, "000") & ")  " & wl_rs.Fields("項目名").Value & " : " & Err.Description
-            wl_rs.Close()
+            If Not wl_rs Is Nothing Then
+                vrs_ErrMsg = vrs_ErrMsg & ControlChars.CrLf & "*エラー  (開始位置=" & VB6.Format(wl_rs.Fields("開始位置").Value, "000") & ",サイズ=" & VB6.Format(wl_rs.Fields("サイズ").Value, "000") & ")  " & wl_rs.Fields("項目名").Value & " : " & Err.Description
+                wl_rs.Close()
+            End If
         End If
         wl_add.Close()
+        wl_db.Close()
 
         'トレース
         PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
