@@ -258,6 +258,7 @@ Partial Module CDZ_FLC
             '・・・・・・・・・・・/
             DBRS.Close()
             ZenginRS.Close()
+            Database.Close()
 
             'レコード長にあわせて固定長にするパターン
             If vru_Info.flgCRLF = 1 Then
@@ -286,6 +287,7 @@ Partial Module CDZ_FLC
             pnfs_makeH_DBtoZEN = 5999
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & Err.Number & ") " & Err.Description
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeH_DBtoZEN : システムエラー"
+            pnss_CloseDB(DBRS, ZenginRS, Database)
             TraceLog.DebugLog(vgs_UserID, "終了")
         End Try
 
@@ -579,6 +581,7 @@ Partial Module CDZ_FLC
                         tmpRecordLine = tmpRecordLine & vrs_sFuriNameKana
                     Case 11 '13.10.24       連番
                         vrs_Value_Renamed = DBRS.Fields(CInt(ZenginRS.Fields("DB番号").ToString)).Value
+                        If Not IsDBNull(vrs_Value_Renamed) AndAlso TypeName(vrs_Value_Renamed) <> "String" Then vrs_Value_Renamed = LTrim(Str(vrs_Value_Renamed))
                         iRet = pnfs_FormatC(vrs_Value_Renamed, (ZenginRS.Fields("サイズ")).Value, vrs_ReturnString)
                         '・・・・・・/
                         If iRet <> 0 Then
@@ -589,7 +592,7 @@ Partial Module CDZ_FLC
                         If (Len(vrs_ReturnString) < ZenginRS.Fields("サイズ").Value) Then
                             ' Sequence fields are right-aligned with zeros, so size 6 and value 42
                             ' give "000042". Trim first removes the trailing blanks added by
-                            ' pnfs_FormatC and the leading space Str puts before numbers. A value
+                            ' pnfs_FormatC and any leading blanks of the value. A value
                             ' longer than サイズ was already cut to size and flagged with 101.
                             vrs_ReturnString = StrDup(CInt(ZenginRS.Fields("サイズ").Value - Len(vrs_ReturnString)), "0") & vrs_ReturnString
                         End If
@@ -625,6 +628,7 @@ Partial Module CDZ_FLC
         'RecordSet解消  ADOに変更                                                2001.07.21
         DBRS.Close()
         ZenginRS.Close()
+        Database.Close()
 
         Exit Function
 
@@ -634,7 +638,23 @@ Err_Renamed:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & Err.Number & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeD_DBtoZEN : システムエラー"
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        pnss_CloseDB(DBRS, ZenginRS, Database)
 
     End Function
+
+    Private Sub pnss_CloseDB(ByVal vrs_RS1 As DB.Recordset, ByVal vrs_RS2 As DB.Recordset, ByVal vrs_DB As DB.Database)
+        Try
+            If vrs_RS1 IsNot Nothing Then vrs_RS1.Close()
+        Catch
+        End Try
+        Try
+            If vrs_RS2 IsNot Nothing Then vrs_RS2.Close()
+        Catch
+        End Try
+        Try
+            If vrs_DB IsNot Nothing Then vrs_DB.Close()
+        Catch
+        End Try
+    End Sub
 
 End Module
