@@ -97,6 +97,7 @@ Friend Class FMZ_0003
             ocsc_toolButton(0).Visible = False
             ocsc_toolButton(1).Focus()
         Else
+            ocsc_toolButton(0).Visible = True
             odbg_koza.Focus()
         End If
 
