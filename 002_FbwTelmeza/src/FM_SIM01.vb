@@ -85,6 +85,7 @@ Partial Friend Class FM_SIM01
             tmpRs.Fields("作成日").Value = Now
             '２次 ADD END
             tmpRs.Update()
+            tmpRs.Close()
 
             vgo_DB.CommitTrans()
             odat_Ichiran.ResetBindings(False)
@@ -96,6 +97,7 @@ Partial Friend Class FM_SIM01
             Call PCBank.FBWCommon.TraceLog.ErrorLog(vgs_UserID, ex)
             MsgBox(ErrorToString())
             vgo_DB.RollbackTrans()
+            If tmpRs IsNot Nothing Then tmpRs.Close()
         End Try
         Call PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
     End Sub
@@ -1679,8 +1681,7 @@ Partial Friend Class FM_SIM01
 
                 If odbg_Ichiran.SelectedRows(ali).Cells("処理状態").Value = 2 Then
                     chk_sw = False
-                    ' Exit For also skips the trailer check for rows not yet visited.
-                    Exit For
+                    ' The loop goes on so that rows not yet visited still get the trailer check.
                 End If
             Next
         End If
