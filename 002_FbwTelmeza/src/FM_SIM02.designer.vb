@@ -902,7 +902,7 @@ Private Sub InitializeComponent()
         Me.人員.DataPropertyName = "人員"
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.TopRight
         DataGridViewCellStyle13.Format = "#,##0件"
-        DataGridViewCellStyle13.NullValue = "件"
+        DataGridViewCellStyle13.NullValue = "0件"
         Me.人員.DefaultCellStyle = DataGridViewCellStyle13
         Me.人員.HeaderText = "人員（退職者件数）"
         Me.人員.Name = "人員"
