@@ -1289,6 +1289,8 @@ Friend Class FM_SIM02
 
         ' Mode 2 opens FM_SIM03 on the row in vgs_Id for editing.
         vgs_jyotai_20 = 2
+        vmo_RS_Head.Close()
+        vmo_RS_Orign.Close()
 
         Me.Hide()
         Me.Enabled = False
