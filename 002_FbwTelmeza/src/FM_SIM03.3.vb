@@ -201,7 +201,9 @@ Partial Friend Class FM_SIM03
         cdz_SIM.vgs_Kousin_flg = True
 
         ''"IDフィールドの内容をデータを識別するグローバル変数（vgs_Id）に設定する"
-        cdz_SIM.vgs_Id = vmo_RS_Orign.Fields("ID").Value
+        If vmo_RS_Orign.RecordPostion <> -1 Then
+            cdz_SIM.vgs_Id = vmo_RS_Orign.Fields("ID").Value
+        End If
 
         ' Requery drops the deleted row; vgs_Id was read first so the same neighbouring record can
         ' still be identified.
@@ -436,12 +438,14 @@ Partial Friend Class FM_SIM03
                         olbl_Kensu.Text = VB6.Format(vmo_RS_Head.Fields("データ合計件数").Value, "#,##0")
                     Else
                         pnfs_Kousin_Chek = False
+                        cdz_SIM.vgs_Kousin_flg = False
                         cdz_Common.vgo_DB.CommitTrans()
                         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
                         Exit Function
                     End If
                 Else
                     pnfs_Kousin_Chek = False
+                    cdz_SIM.vgs_Kousin_flg = False
                     cdz_Common.vgo_DB.CommitTrans()
                     TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
                     Exit Function
