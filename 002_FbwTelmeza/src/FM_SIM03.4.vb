@@ -171,6 +171,10 @@ Partial Friend Class FM_SIM03
             TraceLog.ErrorLog(vgs_UserID, x)
             MsgBox(ErrorToString())
             vgs_err_syori = False
+            Try
+                RS_Temp.Close()
+            Catch
+            End Try
             ' Errors from the aggregate queries roll back the caller's transaction and set
             ' vgs_err_syori to False. An error in the header query above comes before the Try, so
             ' it is not caught here.
