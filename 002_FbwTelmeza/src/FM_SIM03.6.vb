@@ -228,9 +228,10 @@ Partial Friend Class FM_SIM03
             If IsNumeric(otxt_Zei(LopCount).Text) = True Then
                 vmc_Work = VB6.Format(otxt_Zei(LopCount).Text, "###0")
                 If LopCount = 1 Then '国税の場合
-                    ' When field 1 is too long, this exits without zeroing the labels, so they
-                    ' keep their last totals.
+                    ' When field 1 is too long, this sets both labels to 0 and exits.
                     If (TelveNex.FBWCommon.AnsiUtils.AnsiLenB(vmc_Work) > 10) Then '11バイト以上の場合
+                        olbl_taisyoku_Zei.Text = 0
+                        olbl_Gou_Zei.Text = 0
                         Call TelveNex.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
                         Exit Sub
                     End If
