@@ -13,6 +13,8 @@ Partial Friend Class FM_SIM04
 #Region "変数宣言修正　2007/06/11"
 #End Region
 
+    Private vmb_HeadUpdated As Boolean
+
     Private Sub FM_SIM04_VisibleChanged(ByVal sender As Object, _
                                           ByVal e As System.EventArgs) _
                                           Handles Me.VisibleChanged
@@ -33,8 +35,8 @@ Partial Friend Class FM_SIM04
         Call TraceLog.DebugLog(vgs_UserID, "開始")
 
         ' A "1" here makes this call skip the query once and clear the flag. It is set before the
-        ' management-key check on register and cleared only after the post succeeds, so a
-        ' cancelled or failed register leaves the next requery skipped.
+        ' management-key check on register and cleared again when the register ends, whether it
+        ' succeeds, is cancelled or fails.
         If olbl_wk_flg.Text = "1" Then
             olbl_wk_flg.Text = "0"
             Call TraceLog.DebugLog(vgs_UserID, "終了")
@@ -94,6 +96,7 @@ Partial Friend Class FM_SIM04
         ' The file number is inserted without quotes, so vgs_FileNO must hold numeric text.
         vls_SQLTxt = vls_SQLTxt & "WHERE (((個税ＨＴTBL.ファイル識別番号)=" & vgs_FileNO & "));"
 
+        If Not vmo_RS_Head Is Nothing Then vmo_RS_Head.Close()
         vmo_RS_Head = vgo_DB.Execute(vls_SQLTxt)
 
         Call pfss_Goukei_Set(vmo_RS_Head, 1)
@@ -429,14 +432,20 @@ Partial Friend Class FM_SIM04
                     If FMZ_0012.Instance.ButtonResult = 1 Then
                         pnss_head_update()
                     Else
+                        olbl_wk_flg.Text = "0"
+                        Call TraceLog.DebugLog(vgs_UserID, "終了")
+                        Exit Sub
+                    End If
+                    If vmb_HeadUpdated = False Then
+                        olbl_wk_flg.Text = "0"
                         Call TraceLog.DebugLog(vgs_UserID, "終了")
                         Exit Sub
                     End If
                 End If
 
-                ' If the post fails, nothing further happens here and olbl_wk_flg keeps whatever
-                ' value it had.
+                ' If the post fails, olbl_wk_flg is cleared and nothing further happens here.
                 If pffs_Post_HTBL(99, vgs_FileNO, 0) = False Then
+                    olbl_wk_flg.Text = "0"
                     Call TraceLog.DebugLog(vgs_UserID, "終了")
                     Exit Sub
                 End If
@@ -466,6 +475,8 @@ Partial Friend Class FM_SIM04
         '# Connection Error  04/08/26                #
         '#                                           #
         '#############################################
+        vmb_HeadUpdated = False
+        Dim vlo_Rs As FTRLibrary.PCBank.FBWCommon.DB.Recordset = Nothing
         Try
             ' Reading and updating the status in one transaction means a failure rolls both back.
             vgo_DB.BeginTrans()
@@ -476,11 +487,12 @@ Partial Friend Class FM_SIM04
                                         "WHERE ファイル識別番号 = " & vgs_FileNO
             ' Only the first row returned is updated; the file number is expected to match one
             ' row.
-            Dim vlo_Rs As FTRLibrary.PCBank.FBWCommon.DB.Recordset = vgo_DB.Execute(vls_SQLTxt)
+            vlo_Rs = vgo_DB.Execute(vls_SQLTxt)
             ' Resetting the status from 2 to 1 is what lets OK be enabled on the next requery.
             vlo_Rs.Fields("処理状態").Value = 1
             vlo_Rs.Update()
             vgo_DB.CommitTrans()
+            vmb_HeadUpdated = True
             Call TraceLog.DebugLog(vgs_UserID, "終了")
             Exit Sub
         Catch vos_Err
@@ -489,6 +501,8 @@ Partial Friend Class FM_SIM04
             MsgBox(ErrorToString())
             vgo_DB.RollbackTrans()
             GoTo Finish
+        Finally
+            If Not vlo_Rs Is Nothing Then vlo_Rs.Close()
         End Try
 
 Finish:
