@@ -39,6 +39,8 @@ Partial Class FM_SIM04
 			Exit Sub
 		End If
 		
+		Dim bCommitted As Boolean = False
+		
 		Try 
 			cdz_Common.vgo_DB.BeginTrans()
 			
@@ -47,7 +49,9 @@ Partial Class FM_SIM04
 			Dim sFileNo As Integer = cdz_SIM.vgs_FileNO
 			If cdz_post.pffs_Post_HTBL(99, sFileNo, 0) = False Then
 				cdz_Common.pfss_ErrMsg(5001)
+				cdz_Common.vgo_DB.RollbackTrans()
 				RirekiInfo.ResultID = "9"
+				PCBank.FBWCommon.RirekiLog.pfss_RirekiJoho(RirekiInfo)
 				PCBank.FBWCommon.TraceLog.InfoLog(cdz_Common.vgs_UserID, "終了")
 				Exit Sub
 			End If
@@ -70,6 +74,8 @@ Partial Class FM_SIM04
 			' Commit comes before the refreshes so the requeried recordsets read the updated
 			' header.
 			cdz_Common.vgo_DB.CommitTrans()
+			bCommitted = True
+			RirekiInfo.ResultID = "0"
 			
 			' Disabling OK keeps the same file from being sent twice from this screen.
 			ossc_OK.Enabled = False
@@ -98,8 +104,10 @@ Partial Class FM_SIM04
 			'エラーメッセージの表示
 			MsgBox(ErrorToString())
 			
-			cdz_Common.vgo_DB.RollbackTrans()
-			RirekiInfo.ResultID = "9"
+			If Not bCommitted Then
+				cdz_Common.vgo_DB.RollbackTrans()
+				RirekiInfo.ResultID = "9"
+			End If
 			PCBank.FBWCommon.RirekiLog.pfss_RirekiJoho(RirekiInfo)
 			
 		End Try
