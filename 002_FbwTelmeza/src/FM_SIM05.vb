@@ -437,6 +437,7 @@ Friend Class FM_SIM05
                             rs_head.Fields("処理状態").Value = "9"      '送信済み
                             rs_head.Fields("作成日").Value = Now
                             rs_head.Update()
+                            rs_head.Close()
                             If Not pffs_Post_HTBL(99, vgs_FileNO, 0) Then
                                 ' This file is already marked 9. A failure here logs ResultID 9
                                 ' but does not undo the marks.
