@@ -344,23 +344,23 @@ Friend Class FM_SIM06
             End Select
         Loop
 
-        '----31/08/09
-        vgo_MainDB.CommitTrans()
-        vgo_MainDB.Dispose()
-
-        ' When more than one header arrives, the history records only the number of inquiries.
+        ' When the number of headers is not one, the history records only the number of inquiries.
         ' When there is one header, it records that header's due date and entrustor code.
-        If vli_MeisaiCnt > 1 Then
+        If vli_MeisaiCnt <> 1 Then
             RirekiInfo.OtherInfo = CStr(vli_MeisaiCnt) & "件照会"
         Else
 
             '履歴ログ用に全件データ取得処理/////////////////////////////////
             RirekiInfo.FurikomiDate = CDate(Strings.Left(New String(vmu_FSENDHD.納期限), 2) & "/" & Mid(New String(vmu_FSENDHD.納期限), 3, 2) & "/" & Strings.Right(New String(vmu_FSENDHD.納期限), 2))    '納期限
-            ' Count and amount come from the last detail record read, not from the trailer.
-            RirekiInfo.TotalCount = CInt(Val(New String(vmu_FSENDDT.合計件数)))                           '件数
-            RirekiInfo.TotalValue = CDec(Val(New String(vmu_FSENDDT.合計金額)))                           '金額
+            ' Count and amount come from the trailer totals.
+            RirekiInfo.TotalCount = CInt(Val(New String(vmu_FSENDTR.合計件数)))                           '件数
+            RirekiInfo.TotalValue = CDec(Val(New String(vmu_FSENDTR.合計金額)))                           '金額
             RirekiInfo.OtherInfo = New String(vmu_FSENDHD.委託者コード)                             '委託者コード
         End If
+
+        '----31/08/09
+        vgo_MainDB.CommitTrans()
+        vgo_MainDB.Dispose()
 
         FileClose(vlw_FileNo)
 
