@@ -962,6 +962,7 @@ Friend Class FM_SIM10
                 Loop
 
             End With
+            rsCheck.Close()
             cdz_Common.vgo_DB.CommitTrans()
 
         Catch ex As Exception
@@ -1057,7 +1058,8 @@ Friend Class FM_SIM10
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "開始")
 
         ' Old request, message and status files are removed before the report file is built and
-        ' sent. The value returned, and RetCode, come from the transmission step.
+        ' sent. A missing old file is no failure; a failed report file stops the send. RetCode comes
+        ' from the transmission step.
         Dim Bret As Boolean '関数戻り値
 
         '依頼テキストファイルのデリート
@@ -1070,7 +1072,7 @@ Friend Class FM_SIM10
         Bret = pnfs_SetHokoku2()
         '正常終了
 
-        Bret = pnfs_SetTusin2(RetCode)
+        If Bret Then Bret = pnfs_SetTusin2(RetCode)
 
         ' On failure, focus moves to the approval password box.
         If Bret = False Then
