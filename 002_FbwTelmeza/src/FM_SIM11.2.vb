@@ -281,8 +281,10 @@ Partial Friend Class FM_SIM11
             .TotalValue = CDec(olbl_MisumiYen.Text)
             ' Joins bank code, the last three characters of the branch code, deposit type, account
             ' number 2 and company code with commas. For example, branch code "0123" becomes
-            ' "123". CurrentRow must not be Nothing here.
-            .OtherInfo = odbg_Meisai.CurrentRow.Cells("銀行コード").Value & "," & Strings.Right(odbg_Meisai.CurrentRow.Cells("支店コード").Value, 3) & "," & odbg_Meisai.CurrentRow.Cells("預金種目").Value & "," & odbg_Meisai.CurrentRow.Cells("口座番号2").Value & "," & odbg_Meisai.CurrentRow.Cells("会社コード").Value
+            ' "123". It is skipped when the grid has no current row.
+            If odbg_Meisai.CurrentRow IsNot Nothing Then
+                .OtherInfo = odbg_Meisai.CurrentRow.Cells("銀行コード").Value & "," & Strings.Right(odbg_Meisai.CurrentRow.Cells("支店コード").Value, 3) & "," & odbg_Meisai.CurrentRow.Cells("預金種目").Value & "," & odbg_Meisai.CurrentRow.Cells("口座番号2").Value & "," & odbg_Meisai.CurrentRow.Cells("会社コード").Value
+            End If
         End With
 
 
