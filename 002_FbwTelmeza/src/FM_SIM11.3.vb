@@ -130,9 +130,9 @@ Partial Class FM_SIM11
                 wrk_strSql = wrk_strSql & "WHERE (((合計報告TBL.委託者コード)= '"
                 ' Single quotes are doubled so that the value stays inside its SQL string literal.
                 wrk_strSql = wrk_strSql & Replace(vgu_GouMei.KaisyaCd, "'", "''")
-                wrk_strSql = wrk_strSql & " ') AND ((合計報告TBL.納付期限)= '"
+                wrk_strSql = wrk_strSql & "') AND ((合計報告TBL.納付期限)= '"
                 wrk_strSql = wrk_strSql & Replace(vgu_GouMei.NofuKigen, "'", "''")
-                wrk_strSql = wrk_strSql & " ') AND ((合計報告TBL.データ伝送日)= "
+                wrk_strSql = wrk_strSql & "') AND ((合計報告TBL.データ伝送日)= "
                 ' Access date literal #yyyy/m/d#, built from the year and the "m/d" text above.
                 wrk_strSql = wrk_strSql & "#" & vgu_GouMei.SosinNen & "/" & wrk_strDate & "#"
                 wrk_strSql = wrk_strSql & ")) ORDER BY 合計報告TBL.ID ; "
@@ -360,7 +360,9 @@ Partial Class FM_SIM11
         rslt = pnfs_SetHokoku3()
 
         ' 通信連絡ファイル作成
-        rslt = pnfs_SetTusin3(RetCode)
+        If rslt Then
+            rslt = pnfs_SetTusin3(RetCode)
+        End If
 
         '**** デバッグ用
         If rslt = False Then
