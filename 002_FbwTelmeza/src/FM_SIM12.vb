@@ -349,13 +349,16 @@ Friend Class FM_SIM12
 
             ' This must run after pnfs_MakeQuery, because it walks vmo_rsGouMei, which that query
             ' opens.
-            Call pnfs_AddMeisai()
+            Try
+                Call pnfs_AddMeisai()
 
-            '*****追加****************************************************************
-            vmo_rsGouMei.Close()
-            ' The recordsets are closed here, and the next call to pfss_Start4 opens them again.
-            vmo_rsHokoku.Close()
-            vmo_Meisai.Close()
+            Finally
+                '*****追加****************************************************************
+                vmo_rsGouMei.Close()
+                ' The recordsets are closed here, and the next call to pfss_Start4 opens them again.
+                vmo_rsHokoku.Close()
+                vmo_Meisai.Close()
+            End Try
 
         End With
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
