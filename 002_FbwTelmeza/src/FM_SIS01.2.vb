@@ -58,6 +58,7 @@ Partial Friend Class FM_SIS01
 			Exit Sub
 		End If
 		
+		Dim vlb_InTrans As Boolean = False
 		Try
 			If (vgs_jyotai_10 = 3) Then
 				opic_MergeMsg.Visible = True
@@ -70,6 +71,7 @@ Partial Friend Class FM_SIS01
 				'UPDATE 2015-11-18 ADD START
 				'個税ＨＴTBL更新
 				cdz_Common.vgo_DB.BeginTrans()
+				vlb_InTrans = True
 				' A new row starts with zero counts and amounts, and data kinds 1 and 8. The rest
 				' of the fields are then filled the same way for every mode.
 				vmo_RS_Head = cdz_Common.vgo_DB.Execute("個税ＨＴTBL")
@@ -89,8 +91,10 @@ Partial Friend Class FM_SIS01
 				' In mode 2 the existing row is read before the transaction begins.
 				vmo_RS_Head = cdz_Common.vgo_DB.Execute("SELECT * FROM 個税ＨＴTBL WHERE ファイル識別番号 = " & vgs_FileNO)
 				cdz_Common.vgo_DB.BeginTrans()
+				vlb_InTrans = True
 			Else
 				cdz_Common.vgo_DB.BeginTrans()
+				vlb_InTrans = True
 				'UPDATE 2015-11-18 ADD END
 			End If
 			'マージ
@@ -177,10 +181,13 @@ Partial Friend Class FM_SIS01
 			
 			'ADD START VER.12 2016-01-21
 			cdz_Common.vgo_DB.CommitTrans()
+			vlb_InTrans = False
 			
 			' Posting runs after the commit, so if it fails the header stays saved. The merge does
 			' not run and the form stays open.
 			If cdz_post.pffs_Post_HTBL(99, vmo_Marge_FNo, 0) = False Then
+				vmo_RS_Head.Close()
+				opic_MergeMsg.Visible = False
 				TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 				Exit Sub
 			End If
@@ -207,7 +214,10 @@ Partial Friend Class FM_SIS01
 		Catch ex As Exception
 			TraceLog.ErrorLog(cdz_Common.vgs_UserID, ex)
 			Call MsgBox(ErrorToString)
-			cdz_Common.vgo_DB.RollbackTrans()
+			opic_MergeMsg.Visible = False
+			If vlb_InTrans Then
+				cdz_Common.vgo_DB.RollbackTrans()
+			End If
 		End Try
 		TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 		
