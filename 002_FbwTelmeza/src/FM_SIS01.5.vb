@@ -148,10 +148,8 @@ Partial Friend Class FM_SIS01
 			Next 
 			'--- マージ元レコードコピー（個税_D） -----------------------------------
 			'2016/01/14 START
-			cdz_Common.vgo_DB.CommitTrans()
 			
 			'--- マージ元レコードコピー（個税_HT） ------------------------------
-			cdz_Common.vgo_DB.BeginTrans()
 			'2016/01/14 END
 			'2016/01/14 START
 			wstr_Sql = "SELECT DISTINCTROW "
@@ -431,8 +429,8 @@ Partial Friend Class FM_SIS01
 			On Error GoTo Error_Format
 			Total_Goukei = Total_Goukei + wdata_rec.Fields("合計金額").Value
 			' Error_Format covers only the amount addition. After this line, errors in the rest of
-			' the loop are routed to neither handler.
-			On Error GoTo 0
+			' the loop are routed to pnsl_Marge_Sum_Err.
+			On Error GoTo pnsl_Marge_Sum_Err
 			'2016-02-08 UPDATE END
 			Result = Result & vbNewLine
 			' Numbers 1 to 9 get two leading spaces and 10 and up get one, so the bar lines up for
