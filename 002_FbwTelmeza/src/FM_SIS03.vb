@@ -260,8 +260,8 @@ Friend Class FM_SIS03
         Select Case vms_Index
             Case 0 '閉じる
 
-                Call Me.Dispose() ' その他の後始末
                 Call Me.Close() 'メモリの解放（コントロールの解放）
+                Call Me.Dispose() ' その他の後始末
 
             Case 1
 
