@@ -139,6 +139,9 @@ Partial Friend Class FM_SIS04
 				pfss_UnloadForm()
 		End Select
 		eventArgs.Cancel = Cancel
+		If Not Cancel AndAlso Not vms_UnloadFlg Then
+			vmo_RS_Head.Close()
+		End If
 		' The flag is reset so that a later close goes through the message again.
 		vms_UnloadFlg = False
 		TraceLog.InfoLog(vgs_UserID,"終了")
@@ -164,8 +167,8 @@ Partial Friend Class FM_SIS04
 		vms_UnloadFlg = True
 		Select Case vms_Index
 			Case 0
-				' The recordset is closed here only; a close that does not come through this
-				' button leaves it open.
+				' The recordset is closed here for a close through this button; any other close
+				' that goes ahead closes it in the FormClosing handler.
 				vmo_RS_Head.Close()
 				Me.Close()
 		End Select
