@@ -432,6 +432,7 @@ Friend Class FM_SIS08 : Inherits BaseForm
             ' A fresh connection to the main database is opened for this import, replacing any
             ' existing cdz_Common.vgo_MainDB.
             cdz_Common.connStr = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & cdz_Common.vgs_MainDBName & ";" & "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+            If cdz_Common.vgo_MainDB IsNot Nothing Then cdz_Common.vgo_MainDB.Dispose()
             cdz_Common.vgo_MainDB = New FTRLibrary.PCBank.FBWCommon.DB.Database(cdz_Common.connStr)
 
             ' Both transactions start before the first write so that the Catch can roll back the
