@@ -97,6 +97,7 @@ Module PrintOut
             rs_filter = vgo_DB.Execute(vas_Sql_Str2)
             If IsDBNull(rs_filter.Fields("件数").Value) Or rs_filter.Fields("件数").Value = 0 Then
                 rs_filter.Close()
+                rs_Sort.Close()
                 Call PCBank.FBWCommon.MessageService.DispMsg(6060, New String() {""})
                 Call PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
                 Exit Sub
@@ -126,6 +127,7 @@ Module PrintOut
 ' The normal path also falls through to this label, so the restore below runs after a successful
 ' print as well as after an error.
 Lb_notFound:
+        If Err.Number <> 0 Then MessageBox.Show(Err.Description)
         vas_Form.Enabled = Isenabled
         vas_Form.Cursor = Cursors.Default
 
