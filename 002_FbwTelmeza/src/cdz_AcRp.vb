@@ -121,7 +121,7 @@ Module cdz_AcRp
         vgs_PrintErr = True
 
         ' The message box is application-modal and blocks until OK is pressed.
-        MessageService.DispMsg("予期せぬエラーが発生しました", vbOKOnly + vbCritical + vbApplicationModal)
+        MessageService.DispMsg(ls_MainMsg, vbOKOnly + vbCritical + vbApplicationModal)
 
         TraceLog.DebugLog(vgs_UserID, "終了")
     End Sub
