@@ -166,6 +166,7 @@ Partial Module CDZ_FLC
         Loop
 
         vl_RS.Close()
+        vl_DB.Close()
 
         Exit Function
 pnfs_makeD_ZENtoTXT_err:
@@ -175,6 +176,8 @@ pnfs_makeD_ZENtoTXT_err:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & CStr(Err.Number) & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeD_ZENtoTXT : システムエラー"
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        On Error Resume Next
+        If Not vl_DB Is Nothing Then vl_DB.Close()
     End Function
 
 
@@ -291,6 +294,7 @@ pnfs_makeD_ZENtoTXT_err:
         Loop
 
         vl_RS.Close()
+        vl_DB.Close()
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
@@ -301,6 +305,9 @@ pnfs_makeT_ZENtoTXT_err:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & CStr(Err.Number) & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeT_ZENtoTXT : システムエラー"
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        On Error Resume Next
+        If Not vl_RS Is Nothing Then vl_RS.Close()
+        If Not vl_DB Is Nothing Then vl_DB.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
     End Function
 
@@ -416,6 +423,7 @@ pnfs_makeT_ZENtoTXT_err:
         Loop
 
         vl_RS.Close()
+        vl_DB.Close()
 
         TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
@@ -426,6 +434,9 @@ pnfs_makeE_ZENtoTXT_err:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & CStr(Err.Number) & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeE_ZENtoTXT : システムエラー"
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
+        On Error Resume Next
+        If Not vl_RS Is Nothing Then vl_RS.Close()
+        If Not vl_DB Is Nothing Then vl_DB.Close()
         TraceLog.DebugLog(vgs_UserID, "終了")
     End Function
 
