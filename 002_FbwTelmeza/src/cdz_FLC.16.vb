@@ -142,20 +142,27 @@ Partial Module CDZ_FLC
 
         'レコードセットクローズ
         adoRecordset.Close()
+        adoConnection.Close()
         'ログ
         FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Function
 
 ERR_:
-        ' The message is built from the definition row that was current when the error was raised.
+        ' When a recordset is open, the message is built from the definition row that was current
+        ' when the error was raised.
         pnfs_CheckZENGIN2T = 5999  'リターン・コード設定
-        vrs_ErrMsg = "*エラー  " & _
-                "(開始位置=" & VB6.Format(adoRecordset.Fields("開始位置").Value, "000") & _
-                ",サイズ=" & VB6.Format(adoRecordset.Fields("サイズ").Value, "000") & ")  " & _
-                adoRecordset.Fields("項目名").Value & " : " & Err.Description
+        If Not adoRecordset Is Nothing Then
+            vrs_ErrMsg = "*エラー  " & _
+                    "(開始位置=" & VB6.Format(adoRecordset.Fields("開始位置").Value, "000") & _
+                    ",サイズ=" & VB6.Format(adoRecordset.Fields("サイズ").Value, "000") & ")  " & _
+                    adoRecordset.Fields("項目名").Value & " : " & Err.Description
+        Else
+            vrs_ErrMsg = "*エラー  " & Err.Description
+        End If
 
         'レコードセットクローズ
-        adoRecordset.Close()
+        If Not adoRecordset Is Nothing Then adoRecordset.Close()
+        If Not adoConnection Is Nothing Then adoConnection.Close()
 
         'ログ
         FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
@@ -431,6 +438,7 @@ ERR_:
         If adoRecordset2.EOF Then
             pnfs_GetKakunin2 = 5010
             adoRecordset2.Close()
+            adoConnection.Close()
             FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
             Exit Function
         End If
@@ -465,6 +473,7 @@ ERR_:
 
                 ' The first preference with a matching row wins, and its fields overwrite the same
                 ' fields in vro_DataRs.
+                adoRecordset2.MoveFirst()
                 adoRecordset2.Find("[科目コード] = " & varWork(wwi_cnt), 0, FTRLibrary.mdlEnum.SearchDirectionEnum.adSearchForward)
 
                 If Not adoRecordset2.EOF Then
@@ -480,11 +489,12 @@ ERR_:
                     vro_DataRs.Fields("預金種目").Value = adoRecordset2.Fields("科目コード").Value
                     vro_DataRs.Fields("口座番号").Value = Mid(adoRecordset2.Fields("口座番号").Value, 4)
                     adoRecordset2.Close()
+                    adoRecordset2 = Nothing
                     Exit For
                 End If
             Next
 
-            If adoRecordset2.EOF Then
+            If wwi_cnt > 5 Then
                 ' No row matched any preferred 科目コード, so message 2159 is added and nothing is
                 ' copied.
                 vrs_ErrMsg = vrs_ErrMsg & vbCrLf & FBWCommon.MessageService.GetMsg(2159, "")
@@ -494,7 +504,8 @@ ERR_:
         End If
 
         'レコードセットクローズ
-        adoRecordset2.Close()
+        If Not adoRecordset2 Is Nothing Then adoRecordset2.Close()
+        adoConnection.Close()
 
         'ログ
         FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
@@ -503,7 +514,8 @@ ERR_:
 
 ERR_:
         pnfs_GetKakunin2 = 5999
-        adoRecordset2.Close()
+        If Not adoRecordset2 Is Nothing Then adoRecordset2.Close()
+        If Not adoConnection Is Nothing Then adoConnection.Close()
         FBWCommon.TraceLog.ErrorLog(vgs_UserID, Err.Description)
         FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
     End Function
