@@ -431,17 +431,17 @@ Module cdz_GSM
 
         vvs_Data = vvs_Data & vvu_Hokoku.OldAnsyu & vvu_Hokoku.NewAnsyo & vvu_Hokoku.Dumy
 
-        ' The record is cut to 200 bytes before CrLf is added. When it holds double-byte
-        ' characters it has fewer than 200 characters, so FixedLengthString pads with spaces after
-        ' the CrLf to reach 202 characters.
-        mst_OutData.Value = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(vvs_Data, 200) & vbCrLf
+        ' The record is cut to 200 bytes before CrLf is added. The record itself is written rather
+        ' than the fixed-length copy, so nothing follows the CrLf.
+        vvs_Data = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(vvs_Data, 200) & vbCrLf
+        mst_OutData.Value = vvs_Data
         ' OpenMode.Output replaces any existing file, so each call leaves exactly one record in
         ' vvs_Fnm.
         FileOpen(vvi_File, vvs_Fnm, OpenMode.Output, OpenAccess.Write)
         ' Set only after FileOpen succeeds, so the error path closes the file number only when it
         ' was actually opened.
         vvb_IsOpen = True
-        Print(vvi_File, mst_OutData.Value)
+        Print(vvi_File, vvs_Data)
         FileClose(vvi_File)
         pffs_CngAnsyo = True
 
@@ -679,6 +679,8 @@ PF_ERR:
         Dim GoukeiKuchi As Integer
         Dim Wvs_Kin As String
         Dim Wvs_Kuchi As String
+        Dim vvb_WkOpen As Boolean = False
+        Dim vvb_Wk2Open As Boolean = False
 
         '画面制御用(働きかけを取り消しさせるため）
         Dim vvb_Back_Start_HOKOKU As Boolean '表示フォームのEnable用（保持）
@@ -703,6 +705,7 @@ PF_ERR:
         ' sums. The second query's empty check is what prevents Null reaching the Decimal and
         ' Integer assignments below.
         Glv_DB_Wk = vgo_DB.Execute(mst_Sql)
+        vvb_WkOpen = True
 
         'TMP一覧の全件をとる-----20090330
         mst_Sql = " SELECT DISTINCTROW *, "
@@ -713,6 +716,7 @@ PF_ERR:
         mst_Sql = mst_Sql & " order by 番号"
 
         Glv_DB_Wk2 = vgo_DB.Execute(mst_Sql)
+        vvb_Wk2Open = True
 
         ' Both early exits happen before the form is disabled, so there is nothing to restore.
         If Glv_DB_Wk.RecordCount = 0 Then
@@ -748,16 +752,25 @@ PF_ERR:
 
         Wk_Form.Enabled = vvb_Back_Start_HOKOKU
         Wk_Form.Cursor = Cursors.Default
+        Glv_DB_Wk2.Close()
+        Glv_DB_Wk.Close()
 
         '[2009.08.xx D]
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
         Exit Sub
 PF_ERR:
+        Dim wvl_ErrNo As Integer = Err.Number
+        Dim wvs_ErrSrc As String = Err.Source
+        Dim wvs_ErrDesc As String = Err.Description
+        PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, wvl_ErrNo & " " & wvs_ErrDesc)
         '[2009.08.xx E]
         Wk_Form.Enabled = vvb_Back_Start_HOKOKU
         Wk_Form.Cursor = Cursors.Default
+        If vvb_Wk2Open Then Glv_DB_Wk2.Close()
+        If vvb_WkOpen Then Glv_DB_Wk.Close()
 
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "終了")
+        Err.Raise(wvl_ErrNo, wvs_ErrSrc, wvs_ErrDesc)
     End Sub
 
 #End Region
