@@ -127,11 +127,14 @@ Module cdz_aout
                     pms_Sql = pms_Sql & "通信履歴TBL.通信結果 = '通信正常' "
                     pms_Rs1 = vgo_DB.Execute(pms_Sql)
 
-                    'ここに振込データの種類を選択する処理いれる
-                    If pms_Rs1.Fields("センター識別").Value = 1 Or pms_Rs1.Fields("センター識別").Value = 2 Or pms_Rs1.Fields("センター識別").Value = 6 Then
-                        cdz_AcRp.pfss_PrintReport(ObjRp, pms_Rs1)
-                    End If
-                    pms_Rs1.Close()
+                    Try
+                        'ここに振込データの種類を選択する処理いれる
+                        If pms_Rs1.Fields("センター識別").Value = 1 Or pms_Rs1.Fields("センター識別").Value = 2 Or pms_Rs1.Fields("センター識別").Value = 6 Then
+                            cdz_AcRp.pfss_PrintReport(ObjRp, pms_Rs1)
+                        End If
+                    Finally
+                        pms_Rs1.Close()
+                    End Try
                 End If 'fb_料金計算の時
             End If
         Catch ex As Exception
