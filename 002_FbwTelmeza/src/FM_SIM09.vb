@@ -1024,7 +1024,7 @@ ErrHandle:
         Loop
 
         rs.Requery()
-        rs.MoveFirst()
+        If Not rs.EOF Then rs.MoveFirst()
 
         ' An empty file, or one whose lines all failed to insert, shows message 7051 and returns
         ' False. In that case no result screen is opened.
@@ -1189,6 +1189,9 @@ InsertErr:
             End If
 
         End With
+
+        '通信情報テーブルをクローズ
+        cdz_GSM.vgo_Tusin.Close()
 
         ' An empty QueryName opens the result screen FM_SIM11 directly. Any other value opens the
         ' list screen FM_SIM10 first.
