@@ -71,6 +71,27 @@ Public Class FileListTests
         Assert.Equal(2L, Scalar(DbFile, "SELECT count(*) FROM 振込HTTBL"))
     End Sub
 
+    ' 口座一覧 FMZ_0003 を口座のないまま開いて閉じ、口座を登録してから開き直すと確定ボタンが出る
+    <Fact>
+    Public Sub J2_AccountListOffersConfirmOnceAnAccountIsRegistered()
+        RunSql(DbFile, "DELETE FROM 口座名義TBL")
+        Dim confirm As Boolean = False
+        Forms.FM_KYM01.Show()
+        WhenShown("FM_KYS01", Sub(d)
+                                  WhenShown("FMZ_0003", Sub(k) Click(k, "ocsc_ToolButton_1_Click"))
+                                  Click(d, "ocmd_Kouza_Click")
+                                  RunSql(DbFile, "INSERT INTO 口座名義TBL VALUES (1,'0001','001','0009','FBW BANK','FBW銀行','123','HONTEN','本店',1,'0001234567','ABC SHOJI','ABC商事')")
+                                  WhenShown("FMZ_0003", Sub(k)
+                                                            confirm = DirectCast(k, FMZ_0003).ocsc_ToolButton_0.Visible
+                                                            Click(k, "ocsc_ToolButton_0_Click")
+                                                        End Sub)
+                                  Click(d, "ocmd_Kouza_Click")
+                                  Click(d, "ocsc_ToolButton_4_Click")
+                              End Sub)
+        Click(Forms.FM_KYM01, "ocsc_ToolButton_0_Click")
+        Assert.True(confirm)
+    End Sub
+
     ' 一覧 FM_KYM01 を開き、行（0 = 四月分, 1 = 夏季）を選ぶ。先頭の行がカレント行
     Private Function Pick(ByVal ParamArray rows() As Integer) As FM_KYM01
         Dim f As FM_KYM01 = Forms.FM_KYM01

@@ -140,6 +140,26 @@ Public Class PayeeTests
         Assert.Equal("SUZUKI HANAKO", CStr(f.odbg_Meisai_KYM2.CurrentRow.Cells("預金者名カナ").Value))
     End Sub
 
+    ' 振込先明細（個別）FM_KYM03 の検索で該当がないとき、画面の明細はそのままで次の明細へ進める
+    <Fact>
+    Public Sub J11_SearchWithoutMatchKeepsPayee()
+        Dim l As FM_KYM02 = PayeeList()
+        l.odbg_Meisai_KYM2.CurrentCell = l.odbg_Meisai_KYM2.Rows(0).Cells("振込金額")
+        Click(l, "ocsc_ToolButton_3_Click")
+        Dim f As FM_KYM03 = Forms.FM_KYM03
+        WhenShown("FMZ_0006", Sub(d)
+                                  Dim k As FMZ_0006 = DirectCast(d, FMZ_0006)
+                                  k.ocbo_jyoken.SelectedIndex = 0
+                                  k.otxt_Pattern.Text = "9999"
+                                  Click(k, "ocsc_ToolButton_0_Click")
+                                  Click(k, "ocsc_ToolButton_3_Click")
+                              End Sub)
+        Click(f, "oscs_ToolButton_9_Click")
+        Assert.Equal(7112, MessageService.LastMessageId)
+        Click(f, "oscs_ToolButton_7_Click")
+        Assert.Equal("SUZUKI HANAKO", f.otxt_Uketori_kana.Text)
+    End Sub
+
     <Fact>
     Public Sub J11_BankAndBranchCodesLookUpTheMaster()
         RunSql(cdz_Common.vgs_KinyuDBName, "INSERT INTO 銀行TBL VALUES ('0005','OTHER BANK','他銀行')", "INSERT INTO 支店TBL VALUES ('0005','001','EKIMAE','駅前','OTHER BANK')")
