@@ -27,7 +27,7 @@ Public Class SendTests
         Dim listed As Integer = -1
         WhenShown("FM_KYS05", Sub(d)
                                   listed = DirectCast(d, FM_KYS05).odbg_ichiran_KYS42.RowCount
-                                  d.Close()
+                                  Click(d, "CSCmdBtn1_0_Click")
                               End Sub)
         Click(f, "ocsc_ToolButton_2_Click")
         Dim sent As String() = Directory.GetFiles(Path.Combine(Path.GetDirectoryName(DbFile), "001"), "22_*.dat", SearchOption.AllDirectories)
