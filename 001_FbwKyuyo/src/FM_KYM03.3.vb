@@ -197,6 +197,7 @@ Partial Friend Class FM_KYM03
         Dim vls_SQL As String
         Dim vli_MyRecNo As Integer
         Dim vli_AllRec As Integer
+        Dim vlb_Committed As Boolean = False
 
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "開始")
 
@@ -221,6 +222,7 @@ Partial Friend Class FM_KYM03
             cdz_Common.vgo_DB.ExecuteNonQuery(vls_SQL, True)
 
             cdz_Common.vgo_DB.CommitTrans()
+            vlb_Committed = True
 
             '給賞D合計金額計算処理
             KY_Common.pfss_SumHeader(vmo_RS_Head)
@@ -268,7 +270,7 @@ Partial Friend Class FM_KYM03
         Catch ex As Exception
             TraceLog.ErrorLog(cdz_Common.vgs_UserID, ex)
             MsgBox(ErrorToString)
-            cdz_Common.vgo_DB.RollbackTrans()
+            If Not vlb_Committed Then cdz_Common.vgo_DB.RollbackTrans()
             TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         End Try
     End Function
