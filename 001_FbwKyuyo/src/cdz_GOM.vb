@@ -556,14 +556,16 @@ pfss_GOM2_Update_Err:
                         & vvu_Hokoku.TuikaGoukeiKin & vvu_Hokoku.HokokuJo _
                         & vvu_Hokoku.OldAnsyu & vvu_Hokoku.NewAnsyo & vvu_Hokoku.Dumy
 
-        ' The record is cut to 200 bytes and CRLF is added, which gives 202 characters. This
-        ' matches the 202-length buffer and the record length given to FileOpen.
-        fst_Buff.Value = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(Wk_outDataBuf, 200) & vbCrLf
+        ' The record is cut to 200 bytes before CRLF is added. The record itself is written rather
+        ' than the fixed-length copy, so nothing follows the CRLF when double-byte characters make
+        ' it shorter than 202 characters.
+        Wk_outDataBuf = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(Wk_outDataBuf, 200) & vbCrLf
+        fst_Buff.Value = Wk_outDataBuf
 
         'ファイル処理
         FileOpen(wk_FileNo, vvs_Fnm, OpenMode.Output, OpenAccess.Write, , 202)
         '書込み処理
-        Print(wk_FileNo, fst_Buff.Value)
+        Print(wk_FileNo, Wk_outDataBuf)
         ' ファイル処理の終了
         FileClose(wk_FileNo)
         pffs_CngAnsyo = True
