@@ -497,10 +497,14 @@ ERR_Renamed:
 ERR_Renamed:
         ' 5999 sets runtime errors apart from the 102 field failures.
         pnfs_CheckZENGIN2H = 5999
-        vrs_ErrMsg = "*エラー" & "  (開始位置=" & VB6.Format(rs.Fields("開始位置").Value, "000") & _
-                     ",サイズ=" & VB6.Format(rs.Fields("サイズ").Value, "000") & ")  " & rs.Fields("項目名").Value & " : " & Err.Description
+        If rs IsNot Nothing Then
+            vrs_ErrMsg = "*エラー" & "  (開始位置=" & VB6.Format(rs.Fields("開始位置").Value, "000") & _
+                         ",サイズ=" & VB6.Format(rs.Fields("サイズ").Value, "000") & ")  " & rs.Fields("項目名").Value & " : " & Err.Description
 
-        rs.Close()
+            rs.Close()
+        Else
+            vrs_ErrMsg = "*エラー" & "  " & Err.Description
+        End If
         If objDB IsNot Nothing Then objDB.Close()
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
         Call TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
