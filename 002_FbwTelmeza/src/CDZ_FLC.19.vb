@@ -176,15 +176,12 @@ Partial Module CDZ_FLC
         Exit Function
 
 ErrorHandler:
-        ' A failed check comes after the layout recordset is closed, so keeping 5010 here skips
-        ' the position message that would read it. A later error then only closes the row and
-        ' logs.
-        If pnfs_makeH_TXTtoDB76 <> 5010 AndAlso writeDBKankeku Is Nothing Then
-            pnfs_makeH_TXTtoDB76 = 5999
+        ' Any error returns 5999, also one raised after a failed check. Once the layout recordset
+        ' is closed, the position message that would read it is skipped.
+        pnfs_makeH_TXTtoDB76 = 5999
+        If writeDBKankeku Is Nothing Then
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  " & Err.Description
-        End If
-        If pnfs_makeH_TXTtoDB76 <> 5010 AndAlso writeDBKankeku IsNot Nothing Then
-            pnfs_makeH_TXTtoDB76 = 5999
+        Else
             ' Gives the failing layout row's start position and size padded to three digits, e.g.
             ' 5 and 12 become 005 and 012, plus the item name, so the bad record field can be
             ' found.
@@ -356,14 +353,11 @@ ErrorHandler:
         Exit Function
 
 ErrorHandler:
-        ' As above: with 5010 already set, the layout recordset is closed and must not be read
-        ' here.
-        If pnfs_makeH_TXTtoDB86 <> 5010 AndAlso writeDBKankeku Is Nothing Then
-            pnfs_makeH_TXTtoDB86 = 5999
+        ' As above: any error returns 5999, and a closed layout recordset is not read here.
+        pnfs_makeH_TXTtoDB86 = 5999
+        If writeDBKankeku Is Nothing Then
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  " & Err.Description
-        End If
-        If pnfs_makeH_TXTtoDB86 <> 5010 AndAlso writeDBKankeku IsNot Nothing Then
-            pnfs_makeH_TXTtoDB86 = 5999
+        Else
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(writeDBKankeku.Fields("開始位置").Value, "000") & _
             ",サイズ=" & VB6.Format(writeDBKankeku.Fields("サイズ").Value, "000") & ")  " & _
                          writeDBKankeku.Fields("項目名").Value & " : " & Err.Description
@@ -541,14 +535,11 @@ ErrorHandler:
         Exit Function
 
 ErrorHandler:
-        ' As above: with 5010 already set, the layout recordset is closed and must not be read
-        ' here.
-        If pnfs_makeH_TXTtoDB77 <> 5010 AndAlso writeDBKankeku Is Nothing Then
-            pnfs_makeH_TXTtoDB77 = 5999
+        ' As above: any error returns 5999, and a closed layout recordset is not read here.
+        pnfs_makeH_TXTtoDB77 = 5999
+        If writeDBKankeku Is Nothing Then
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  " & Err.Description
-        End If
-        If pnfs_makeH_TXTtoDB77 <> 5010 AndAlso writeDBKankeku IsNot Nothing Then
-            pnfs_makeH_TXTtoDB77 = 5999
+        Else
             vrs_ErrMsg = vrs_ErrMsg & vbNewLine & "*エラー  (開始位置=" & VB6.Format(writeDBKankeku.Fields("開始位置").Value, "000") & _
             ",サイズ=" & VB6.Format(writeDBKankeku.Fields("サイズ").Value, "000") & ")  " & _
                          writeDBKankeku.Fields("項目名").Value & " : " & Err.Description

@@ -317,19 +317,17 @@ Err_Renamed:
 
         Exit Function
 Err_Renamed:
-        ' A 5010 result keeps its code and message, and the already
-        ' closed definition recordset is not touched again.
-        If pnfs_makeH_TXTtoDB99 <> 5010 Then   '12/21
-            pnfs_makeH_TXTtoDB99 = 5999
-            If Not wrs_SakuKomoku Is Nothing Then
-                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
-                             "(開始位置=" & VB6.Format(wrs_SakuKomoku.Fields("開始位置").Value, "000") & "," &
-                             "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
-                             wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
-                wrs_SakuKomoku.Close()
-            Else
-                vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
-            End If
+        ' As in the city header loader, any error returns 5999, and the already closed definition
+        ' recordset is not touched again.
+        pnfs_makeH_TXTtoDB99 = 5999
+        If Not wrs_SakuKomoku Is Nothing Then   '12/21
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " &
+                         "(開始位置=" & VB6.Format(wrs_SakuKomoku.Fields("開始位置").Value, "000") & "," &
+                         "サイズ=" & VB6.Format(wrs_SakuKomoku.Fields("サイズ").Value, "000") & ")  " &
+                         wrs_SakuKomoku.Fields("項目名").Value & " : " & Err.Description
+            wrs_SakuKomoku.Close()
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
         End If
         urs_OUTdb.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
