@@ -257,6 +257,7 @@ Err_pnfs_makeD_TXTtoDB77:
 
         Loop
         recTmpD.Close()
+        recTmpD = Nothing
 
         wrR_main.Fields("ファイル識別番号").Value = vru_Info.DBfno
         wrR_main.Fields("市町村名漢字").Value = Nothing
@@ -280,15 +281,19 @@ Err_pnfs_makeD_TXTtoDB87:
         '******************************************
         wrc = 5999
 
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                        & "*エラー  " & "(開始位置=" & VB6.Format(recTmpD.Fields("開始位置").Value, "000") _
-                        & ",サイズ=" & VB6.Format(recTmpD.Fields("サイズ").Value, "000") & ")  " _
-                        & recTmpD.Fields("項目名").Value & " : " & Err.Description
+        If recTmpD IsNot Nothing AndAlso Not recTmpD.EOF Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                            & "*エラー  " & "(開始位置=" & VB6.Format(recTmpD.Fields("開始位置").Value, "000") _
+                            & ",サイズ=" & VB6.Format(recTmpD.Fields("サイズ").Value, "000") & ")  " _
+                            & recTmpD.Fields("項目名").Value & " : " & Err.Description
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        End If
 
-        recTmpD.Close()
+        If recTmpD IsNot Nothing Then recTmpD.Close()
 
-        wrR_main.Close()
-        wrDB.Close()
+        If wrR_main IsNot Nothing Then wrR_main.Close()
+        If wrDB IsNot Nothing Then wrDB.Close()
 
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
@@ -396,6 +401,7 @@ Err_pnfs_makeD_TXTtoDB87:
 
         Loop
         recTmpD.Close()
+        recTmpD = Nothing
 
         wrR_main.Fields("ファイル識別番号").Value = vru_Info.DBfno
         wrR_main.Fields("市町村名漢字").Value = Nothing
@@ -419,15 +425,19 @@ Err_pnfs_makeD_TXTtoDB99:
         '******************************************
         wrc = 5999
 
-        vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
-                        & "*エラー  " & "(開始位置=" & VB6.Format(recTmpD.Fields("開始位置").Value, "000") _
-                        & ",サイズ=" & VB6.Format(recTmpD.Fields("サイズ").Value, "000") & ")  " _
-                        & recTmpD.Fields("項目名").Value & " : " & Err.Description
+        If recTmpD IsNot Nothing AndAlso Not recTmpD.EOF Then
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf _
+                            & "*エラー  " & "(開始位置=" & VB6.Format(recTmpD.Fields("開始位置").Value, "000") _
+                            & ",サイズ=" & VB6.Format(recTmpD.Fields("サイズ").Value, "000") & ")  " _
+                            & recTmpD.Fields("項目名").Value & " : " & Err.Description
+        Else
+            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
+        End If
 
-        recTmpD.Close()
+        If recTmpD IsNot Nothing Then recTmpD.Close()
 
-        wrR_main.Close()
-        wrDB.Close()
+        If wrR_main IsNot Nothing Then wrR_main.Close()
+        If wrDB IsNot Nothing Then wrDB.Close()
 
         TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
 
