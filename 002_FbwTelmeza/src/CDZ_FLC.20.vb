@@ -173,6 +173,7 @@ Partial Module CDZ_FLC
         ' without calling it.
         urs_OUTdb.Update()
         urs_OUTdb.Close()
+        usp_Database.Close()
 
         Exit Function
 Err_Renamed:
@@ -190,7 +191,8 @@ Err_Renamed:
         Else
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
         End If                                                      '12/21
-        urs_OUTdb.Close()
+        If Not urs_OUTdb Is Nothing Then urs_OUTdb.Close()
+        usp_Database.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
         Exit Function
     End Function
@@ -314,6 +316,7 @@ Err_Renamed:
 
         urs_OUTdb.Update()
         urs_OUTdb.Close()
+        usp_Database.Close()
 
         Exit Function
 Err_Renamed:
@@ -329,7 +332,8 @@ Err_Renamed:
         Else
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
         End If
-        urs_OUTdb.Close()
+        If Not urs_OUTdb Is Nothing Then urs_OUTdb.Close()
+        usp_Database.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
         Exit Function
     End Function
@@ -476,6 +480,7 @@ Err_Renamed:
         End If
 
         urs_OUTdb.Close()
+        usp_Database.Close()
         'end 20020207
 
         '合計件数、送信件数の加算
@@ -498,7 +503,8 @@ Err_Renamed:
         Else
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
         End If
-        urs_OUTdb.Close()
+        If Not urs_OUTdb Is Nothing Then urs_OUTdb.Close()
+        usp_Database.Close()
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
         Exit Function
     End Function
