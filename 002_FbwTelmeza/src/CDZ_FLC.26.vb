@@ -583,7 +583,7 @@ PROC_ERR:
 
         rsT = wv_AppDB.Execute(strSQL)
         If rsT.EOF = False Then
-            vrs_Kakunin = rsT!銀行センター確認コード.Value
+            vrs_Kakunin = rsT!銀行センター確認コード.Value & ""
             ' Appending "" turns a Null confirmation code into an empty string.
             vms_TouhouSenter = rsT!当方センター確認コード.Value & ""
 
