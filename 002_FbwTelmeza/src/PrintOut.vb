@@ -177,6 +177,7 @@ Lb_notFound:
         vas_Form.Enabled = Isenabled
         vas_Form.Cursor = Cursors.Default
 Lb_notFound:
+        If Err.Number <> 0 Then MessageBox.Show(Err.Description)
         vas_Form.Enabled = Isenabled
         vas_Form.Cursor = Cursors.Default
 
@@ -263,6 +264,7 @@ Lb_notFound:
         vas_Form.Enabled = Isenabled
         vas_Form.Cursor = Cursors.Default
 Lb_notFound:
+        If Err.Number <> 0 Then MessageBox.Show(Err.Description)
         vas_Form.Enabled = Isenabled
         vas_Form.Cursor = Cursors.Default
 
