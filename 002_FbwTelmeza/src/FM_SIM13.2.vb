@@ -167,7 +167,13 @@ Partial Friend Class FM_SIM13
 		olbl_KaisyaCd.Text = vgu_GouMei.KaisyaCd
 		olbl_Furikomi.Text = "［" & vgs_FuriSyu & "］"
 		Call pnfs_MakeQuery() '押下指示書用のSQL文の作成
-		Call pnfs_AddMeisai()
+		Try
+			Call pnfs_AddMeisai()
+		Catch
+			vmo_rsGouMei.Close()
+			vmo_rsHokoku.Close()
+			Throw
+		End Try
 		With vmo_rsHokoku
 			' Start every total at "0" so a status with no row in the recordset still shows zero.
 			olbl_MisumiKen.Text = "0"
