@@ -13,7 +13,13 @@ Partial Class FM_SIM11
         olbl_Furikomi.Text = "［" & vgs_FuriSyu & "］"
         '各種データをForm上に表示する。
         Call pnfs_MakeQuery()
-        Call pnfs_AddMeisai()
+        Try
+            Call pnfs_AddMeisai()
+        Catch
+            vmo_rsGouMei.Close()
+            vmo_rsHokoku.Close()
+            Throw
+        End Try
 
         With vmo_rsHokoku
             olbl_MisumiKen.Text = "0"
