@@ -31,6 +31,7 @@ Partial Class FM_SIM04
 
         '作成者承認チェック
         cdz_SIM.pfss_KanriKey_Check()
+        olbl_wk_flg.Text = "0"
 
 		' Only a ButtonResult of 1 from the approval check goes on; any other result ends here,
 		' before a transaction is opened or a history entry is written.
