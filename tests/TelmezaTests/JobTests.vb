@@ -242,6 +242,20 @@ Public Class JobTests
         Assert.Equal(1, f.odbg_Ichiran.Rows.Count)
     End Sub
 
+    ' J2: 口座検索（FMZ_0003）は口座がないと確定を隠す。口座を登録して開き直すと、同じ画面に確定が戻る
+    <Fact>
+    Public Sub J2_AccountSearchShowsConfirmAgainOnceAccountsExist()
+        Boot()
+        Dim k As FMZ_0003 = Forms.FMZ_0003
+        k.Show()
+        Assert.False(k.ocsc_ToolButton_0.Visible)
+        k.Hide()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        k.Show()
+        Assert.True(k.ocsc_ToolButton_0.Visible)
+        k.Hide()
+    End Sub
+
     ' J3: 結合は新しいファイルに選んだファイルの明細をすべて写し、合計を足し直す（元は残る）
     <Fact>
     Public Sub J3_MergeTwoFiles()
@@ -261,6 +275,35 @@ Public Class JobTests
         Assert.Equal(3, Count("個税DTBL", "ファイル識別番号=" & m))
         Assert.Equal(3500, CInt(Sql("SELECT 合計金額 FROM 個税HTTBL WHERE ファイル識別番号=" & m)))
         Assert.Equal(3, Count("個税HTTBL"))
+    End Sub
+
+    ' J3: 結合する選んだファイルのどれかに合計（トレーラー）がなければ、確認済のファイルを先に見ても結合しない（7002）
+    <Fact>
+    Public Sub J3_MergeRefusesFileWithoutTotals()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
+        Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
+        Sql("UPDATE 個税HTTBL SET 合計件数=NULL WHERE ファイル識別番号=" & a)
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a, b)
+        Dim opened As Boolean = False
+        Dim h As EventHandler = Sub(o, ea)
+                                    Dim d As FM_SIS01 = Application.OpenForms.OfType(Of FM_SIS01)().FirstOrDefault(Function(x) x.Visible)
+                                    If d Is Nothing Then Return
+                                    opened = True
+                                    MessageService.Answers.Enqueue(MsgBoxResult.No)      '保存しないで閉じる
+                                    Run(d, "ocsc_toolButton_1_Click", Nothing, EventArgs.Empty)
+                                End Sub
+        AddHandler Application.Idle, h       '開かないはずの結合画面なので、OnDialog と違い最後に外す
+        Try
+            Run(f, "ocsc_ToolButton_Click", 7)
+        Finally
+            RemoveHandler Application.Idle, h
+        End Try
+        Assert.False(opened)
+        Assert.Equal(7002, MessageService.LastMessageId)
+        Assert.Equal(2, Count("個税HTTBL"))
     End Sub
 
     ' J4: 納付先明細の行コピー・削除・金額クリアのたびに、ヘッダーの合計が明細から足し直される
@@ -302,6 +345,21 @@ Public Class JobTests
         Run(e, "ocsc_ToolButton_Click", 0)
         Assert.Equal(5000L, Sql("SELECT 合計金額 FROM 個税DTBL WHERE 市町村コード=131016 AND 指定番号='X1'"))
         Assert.Equal("7000,4", Sql("SELECT 合計金額 || ',' || 給与合計件数 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J5: 納付先がひとつのファイルでその納付先を削除すると、明細は消え、画面は新規入力になる
+    <Fact>
+    Public Sub J5_DeleteTheOnlyPayee()
+        Boot()
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
+        Dim m As FM_SIM02 = OpenPayees(a)
+        Pick(m.odbg_Meisai, "市町村コード", 131016)
+        Run(m, "ocsc_ToolButton_Click", 3)
+        MessageService.Answers.Enqueue(MsgBoxResult.Yes)
+        Run(Forms.FM_SIM03, "ocsc_ToolButton_Click", 3)
+        Assert.Equal(0, Count("個税DTBL", "ファイル識別番号=" & a))
+        Assert.Equal(1, cdz_SIM.vgs_jyotai_20)
         Assert.Empty(Stray)
     End Sub
 
@@ -352,6 +410,30 @@ Public Class JobTests
         Assert.Equal(2L, Sql("SELECT 処理状態 FROM 個税HTTBL WHERE ファイル識別番号=" & a))
         Assert.False(c.ossc_OK.Enabled)
         Assert.Empty(Stray)
+    End Sub
+
+    ' J9: 管理者キーを使う設定で確認・登録のキー入力が通らなくても、明細（FM_SIS03）を閉じた後の再表示は飛ばされない
+    <Fact>
+    Public Sub J9_RefusedKeyDoesNotSkipNextRequery()
+        Boot()
+        cdz_SIM.vgs_KanriKey_Umu = 1
+        Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
+        Dim f As FM_SIM01 = Forms.FM_SIM01
+        f.Show()
+        Pick(f.odbg_Ichiran, "ファイル識別番号", a)
+        Run(f, "ocmd_GamenStatus_Click", 2)
+        Dim c As FM_SIM04 = Forms.FM_SIM04
+        Run(c, "ossc_OK_Click", Nothing, EventArgs.Empty)
+        Sql("UPDATE 個税HTTBL SET 合計金額=2000, 処理状態=2")
+        OnDialog(Of FM_SIS03)(Sub(d) Run(d, "ocsc_ToolButton_Click", 0))
+        Run(c, "ocsc_ToolButton_Click", 2)
+        Assert.Equal("2,000", c.olbl_Gou_Kin.Text)
+        Run(c, "ocmd_GamenStatus_Click", 1)
+        Sql("UPDATE 個税HTTBL SET 合計金額=3000")
+        OnDialog(Of FM_SIS03)(Sub(d) Run(d, "ocsc_ToolButton_Click", 0))
+        Run(c, "ocsc_ToolButton_Click", 2)
+        Assert.Equal("3,000", c.olbl_Gou_Kin.Text)
+        Assert.Equal(2L, Sql("SELECT 処理状態 FROM 個税HTTBL"))
     End Sub
 
     ' J10: 同じセンターの2ファイルを1つの全銀ファイル（FL全銀個税情報）で送る。送信後は送信済（4）、転送状態は未転送に戻る
@@ -415,6 +497,34 @@ Public Class JobTests
         Assert.Equal("1|99|1234567890|260710|2607|ﾃｽﾄ ｼｮｳｼﾞ|3|4500|1|4500", Sql("SELECT データ区分1||'|'||種別コード||'|'||委託者コード||'|'||納期限||'|'||納付月分||'|'||trim(委託者名カナ)||'|'||給与合計件数||'|'||給与合計金額||'|'||データ合計件数||'|'||合計金額 FROM W個税HTTBL"))
         Assert.Equal("2|131016|S131016|A131016|3|4500|3|4500|2700|1800", Sql("SELECT データ区分2||'|'||市町村コード||'|'||trim(市町村名)||'|'||trim(指定番号)||'|'||給与件数||'|'||給与金額||'|'||合計件数||'|'||合計金額||'|'||市町村民税||'|'||都道府県民税 FROM W個税DTBL"))
         Assert.False(File.Exists(cdz_Common.vgs_Path & "FRECEIVE"))
+        Assert.Empty(Stray)
+    End Sub
+
+    ' J12: 何も送っていない日の照会はエンドだけを取り込んで照会結果（FM_SIM07）を開く。2 明細のファイルを送った後の照会の
+    ' 履歴（Rireki.log）の件数・金額は、最後の明細のものでなく、トレーラーの合計
+    <Fact>
+    Public Sub J12_InquiryOfNothingThenOfTwoPayees()
+        Boot()
+        Centres()
+        Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
+        Dim ask As Action = Sub()
+                                Run(Forms.FM_SIM01, "ocmd_GamenStatus_Click", 4)
+                                Dim q As FM_SIM06 = Forms.FM_SIM06
+                                q.ocbo_Center.SelectedIndex = 0
+                                q.ocbo_TouCenter.SelectedIndex = 0
+                                q.ocbo_How.SelectedIndex = 1
+                                q.otxt_TsuushinPass.Text = "111111"
+                                q.otxt_SoushinPass.Text = "222222"
+                                Run(q, "ocsc_ToolButton_Click", 0)
+                            End Sub
+        ask()
+        Assert.Equal(0, Count("W個税HTTBL"))
+        Assert.True(Forms.FM_SIM07.Visible)
+        Assert.Empty(Stray)
+        Send(AddFile("A", 2, "1", {131016, 3, 4500}, {11002, 1, 500}))
+        ask()
+        Dim last As String() = File.ReadAllLines(Path.Combine(TraceLog.LogFolder, RirekiLog.FileName)).Last(Function(l) l.Contains(vbTab & "FM_SIM06" & vbTab)).Split(CChar(vbTab))
+        Assert.Equal({"0", "2", "5000"}, {last(4), last(6), last(7)})
         Assert.Empty(Stray)
     End Sub
 
