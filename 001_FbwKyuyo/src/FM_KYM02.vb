@@ -51,6 +51,7 @@ Friend Class FM_KYM02
         Dim vmo_RS_New As Recordset = New Recordset
         Dim vml_NewMeisaiNo As Integer
         Dim vmi_LoopCount As Integer
+        Dim vlb_Committed As Boolean = False
         Try
             cdz_Common.vgo_DB.BeginTrans()
 
@@ -112,6 +113,7 @@ Friend Class FM_KYM02
             vmo_RS_Past.Close()
 
             vgo_DB.CommitTrans()
+            vlb_Committed = True
 
             ' Totals are recomputed only after the commit, so they include the new row.
             Call KY_Common.pfss_SumHeader(vmo_RS_Head)
@@ -137,7 +139,7 @@ Friend Class FM_KYM02
         Catch excpError As Exception
             TraceLog.ErrorLog(cdz_Common.vgs_UserID, excpError)
             MsgBox(ErrorToString())
-            vgo_DB.RollbackTrans()
+            If Not vlb_Committed Then vgo_DB.RollbackTrans()
         End Try
 
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
@@ -165,6 +167,7 @@ Friend Class FM_KYM02
         Dim vml_Anser As Integer
         Dim vml_Delcount As Integer
         Dim vmi_rowcount As Integer
+        Dim vlb_Committed As Boolean = False
         Try
             If odbg_Meisai_KYM2.SelectedRows.Count = 0 Then
                 '7287:明細が選択されていません
@@ -231,6 +234,7 @@ Friend Class FM_KYM02
                 Call pfss_DBExec(vms_SQL)
             Next
             vgo_DB.CommitTrans()
+            vlb_Committed = True
             Call KY_Common.pfss_SumHeader(vmo_RS_Head)
             ' The requery and sort must run after the commit so the grid no longer shows the
             ' deleted rows.
@@ -257,7 +261,7 @@ Friend Class FM_KYM02
             End If
             TraceLog.ErrorLog(cdz_Common.vgs_UserID, excpError)
             MsgBox(ErrorToString())
-            vgo_DB.RollbackTrans()
+            If Not vlb_Committed Then vgo_DB.RollbackTrans()
         End Try
 
         If ShowOpeningScreen_openflg Then
