@@ -235,6 +235,9 @@ Friend Class FMZ_0003
             odbg_koza.CurrentCell = odbg_koza.Rows(0).Cells(1)
         End If
 
+        ' RS閉じる
+        Call vmo_RS1.Close()
+
         ' 画面を閉じる
         Me.Hide()
 
