@@ -36,7 +36,7 @@ Public Class DbTests
         db.Close()
     End Sub
 
-    ' FM_KYM01.2.vb:201-240 の一覧 SQL（DISTINCTROW、IIf、Format、&、"…"、Month/Day、val/left/right、INNER JOIN）。
+    ' FM_KYM01.EventHandlers.vb:201-240 の一覧 SQL（DISTINCTROW、IIf、Format、&、"…"、Month/Day、val/left/right、INNER JOIN）。
     Private Const ListSql As String =
         "SELECT DISTINCTROW 振込ＨＴTBL.データ送信件数, Left([種別名],2) AS 種別, 振込ＨＴTBL.ファイル内容, " &
         "振込ＨＴTBL.作成日, 振込ＨＴTBL.処理状態, 振込ＨＴTBL.依頼人コード, " &
