@@ -13,7 +13,7 @@ Public Class FileListTests
     Private DbFile As String
 
     <Fact>
-    Public Sub J1_ListShowsEveryFileNewestFirst()
+    Public Sub ListShowsEveryFileNewestFirst()
         Forms.FM_KYM01.Show()
         Dim rows = Forms.FM_KYM01.odbg_ichiran_KYM1.Rows.Cast(Of DataGridViewRow).
             Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("ファイル内容").Value)).ToArray()
@@ -21,7 +21,7 @@ Public Class FileListTests
     End Sub
 
     <Fact>
-    Public Sub Start_ListsBothFilesAndJ18_RepairsSentToReused()
+    Public Sub Start_ListsBothFilesAndRepairsSentToReused()
         RunSql(DbFile, "UPDATE 振込HTTBL SET 処理状態 = 9 WHERE ファイル識別番号 = 2")
         Dim data As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data")
         IO.Directory.CreateDirectory(data)
@@ -56,7 +56,7 @@ Public Class FileListTests
     End Sub
 
     <Fact>
-    Public Sub J2_NewHeaderTakesAccountCompanyAndDate()
+    Public Sub NewHeaderTakesAccountCompanyAndDate()
         NewHeader(True, "24")
         Assert.Equal("11|給与振込|0009|123|1|1234567|0000012345|001|1|05-24", Scalar(DbFile,
             "SELECT 種別コード||'|'||種別名||'|'||仕向銀行コード||'|'||仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||依頼人コード||'|'||当方センター確認コード||'|'||処理状態||'|'||strftime('%m-%d',取組日) FROM 振込HTTBL WHERE ファイル内容 = '五月分'"))
@@ -73,7 +73,7 @@ Public Class FileListTests
 
     ' 口座一覧 FMZ_0003 を口座のないまま開いて閉じ、口座を登録してから開き直すと確定ボタンが出る
     <Fact>
-    Public Sub J2_AccountListOffersConfirmOnceAnAccountIsRegistered()
+    Public Sub AccountListOffersConfirmOnceAnAccountIsRegistered()
         RunSql(DbFile, "DELETE FROM 口座名義TBL")
         Dim confirm As Boolean = False
         Forms.FM_KYM01.Show()
@@ -104,7 +104,7 @@ Public Class FileListTests
     End Function
 
     <Fact>
-    Public Sub J3_EditReopensConfirmedFileAndSavesHeader()
+    Public Sub EditReopensConfirmedFileAndSavesHeader()
         WhenShown("FM_KYS01", Sub(d)
                                   DirectCast(d, FM_KYS01).otxt_FileJoho.Text = "夏季賞与"
                                   Click(d, "ocsc_ToolButton_0_Click")
@@ -114,20 +114,20 @@ Public Class FileListTests
     End Sub
 
     <Fact>
-    Public Sub J4_CopyMakesNewFileWithItsPayees()
+    Public Sub CopyMakesNewFileWithItsPayees()
         Click(Pick(0), "ocsc_ToolButton_2_Click")
         Assert.Equal("四月分|1|2|400000", Scalar(DbFile, "SELECT h.ファイル内容||'|'||h.処理状態||'|'||count(*)||'|'||sum(d.振込金額) FROM 振込HTTBL h JOIN 給賞DTBL d ON d.ファイル識別番号 = h.ファイル識別番号 WHERE h.ファイル識別番号 > 2"))
     End Sub
 
     <Fact>
-    Public Sub J5_DeleteRemovesSelectedFilesWithPayees()
+    Public Sub DeleteRemovesSelectedFilesWithPayees()
         Click(Pick(0, 1), "ocsc_ToolButton_3_Click")
         Assert.Equal(4074, MessageService.LastMessageId)
         Assert.Equal(0L, Scalar(DbFile, "SELECT (SELECT count(*) FROM 振込HTTBL) + (SELECT count(*) FROM 給賞DTBL)"))
     End Sub
 
     <Fact>
-    Public Sub J6_MergeMakesNewHeaderWithPayeesOfBothFiles()
+    Public Sub MergeMakesNewHeaderWithPayeesOfBothFiles()
         RunSql(DbFile, "UPDATE 振込HTTBL SET 種別コード = 11, 種別名 = '給与' WHERE ファイル識別番号 = 2",
                "INSERT INTO 給賞DTBL (ファイル識別番号,被仕向銀行コード,被仕向支店コード,預金種目,口座番号,預金者名カナ,振込金額,振込手数料) VALUES (2,'0009','123',1,'0000003','SATO JIRO',50000,100)")
         WhenShown("FM_KYS01", Sub(d)
@@ -145,7 +145,7 @@ Public Class FileListTests
     End Sub
 
     <Fact>
-    Public Sub J7_PrintListsPayeesOfSelectedFile()
+    Public Sub PrintListsPayeesOfSelectedFile()
         WhenShown("FMZ_0004", Sub(d) Click(d, "ocsc_ToolButton_0_Click"))
         Click(Pick(0), "ocsc_ToolButton_4_Click")
         Dim text As String = Printed()
@@ -154,7 +154,7 @@ Public Class FileListTests
     End Sub
 
     <Fact>
-    Public Sub J8_TransferPutsFileIntoFilePost()
+    Public Sub TransferPutsFileIntoFilePost()
         Dim box As String = TestDb.NewDb("box")
         cdz_Common.vgs_Box_LDBPath = box
         cdz_Common.vgs_Box_NDBPath = box.Substring(1)       'pfss_Syoki: ドライブ名を除いた残り（ドライブ "/" が前に付く）
@@ -169,7 +169,7 @@ Public Class FileListTests
     End Sub
 
     <Fact>
-    Public Sub J9_ImportTakesFileFromFilePost()
+    Public Sub ImportTakesFileFromFilePost()
         Dim box As String = TestDb.NewDb("box")
         cdz_Common.vgs_Box_LDBPath = box
         RunSql(box, "ATTACH '" & DbFile & "' AS m",

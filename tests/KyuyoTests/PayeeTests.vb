@@ -25,7 +25,7 @@ Public Class PayeeTests
     <InlineData("0009", "123", 300000, 100)>
     <InlineData("0009", "456", 300000, 200)>
     <InlineData("0009", "456", 0, 0)>
-    Public Sub J10_AmountEditTakesFeeBandOfBankAndBranch(ByVal bank As String, ByVal branch As String, ByVal amount As Integer, ByVal fee As Integer)
+    Public Sub AmountEditTakesFeeBandOfBankAndBranch(ByVal bank As String, ByVal branch As String, ByVal amount As Integer, ByVal fee As Integer)
         RunSql(DbFile, "UPDATE 給賞DTBL SET 被仕向銀行コード = '" & bank & "', 被仕向支店コード = '" & branch & "' WHERE 預金者名カナ = 'YAMADA TARO'")
         Dim f As FM_KYM02 = PayeeList()
         Dim g As DataGridView = f.odbg_Meisai_KYM2
@@ -38,7 +38,7 @@ Public Class PayeeTests
     End Sub
 
     <Fact>
-    Public Sub J10_CopyDeleteClearAndTotals()
+    Public Sub CopyDeleteClearAndTotals()
         Dim f As FM_KYM02 = PayeeList()
         f.odbg_Meisai_KYM2.CurrentCell = f.odbg_Meisai_KYM2.Rows(0).Cells("振込金額")
         Click(f, "ocsc_ToolButton_4_Click")
@@ -78,7 +78,7 @@ Public Class PayeeTests
     End Function
 
     <Fact>
-    Public Sub J11_NewPayeeSavedWithFeeAndBankRegisteredThenBackToList()
+    Public Sub NewPayeeSavedWithFeeAndBankRegisteredThenBackToList()
         Dim f As FM_KYM03 = NewPayee("1234567")
         Assert.Equal("0010|777|1|1234567|100000|400", Row("SELECT 被仕向銀行コード||'|'||被仕向支店コード||'|'||預金種目||'|'||口座番号||'|'||振込金額||'|'||振込手数料 FROM 給賞DTBL WHERE 預金者名カナ = 'TANAKA ICHIRO'"))
         Assert.Equal("3|500000|900", Row("SELECT データ合計件数||'|'||合計金額||'|'||振込手数料合計 FROM 振込HTTBL WHERE ファイル識別番号 = 1"))
@@ -112,7 +112,7 @@ Public Class PayeeTests
     End Sub
 
     <Fact>
-    Public Sub J12_ConfirmShowsPayeesAndMakesFileSendable()
+    Public Sub ConfirmShowsPayeesAndMakesFileSendable()
         Dim f As FM_KYM04 = ConfirmScreen(0)
         Dim payees As Integer = -1
         WhenShown("FM_KYS03", Sub(d)
@@ -127,7 +127,7 @@ Public Class PayeeTests
     End Sub
 
     <Fact>
-    Public Sub J10_SearchMovesToPayeeByEmployeeCode()
+    Public Sub SearchMovesToPayeeByEmployeeCode()
         Dim f As FM_KYM02 = PayeeList()
         WhenShown("FMZ_0006", Sub(d)
                                   Dim k As FMZ_0006 = DirectCast(d, FMZ_0006)
@@ -142,7 +142,7 @@ Public Class PayeeTests
 
     ' 振込先明細（個別）FM_KYM03 の検索で該当がないとき、画面の明細はそのままで次の明細へ進める
     <Fact>
-    Public Sub J11_SearchWithoutMatchKeepsPayee()
+    Public Sub SearchWithoutMatchKeepsPayee()
         Dim l As FM_KYM02 = PayeeList()
         l.odbg_Meisai_KYM2.CurrentCell = l.odbg_Meisai_KYM2.Rows(0).Cells("振込金額")
         Click(l, "ocsc_ToolButton_3_Click")
@@ -161,7 +161,7 @@ Public Class PayeeTests
     End Sub
 
     <Fact>
-    Public Sub J11_BankAndBranchCodesLookUpTheMaster()
+    Public Sub BankAndBranchCodesLookUpTheMaster()
         RunSql(cdz_Common.vgs_KinyuDBName, "INSERT INTO 銀行TBL VALUES ('0005','OTHER BANK','他銀行')", "INSERT INTO 支店TBL VALUES ('0005','001','EKIMAE','駅前','OTHER BANK')")
         Click(PayeeList(), "ocsc_ToolButton_2_Click")
         Dim f As FM_KYM03 = Forms.FM_KYM03
@@ -173,7 +173,7 @@ Public Class PayeeTests
     End Sub
 
     <Fact>
-    Public Sub J7_ConfirmScreenPrintsB4ListOfPayees()
+    Public Sub ConfirmScreenPrintsB4ListOfPayees()
         Dim f As FM_KYM04 = ConfirmScreen(0)
         WhenShown("FMZ_0004", Sub(d)
                                   DirectCast(d, FMZ_0004).ocbo_Size.SelectedIndex = 1
@@ -186,7 +186,7 @@ Public Class PayeeTests
     End Sub
 
     <Fact>
-    Public Sub J11_EditOpensPayeeAndMovesToNextAndBack()
+    Public Sub EditOpensPayeeAndMovesToNextAndBack()
         Dim l As FM_KYM02 = PayeeList()
         l.odbg_Meisai_KYM2.CurrentCell = l.odbg_Meisai_KYM2.Rows(0).Cells("振込金額")
         Click(l, "ocsc_ToolButton_3_Click")

@@ -20,7 +20,7 @@ Public Class SendTests
     End Function
 
     <Fact>
-    Public Sub J13_SendWritesZenginFileToCentreAndMarksFileSent()
+    Public Sub SendWritesZenginFileToCentreAndMarksFileSent()
         RunSql(DbFile, "UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無 = '1', データ伝送用の合計票自動出力有無 = 1")
         cdz_aout.pfss_Set_Print()
         Dim f As FM_KYM05 = SendScreen("111111")
@@ -100,7 +100,7 @@ Public Class SendTests
     End Sub
 
     <Fact>
-    Public Sub J14_J15_J16_InquiryLoadsEachRecordKindAndPrintsBothLists()
+    Public Sub InquiryLoadsEachRecordKindAndPrintsBothLists()
         CentreHasSalaryFile()
         InquireAllDetails()
         Assert.Equal("0000012345|ABC SHOJI|0009|1234567|1|250000", Scalar(DbFile, "SELECT 依頼人コード||'|'||trim(依頼人名カナ)||'|'||仕向銀行コード||'|'||口座番号||'|'||データ合計件数||'|'||合計金額 FROM W振込HTTBL"))
@@ -119,7 +119,7 @@ Public Class SendTests
     <Theory>
     <InlineData(False, "FM_SIM10")>
     <InlineData(True, "FM_SIM11")>
-    Public Sub J17_TotalReportFillsTableAndOpensResultScreen(ByVal dates As Boolean, ByVal result As String)
+    Public Sub TotalReportFillsTableAndOpensResultScreen(ByVal dates As Boolean, ByVal result As String)
         CentreHasSalaryFile()
         Dim f As FM_IKM08 = TotalReportScreen()
         If dates Then

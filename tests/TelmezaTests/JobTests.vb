@@ -1,4 +1,4 @@
-' 個人地方税の業務（J1-J20）: 出荷スクリプトから作ったDBで、Main と同じ起動処理の後、画面を本来の手順で開き、画面の処理を呼ぶ。
+' 個人地方税の業務: 出荷スクリプトから作ったDBで、Main と同じ起動処理の後、画面を本来の手順で開き、画面の処理を呼ぶ。
 Imports System.IO
 Imports System.Linq
 Imports System.Reflection
@@ -199,9 +199,9 @@ Public Class JobTests
         Assert.Equal(4L, Sql("SELECT 処理状態 FROM 個税HTTBL WHERE ファイル識別番号=" & b))
     End Sub
 
-    ' J1: コピーは明細ごと新しい番号（作成中）に写り、削除は明細ごと消える
+    ' コピーは明細ごと新しい番号（作成中）に写り、削除は明細ごと消える
     <Fact>
-    Public Sub J1_CopyAndDeleteFile()
+    Public Sub CopyAndDeleteFile()
         Boot()
         Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000}, {11002, 2, 2000})
         Dim f As FM_SIM01 = Forms.FM_SIM01
@@ -221,9 +221,9 @@ Public Class JobTests
         Assert.Equal(0, Count("個税DTBL", "ファイル識別番号=" & copy))
         Assert.Equal(1, f.odbg_Ichiran.Rows.Count)
     End Sub
-    ' J2: 新規の出金口座は納期限なしでは拒まれ（7078）、入れると作成中で登録される
+    ' 新規の出金口座は納期限なしでは拒まれ（7078）、入れると作成中で登録される
     <Fact>
-    Public Sub J2_NewHeaderNeedsDueDate()
+    Public Sub NewHeaderNeedsDueDate()
         Boot()
         Dim f As FM_SIM01 = Forms.FM_SIM01
         f.Show()
@@ -242,9 +242,9 @@ Public Class JobTests
         Assert.Equal(1, f.odbg_Ichiran.Rows.Count)
     End Sub
 
-    ' J2: 口座検索（FMZ_0003）は口座がないと確定を隠す。口座を登録して開き直すと、同じ画面に確定が戻る
+    ' 口座検索（FMZ_0003）は口座がないと確定を隠す。口座を登録して開き直すと、同じ画面に確定が戻る
     <Fact>
-    Public Sub J2_AccountSearchShowsConfirmAgainOnceAccountsExist()
+    Public Sub AccountSearchShowsConfirmAgainOnceAccountsExist()
         Boot()
         Dim k As FMZ_0003 = Forms.FMZ_0003
         k.Show()
@@ -256,9 +256,9 @@ Public Class JobTests
         k.Hide()
     End Sub
 
-    ' J3: 結合は新しいファイルに選んだファイルの明細をすべて写し、合計を足し直す（元は残る）
+    ' 結合は新しいファイルに選んだファイルの明細をすべて写し、合計を足し直す（元は残る）
     <Fact>
-    Public Sub J3_MergeTwoFiles()
+    Public Sub MergeTwoFiles()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
         Dim b As Integer = AddFile("BB", 1, "1", {11002, 2, 2000}, {12025, 1, 500})
@@ -277,9 +277,9 @@ Public Class JobTests
         Assert.Equal(3, Count("個税HTTBL"))
     End Sub
 
-    ' J3: 結合する選んだファイルのどれかに合計（トレーラー）がなければ、確認済のファイルを先に見ても結合しない（7002）
+    ' 結合する選んだファイルのどれかに合計（トレーラー）がなければ、確認済のファイルを先に見ても結合しない（7002）
     <Fact>
-    Public Sub J3_MergeRefusesFileWithoutTotals()
+    Public Sub MergeRefusesFileWithoutTotals()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
         Dim b As Integer = AddFile("BB", 2, "1", {11002, 2, 2000})
@@ -306,9 +306,9 @@ Public Class JobTests
         Assert.Equal(2, Count("個税HTTBL"))
     End Sub
 
-    ' J4: 納付先明細の行コピー・削除・金額クリアのたびに、ヘッダーの合計が明細から足し直される
+    ' 納付先明細の行コピー・削除・金額クリアのたびに、ヘッダーの合計が明細から足し直される
     <Fact>
-    Public Sub J4_PayeeListCopyDeleteZero()
+    Public Sub PayeeListCopyDeleteZero()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
         Dim m As FM_SIM02 = OpenPayees(a)
@@ -325,9 +325,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J5: 納付先の新規入力。検査数字の違う市町村コードは拒まれ（7113）、正しいコードで登録されてヘッダー合計に入る
+    ' 納付先の新規入力。検査数字の違う市町村コードは拒まれ（7113）、正しいコードで登録されてヘッダー合計に入る
     <Fact>
-    Public Sub J5_PayeeEntryChecksMunicipalityCode()
+    Public Sub PayeeEntryChecksMunicipalityCode()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {11002, 2, 2000})
         Run(OpenPayees(a), "ocsc_ToolButton_Click", 2)
@@ -348,9 +348,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J5: 納付先がひとつのファイルでその納付先を削除すると、明細は消え、画面は新規入力になる
+    ' 納付先がひとつのファイルでその納付先を削除すると、明細は消え、画面は新規入力になる
     <Fact>
-    Public Sub J5_DeleteTheOnlyPayee()
+    Public Sub DeleteTheOnlyPayee()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
         Dim m As FM_SIM02 = OpenPayees(a)
@@ -363,9 +363,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J6: 検索（FMZ_0006）は市町村名カナの前方一致で納付先明細の現在行を移す
+    ' 検索（FMZ_0006）は市町村名カナの前方一致で納付先明細の現在行を移す
     <Fact>
-    Public Sub J6_SearchPayeeByKana()
+    Public Sub SearchPayeeByKana()
         Boot()
         Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000}, {12025, 1, 500}))
         OnDialog(Of FMZ_0006)(Sub(d)
@@ -379,9 +379,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J7: 合計情報（FM_SIS06）は、明細の編集（行コピー）の後の給与件数・税額の合計を出す
+    ' 合計情報（FM_SIS06）は、明細の編集（行コピー）の後の給与件数・税額の合計を出す
     <Fact>
-    Public Sub J7_TotalsOfPayees()
+    Public Sub TotalsOfPayees()
         Boot()
         Dim m As FM_SIM02 = OpenPayees(AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000}))
         Pick(m.odbg_Meisai, "市町村コード", 11002)
@@ -395,9 +395,9 @@ Public Class JobTests
         Assert.Equal("5/5,000", shown)
     End Sub
 
-    ' J9: 確認タブ（FM_SIM04）の確認で、ファイルは確認済（2）になり送信できる状態になる
+    ' 確認タブ（FM_SIM04）の確認で、ファイルは確認済（2）になり送信できる状態になる
     <Fact>
-    Public Sub J9_ConfirmFile()
+    Public Sub ConfirmFile()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
         Dim f As FM_SIM01 = Forms.FM_SIM01
@@ -412,9 +412,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J9: 管理者キーを使う設定で確認・登録のキー入力が通らなくても、明細（FM_SIS03）を閉じた後の再表示は飛ばされない
+    ' 管理者キーを使う設定で確認・登録のキー入力が通らなくても、明細（FM_SIS03）を閉じた後の再表示は飛ばされない
     <Fact>
-    Public Sub J9_RefusedKeyDoesNotSkipNextRequery()
+    Public Sub RefusedKeyDoesNotSkipNextRequery()
         Boot()
         cdz_SIM.vgs_KanriKey_Umu = 1
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000})
@@ -436,9 +436,9 @@ Public Class JobTests
         Assert.Equal(2L, Sql("SELECT 処理状態 FROM 個税HTTBL"))
     End Sub
 
-    ' J10: 同じセンターの2ファイルを1つの全銀ファイル（FL全銀個税情報）で送る。送信後は送信済（4）、転送状態は未転送に戻る
+    ' 同じセンターの2ファイルを1つの全銀ファイル（FL全銀個税情報）で送る。送信後は送信済（4）、転送状態は未転送に戻る
     <Fact>
-    Public Sub J10_SendTwoFilesToCentre()
+    Public Sub SendTwoFilesToCentre()
         Boot()
         Centres()
         Dim a As Integer = AddFile("A", 2, "1", {131016, 1, 1000})
@@ -476,9 +476,9 @@ Public Class JobTests
         Assert.Equal(257L, Sql("SELECT サービス名 FROM 通信履歴TBL"))
     End Sub
 
-    ' J11: 送信記録票・合計票の自動出力が設定されていれば、送信の後に送信記録票（AR_TU002）と総合振込依頼書（AR_TU004）を印字する
+    ' 送信記録票・合計票の自動出力が設定されていれば、送信の後に送信記録票（AR_TU002）と総合振込依頼書（AR_TU004）を印字する
     <Fact>
-    Public Sub J11_AutoPrintAfterSend()
+    Public Sub AutoPrintAfterSend()
         Boot()
         Centres()
         Sql("UPDATE オプション機能設定情報TBL SET 送信記録票自動出力設定有無='1', データ伝送用の合計票自動出力有無=1")
@@ -489,9 +489,9 @@ Public Class JobTests
         Assert.All(printed, Sub(p) Assert.Contains("4,500", p))
     End Sub
 
-    ' J12: 照会の受信ファイル（ヘッダー・データ・トレーラー・エンド）は照会用の表の各列に入り、照会結果（FM_SIM07）が開く
+    ' 照会の受信ファイル（ヘッダー・データ・トレーラー・エンド）は照会用の表の各列に入り、照会結果（FM_SIM07）が開く
     <Fact>
-    Public Sub J12_InquiryParsesEachRecordKind()
+    Public Sub InquiryParsesEachRecordKind()
         Boot()
         Assert.True(Inquire().Visible)
         Assert.Equal("1|99|1234567890|260710|2607|ﾃｽﾄ ｼｮｳｼﾞ|3|4500|1|4500", Sql("SELECT データ区分1||'|'||種別コード||'|'||委託者コード||'|'||納期限||'|'||納付月分||'|'||trim(委託者名カナ)||'|'||給与合計件数||'|'||給与合計金額||'|'||データ合計件数||'|'||合計金額 FROM W個税HTTBL"))
@@ -500,10 +500,10 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J12: 何も送っていない日の照会はエンドだけを取り込んで照会結果（FM_SIM07）を開く。2 明細のファイルを送った後の照会の
+    ' 何も送っていない日の照会はエンドだけを取り込んで照会結果（FM_SIM07）を開く。2 明細のファイルを送った後の照会の
     ' 履歴（Rireki.log）の件数・金額は、最後の明細のものでなく、トレーラーの合計
     <Fact>
-    Public Sub J12_InquiryOfNothingThenOfTwoPayees()
+    Public Sub InquiryOfNothingThenOfTwoPayees()
         Boot()
         Centres()
         Sql("INSERT INTO 口座名義TBL (銀行センター確認コード,当方センター確認コード,銀行コード,銀行名カナ,支店コード,支店名カナ,科目コード,口座番号,口座名カナ) VALUES ('1','00000000000001','0009','ﾃｽﾄｷﾞﾝｺｳ','001','ﾎﾝﾃﾝ',1,'0000012345','ﾃｽﾄｼｮｳｼﾞ')")
@@ -528,9 +528,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J13・J14: 照会結果のプリント（全明細、AR_SI004）と、明細画面（FM_SIM08）のプリント
+    ' 照会結果のプリント（全明細、AR_SI004）と、明細画面（FM_SIM08）のプリント
     <Fact>
-    Public Sub J13_J14_InquiryResultPrints()
+    Public Sub InquiryResultPrints()
         Boot()
         Dim r As FM_SIM07 = Inquire()
         OnDialog(Of FMZ_0004)(Sub(d)
@@ -549,9 +549,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J15・J16: ファイルポストへの転送（FM_SIS07）は明細ごとメモを付けて送り転送済にする。取込（FM_SIS08）は新しい番号で取り込みポストから消す
+    ' ファイルポストへの転送（FM_SIS07）は明細ごとメモを付けて送り転送済にする。取込（FM_SIS08）は新しい番号で取り込みポストから消す
     <Fact>
-    Public Sub J15_J16_PostFileThenImportIt()
+    Public Sub PostFileThenImportIt()
         Boot()
         Directory.CreateDirectory(Path.GetDirectoryName(cdz_Common.vgs_Box_LDBPath))
         File.Copy(TestDb.NewDb("box"), cdz_Common.vgs_Box_LDBPath)
@@ -589,19 +589,19 @@ Public Class JobTests
         Return Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Visible AndAlso (TypeOf f Is FM_SIM10 OrElse TypeOf f Is FM_SIM11))
     End Function
 
-    ' J17: 合計報告対象の照会は受信した報告を合計報告TBLに入れ、結果画面を開く
+    ' 合計報告対象の照会は受信した報告を合計報告TBLに入れ、結果画面を開く
     <Fact>
-    Public Sub J17_TotalReportInquiry()
+    Public Sub TotalReportInquiry()
         Boot()
         Dim r As Form = Report()
         Assert.Equal("1234567890|ﾃｽﾄ ｼｮｳｼﾞ|1|4500|0", Sql("SELECT 委託者コード||'|'||trim(依頼人名)||'|'||合計報告件数||'|'||合計報告金額||'|'||報告状況 FROM 合計報告TBL"))
         Assert.Empty(Stray)
     End Sub
 
-    ' J18・J20: 一覧（FM_SIM10）からの承認。承認暗証が違えばセンターは受けず報告状況も変わらない。正しければ承認を送り
+    ' 一覧（FM_SIM10）からの承認。承認暗証が違えばセンターは受けず報告状況も変わらない。正しければ承認を送り
     ' 報告済にして結果（FM_SIM12）を出し、合計報告書（AR_IK008）を印字する
     <Fact>
-    Public Sub J18_J20_ApproveFromListThenPrintReport()
+    Public Sub ApproveFromListThenPrintReport()
         Boot()
         Dim l As FM_SIM10 = Assert.IsType(Of FM_SIM10)(Report())
         Dim approvals As String = Path.Combine(cdz_Common.vgs_CenterPath, "00000000000001", "承認.txt")
@@ -626,9 +626,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J19: 明細（FM_SIM11）からの承認も承認を送り報告済にし、結果（FM_SIM13）を出す
+    ' 明細（FM_SIM11）からの承認も承認を送り報告済にし、結果（FM_SIM13）を出す
     <Fact>
-    Public Sub J19_ApproveFromDetail()
+    Public Sub ApproveFromDetail()
         Boot()
         Run(Report(), "ossc_ToMeisai_0_Click", Nothing, EventArgs.Empty)
         Dim d As FM_SIM11 = Forms.FM_SIM11
@@ -644,9 +644,9 @@ Public Class JobTests
         Assert.Empty(Stray)
     End Sub
 
-    ' J8: プリント（全明細）は AR_SI001 に選んだファイルの納付先ごとの行と合計を印字する
+    ' プリント（全明細）は AR_SI001 に選んだファイルの納付先ごとの行と合計を印字する
     <Fact>
-    Public Sub J8_PrintDetailList()
+    Public Sub PrintDetailList()
         Boot()
         Dim a As Integer = AddFile("A", 1, "1", {131016, 1, 1000}, {11002, 2, 2000})
         AddFile("BB", 1, "1", {12025, 1, 500})
