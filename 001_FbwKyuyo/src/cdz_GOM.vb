@@ -532,8 +532,6 @@ pfss_GOM2_Update_Err:
 
         Dim wk_FileNo As Integer
         Dim Wk_outDataBuf As String
-        ' 200 bytes of record data plus the 2-character CRLF.
-        Dim fst_Buff As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(202)
 
         On Error GoTo pffs_CngAnsyo_Err
 
@@ -556,11 +554,9 @@ pfss_GOM2_Update_Err:
                         & vvu_Hokoku.TuikaGoukeiKin & vvu_Hokoku.HokokuJo _
                         & vvu_Hokoku.OldAnsyu & vvu_Hokoku.NewAnsyo & vvu_Hokoku.Dumy
 
-        ' The record is cut to 200 bytes before CRLF is added. The record itself is written rather
-        ' than the fixed-length copy, so nothing follows the CRLF when double-byte characters make
-        ' it shorter than 202 characters.
+        ' The record is cut to 200 bytes before CRLF is added and is written as it is, so nothing
+        ' follows the CRLF when double-byte characters make it shorter than 202 characters.
         Wk_outDataBuf = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(Wk_outDataBuf, 200) & vbCrLf
-        fst_Buff.Value = Wk_outDataBuf
 
         'ファイル処理
         FileOpen(wk_FileNo, vvs_Fnm, OpenMode.Output, OpenAccess.Write, , 202)

@@ -393,7 +393,6 @@ Module cdz_GSM
         PCBank.FBWCommon.TraceLog.DebugLog(vgs_UserID, "開始")
         Dim vvi_File As Integer
         Dim vvs_Data As String
-        Dim mst_OutData As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(202)
         Dim vvb_IsOpen As Boolean = False
 
         On Error GoTo PF_ERR
@@ -431,10 +430,9 @@ Module cdz_GSM
 
         vvs_Data = vvs_Data & vvu_Hokoku.OldAnsyu & vvu_Hokoku.NewAnsyo & vvu_Hokoku.Dumy
 
-        ' The record is cut to 200 bytes before CrLf is added. The record itself is written rather
-        ' than the fixed-length copy, so nothing follows the CrLf.
+        ' The record is cut to 200 bytes before CrLf is added and is written as it is, so nothing
+        ' follows the CrLf.
         vvs_Data = PCBank.FBWCommon.AnsiUtils.AnsiLeftB(vvs_Data, 200) & vbCrLf
-        mst_OutData.Value = vvs_Data
         ' OpenMode.Output replaces any existing file, so each call leaves exactly one record in
         ' vvs_Fnm.
         FileOpen(vvi_File, vvs_Fnm, OpenMode.Output, OpenAccess.Write)
