@@ -284,7 +284,7 @@ Module cdz_GOM
         ' the form back the way it was.
         Enable_Bak = Wk_Form.Enabled
 
-        On Error GoTo pfss_GOM2_Update_Err
+        On Error GoTo pfss_GSM_Update_Err
 
         ' Totals come from the whole work table, while the detail rows below are read in 番号 order
         ' for the report.
@@ -364,7 +364,7 @@ Module cdz_GOM
 
         Exit Sub
 
-pfss_GOM2_Update_Err:
+pfss_GSM_Update_Err:
         ' The form is restored here too, so an error while printing does not leave it disabled
         ' with a wait cursor.
         Wk_Form.Enabled = Enable_Bak               'フォームの入力を有効にするか？ 2005/02/23 @自動加算 請求部 SS)
