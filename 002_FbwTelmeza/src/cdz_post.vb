@@ -71,7 +71,7 @@ Public Module cdz_post
         Dim lvs_Sql As String = "UPDATE " & pffs_HTbl(vri_Kind) & " SET 転送状態 = ?, 転送日時 = ?, 宛先 = ? WHERE ファイル識別番号 = ?"
         Try
             If vri_Status = PostStatus.SS_Send Then
-                Dim lo_Date As Object = If(IsDate(cgs_Memo_Jyouhou.転送日), CObj(CDate(cgs_Memo_Jyouhou.転送日)), CObj(Now))
+                Dim lo_Date As Object = If(IsDate(cgs_Memo_Jyouhou.転送日), CDate(cgs_Memo_Jyouhou.転送日), Now)
                 cdz_Common.pffs_ExecParam(cdz_Common.vgo_DB, lvs_Sql, vri_Status, lo_Date, cgs_Memo_Jyouhou.宛先, CLng(Val(vro_FileNo)))
             Else
                 cdz_Common.pffs_ExecParam(cdz_Common.vgo_DB, lvs_Sql, vri_Status, Nothing, Nothing, CLng(Val(vro_FileNo)))
