@@ -1,5 +1,5 @@
 ' DB 層（SQLite 上の Database/Recordset）: プログラムの Jet SQL をそのまま流す。
-' KY の cdz_Common（vgo_DB を開く起動処理）がまだないため、SQL は各画面から写し（file:line）、Database へ直接渡す。
+' SQL は各画面から写し（file:line）、Database へ直接渡す。
 Imports FTRLibrary.PCBank.FBWCommon.DB
 
 Public Class DbTests
