@@ -145,8 +145,8 @@ pnfs_makeE_TXTtoZEN_Err:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & CStr(Err.Number) & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeE_TXTtoZEN : システムエラー"
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
-        pnfs_CloseRsQuiet(wru_Rs)
-        pnfs_CloseDBQuiet(wru_DB)
+        pnfs_CloseDBObj(wru_Rs)
+        pnfs_CloseDBObj(wru_DB)
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
         Return 5999
     End Function
@@ -341,8 +341,8 @@ pnfs_makeH_TXTtoDB21_Err:
         End If
 
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
-        pnfs_CloseRsQuiet(wru_Rs1)
-        pnfs_CloseDBQuiet(wru_DB)
+        pnfs_CloseDBObj(wru_Rs1)
+        pnfs_CloseDBObj(wru_DB)
         Return pnfs_makeH_TXTtoDB21
 
     End Function
@@ -533,8 +533,8 @@ pnfs_makeD_TXTtoDB21_Err:
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "*エラー  " & Err.Description
         End If
         PCBank.FBWCommon.TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
-        pnfs_CloseRsQuiet(wru_Rs1)
-        pnfs_CloseDBQuiet(wru_DB)
+        pnfs_CloseDBObj(wru_Rs1)
+        pnfs_CloseDBObj(wru_DB)
         Return pnfs_makeD_TXTtoDB21
 
     End Function
@@ -586,23 +586,5 @@ pnfs_makeD_TXTtoDB21_Err:
     End Function
 
 #End Region
-
-    '既に閉じている場合の例外は無視する
-    Private Sub pnfs_CloseRsQuiet(ByVal vru_Rs As DB.Recordset)
-        If vru_Rs Is Nothing Then Return
-        Try
-            vru_Rs.Close()
-        Catch
-        End Try
-    End Sub
-
-    '既に閉じている場合の例外は無視する
-    Private Sub pnfs_CloseDBQuiet(ByVal vru_DB As DB.Database)
-        If vru_DB Is Nothing Then Return
-        Try
-            vru_DB.Close()
-        Catch
-        End Try
-    End Sub
 
 End Module

@@ -171,7 +171,7 @@ Partial Module CDZ_FLC
         writeDB.Fields("ソート順").Value = 0
         writeDB.Update()
         writeDB.Close()
-        pnfs_CloseHTXTtoDB(wrc_DB)
+        pnfs_CloseDBObj(wrc_DB)
 
         Exit Function
 
@@ -195,7 +195,7 @@ ErrorHandler:
 
         ' Every pass through the handler is logged, including errors raised after a failed check.
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
-        pnfs_CloseHTXTtoDB(wrc_DB)
+        pnfs_CloseDBObj(wrc_DB)
     End Function
 
     '********************************************************************************
@@ -348,7 +348,7 @@ ErrorHandler:
 
         writeDB.Update()
         writeDB.Close()
-        pnfs_CloseHTXTtoDB(wrc_DB)
+        pnfs_CloseDBObj(wrc_DB)
 
         Exit Function
 
@@ -367,7 +367,7 @@ ErrorHandler:
         If writeDB IsNot Nothing Then writeDB.Close()
 
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
-        pnfs_CloseHTXTtoDB(wrc_DB)
+        pnfs_CloseDBObj(wrc_DB)
     End Function
 
     '********************************************************************************
@@ -530,7 +530,7 @@ ErrorHandler:
         writeDB.Fields("ソート順").Value = 0
         writeDB.Update()
         writeDB.Close()
-        pnfs_CloseHTXTtoDB(wrc_DB)
+        pnfs_CloseDBObj(wrc_DB)
 
         Exit Function
 
@@ -549,15 +549,6 @@ ErrorHandler:
         If writeDB IsNot Nothing Then writeDB.Close()
 
         Call TraceLog.ErrorLog(vgs_UserID, Err.Description)
-        pnfs_CloseHTXTtoDB(wrc_DB)
+        pnfs_CloseDBObj(wrc_DB)
     End Function
-
-    ' Closes the connection opened by the mapping functions, if any.
-    Private Sub pnfs_CloseHTXTtoDB(ByVal vrc_DB As DB.Database)
-        If vrc_DB Is Nothing Then Exit Sub
-        Try
-            vrc_DB.Close()
-        Catch
-        End Try
-    End Sub
 End Module

@@ -162,9 +162,9 @@ errHandle:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeT_DBtoZEN : システムエラー"
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
-        Call pnss_CloseRs(rs_HTbl)
-        Call pnss_CloseRs(Rs_FldTbl)
-        Call pnss_CloseDB(dbregulation)
+        Call pnfs_CloseDBObj(rs_HTbl)
+        Call pnfs_CloseDBObj(Rs_FldTbl)
+        Call pnfs_CloseDBObj(dbregulation)
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
         Exit Function
@@ -314,9 +314,9 @@ errHandle:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeE_DBtoZEN : システムエラー"
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
-        Call pnss_CloseRs(rs_HTbl)
-        Call pnss_CloseRs(Rs_FldTbl)
-        Call pnss_CloseDB(dbregulation)
+        Call pnfs_CloseDBObj(rs_HTbl)
+        Call pnfs_CloseDBObj(Rs_FldTbl)
+        Call pnfs_CloseDBObj(dbregulation)
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
         Exit Function
@@ -534,9 +534,9 @@ errHandle:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeT_DBtoTXT : システムエラー"
 
         Call TraceLog.ErrorLog(cdz_Common.vgs_UserID, Err.Description)
-        Call pnss_CloseRs(rs_HTbl)
-        Call pnss_CloseRs(Rs_FldTbl)
-        Call pnss_CloseDB(dbregulation)
+        Call pnfs_CloseDBObj(rs_HTbl)
+        Call pnfs_CloseDBObj(Rs_FldTbl)
+        Call pnfs_CloseDBObj(dbregulation)
         TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
 
         Exit Function
@@ -618,22 +618,6 @@ errHandle:
 
 
     End Function
-
-    Private Sub pnss_CloseRs(ByRef vro_Rs As DB.Recordset)
-        If vro_Rs Is Nothing Then Exit Sub
-        Try
-            vro_Rs.Close()
-        Catch
-        End Try
-    End Sub
-
-    Private Sub pnss_CloseDB(ByRef vro_Db As DB.Database)
-        If vro_Db Is Nothing Then Exit Sub
-        Try
-            vro_Db.Close()
-        Catch
-        End Try
-    End Sub
 
 #End Region
 

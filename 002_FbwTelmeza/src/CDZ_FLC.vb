@@ -287,7 +287,9 @@ Partial Module CDZ_FLC
             pnfs_makeH_DBtoZEN = 5999
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & Err.Number & ") " & Err.Description
             vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeH_DBtoZEN : システムエラー"
-            pnss_CloseDB(DBRS, ZenginRS, Database)
+            pnfs_CloseDBObj(DBRS)
+            pnfs_CloseDBObj(ZenginRS)
+            pnfs_CloseDBObj(Database)
             TraceLog.DebugLog(vgs_UserID, "終了")
         End Try
 
@@ -638,23 +640,10 @@ Err_Renamed:
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    (エラー番号=" & Err.Number & ") " & Err.Description
         vrs_ErrMsg = vrs_ErrMsg & vbCrLf & "    makeD_DBtoZEN : システムエラー"
         TraceLog.ErrorLog(vgs_UserID, Err.Description)
-        pnss_CloseDB(DBRS, ZenginRS, Database)
+        pnfs_CloseDBObj(DBRS)
+        pnfs_CloseDBObj(ZenginRS)
+        pnfs_CloseDBObj(Database)
 
     End Function
-
-    Private Sub pnss_CloseDB(ByVal vrs_RS1 As DB.Recordset, ByVal vrs_RS2 As DB.Recordset, ByVal vrs_DB As DB.Database)
-        Try
-            If vrs_RS1 IsNot Nothing Then vrs_RS1.Close()
-        Catch
-        End Try
-        Try
-            If vrs_RS2 IsNot Nothing Then vrs_RS2.Close()
-        Catch
-        End Try
-        Try
-            If vrs_DB IsNot Nothing Then vrs_DB.Close()
-        Catch
-        End Try
-    End Sub
 
 End Module
