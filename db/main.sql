@@ -224,7 +224,7 @@ CREATE TABLE 法税HTTBL (
     法市法人税割額 CURRENCY DEFAULT 0, -- 26
     法市均等割額 CURRENCY DEFAULT 0,   -- 27
     法市延滞金 CURRENCY DEFAULT 0,     -- 28
-    法事計 CURRENCY DEFAULT 0,         -- 29 旧様式(76)の事業税額。CDZ_FLC.14/5 が Fields(29) を法事所得割額へ写す
+    法事計 CURRENCY DEFAULT 0,         -- 29 旧様式(76)の事業税額。CDZ_FLC.pnfs_makeT_TXTtoDB/pnfs_makeT_ZENtoDB が Fields(29) を法事所得割額へ写す
     法市督促手数料 CURRENCY DEFAULT 0, -- 30
     法市合計税額 CURRENCY DEFAULT 0,   -- 31
     データ送信件数 INTEGER DEFAULT 0,  -- 32
@@ -252,7 +252,7 @@ CREATE TABLE 法税都DTBL (
     法都法人税割額 CURRENCY DEFAULT 0, -- 6
     法都均等割額 CURRENCY DEFAULT 0,   -- 7
     法都延滞金 CURRENCY DEFAULT 0,     -- 8
-    法事事業税額 CURRENCY DEFAULT 0,   -- 9 旧様式(76)の事業税額。CDZ_FLC.21/8 が Fields(9) を法事所得割額へ写す
+    法事事業税額 CURRENCY DEFAULT 0,   -- 9 旧様式(76)の事業税額。CDZ_FLC.pnfs_makeD_TXTtoDB76/pnfs_makeD_ZENtoDB76 が Fields(9) を法事所得割額へ写す
     法事所得割額 CURRENCY DEFAULT 0,   -- 10
     法事付加価値割額 CURRENCY DEFAULT 0,
     法事資本割額 CURRENCY DEFAULT 0,
@@ -490,7 +490,7 @@ CREATE TABLE 通信情報TBL (
     使用の有無4 INTEGER
 );
 
--- 手数料TBL: 列 4..53 を CDZ_FLC.26 が番号で読む（金額帯 b の列 4+(b-1)*10+k、
+-- 手数料TBL: 列 4..53 を CDZ_FLC.pnfs_CalcChargeIK が番号で読む（金額帯 b の列 4+(b-1)*10+k、
 -- k: 0 下限（以上）, 1 上限（未満）, 2/3 同一店 仮/実, 4/5 本支店 仮/実, 6/7 他行電信 仮/実, 8/9 他行文書 仮/実）
 CREATE TABLE 手数料TBL (
     銀行コード TEXT PRIMARY KEY,  -- 0
