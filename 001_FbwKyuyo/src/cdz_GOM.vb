@@ -365,6 +365,9 @@ Module cdz_GOM
         Exit Sub
 
 pfss_GSM_Update_Err:
+        Dim wvl_ErrNo As Integer = Err.Number
+        Dim wvs_ErrSrc As String = Err.Source
+        Dim wvs_ErrDesc As String = Err.Description
         ' The form is restored here too, so an error while printing does not leave it disabled
         ' with a wait cursor.
         Wk_Form.Enabled = Enable_Bak               'フォームの入力を有効にするか？ 2005/02/23 @自動加算 請求部 SS)
@@ -375,6 +378,7 @@ pfss_GSM_Update_Err:
         If RS_Tusin IsNot Nothing Then RS_Tusin.Close()
 
         PCBank.FBWCommon.TraceLog.DebugLog(cdz_Common.vgs_UserID, "終了")
+        Err.Raise(wvl_ErrNo, wvs_ErrSrc, wvs_ErrDesc)
 
     End Sub
 
