@@ -363,8 +363,8 @@ L4:
 	End Function
 
 	''' <summary>
-	''' Builds the header output line from the type 1 layout rows. Returns 0, 101 on a character
-	''' error, or 5999 on a system error.
+	''' Builds the header output line from the type 1 layout rows. Returns 0, 101 on a field
+	''' conversion error, or 5999 on a system error.
 	''' </summary>
 	Private Function pnfs_makeH_ZENtoTXT(ByRef vru_Info As InfoZENTXT, ByRef vrs_Record As String, ByRef vrs_OutLine As String, ByRef vrs_ErrMsg As String) As Integer
 
@@ -434,6 +434,10 @@ L4:
 						wk_trf = RTrim(wk_trf)
 						kensu = pnfs_FormatN2(wk_trf, wis.Fields("サイズ").Value, itemValue)
 						vrs_OutLine = vrs_OutLine & itemValue
+						If kensu <> 0 Then
+							vrs_ErrMsg = vrs_ErrMsg & vbCrLf & PCBank.FBWCommon.MessageService.GetMsg(2219, wis.Fields("項目名").Value)
+							pnfs_makeH_ZENtoTXT = 101
+						End If
 					Else
 						If wis.Fields("データ型").Value = "C" Then
 							' 数値項目以外
@@ -450,7 +454,7 @@ L4:
 
 							vrs_OutLine = vrs_OutLine & itemValue
 
-							' A failed character check sets 101 but keeps building the line, and
+							' A failed check sets 101 but keeps building the line, and
 							' the caller then stops without writing this header.
 							If kensu <> 0 Then
 								vrs_ErrMsg = vrs_ErrMsg & vbCrLf & PCBank.FBWCommon.MessageService.GetMsg(2219, wis.Fields("項目名").Value)

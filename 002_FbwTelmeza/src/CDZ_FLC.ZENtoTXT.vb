@@ -18,8 +18,8 @@ Partial Module CDZ_FLC
     ''' <remarks>makeD_ZENtoTXT : 全銀フォーマットデータ→固定長テキスト変換</remarks>
     Private Function pnfs_makeD_ZENtoTXT(ByRef vru_Info As InfoZENTXT, ByRef vrs_Record As String, ByRef vrs_OutLine As String, ByRef vrs_ErrMsg As String) As Integer
         ' Builds one output line from the layout rows with 種類 = 2 in the table chosen by Syubetu.
-        ' Returns 0 on success, 101 when any character field fails to convert, or 5999 on a
-        ' runtime error.
+        ' Returns 0 on success, 101 when any field fails to convert, or 5999 on a runtime
+        ' error.
         On Error GoTo pnfs_makeD_ZENtoTXT_err
 
         '戻り値初期化
@@ -93,6 +93,11 @@ Partial Module CDZ_FLC
                         ' 数値型へ変換
                         vl_ConvRet = pnfs_FormatN2(vl_tmp, vl_RS.Fields("サイズ").Value, vl_St_tmp)
                         vrs_OutLine = vrs_OutLine & vl_St_tmp
+                        If vl_ConvRet <> 0 Then
+                            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & MessageService.GetMsg(2219,
+                                         CStr(vl_RS.Fields("項目名").Value))
+                            pnfs_makeD_ZENtoTXT = 101
+                        End If
                     ElseIf vl_RS.Fields("データ型").Value = "C" Then
                         'データの切り出し
                         vl_tmp = Mid(vrs_Record,
@@ -258,9 +263,14 @@ pnfs_makeD_ZENtoTXT_err:
                         vl_tmp = RTrim(vl_tmp)
                         ' 数値型へ変換
                         vl_ConvRet = pnfs_FormatN2(vl_tmp, vl_RS.Fields("サイズ").Value, vl_St_tmp)
-                        ' As in makeD_ZENtoTXT, a failed character conversion sets 101 but the
-                        ' loop goes on to the next row.
+                        ' As in makeD_ZENtoTXT, a failed conversion sets 101 but the loop goes on
+                        ' to the next row.
                         vrs_OutLine = vrs_OutLine & vl_St_tmp
+                        If vl_ConvRet <> 0 Then
+                            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & MessageService.GetMsg(2219,
+                                         CStr(vl_RS.Fields("項目名").Value))
+                            pnfs_makeT_ZENtoTXT = 101
+                        End If
                     ElseIf vl_RS.Fields("データ型").Value = "C" Then
                         ' 項目値の切り出し
                         vl_tmp = Mid(vrs_Record,
@@ -390,6 +400,11 @@ pnfs_makeT_ZENtoTXT_err:
                         ' 数値型へ変換
                         vl_ConvRet = pnfs_FormatN2(vl_tmp, vl_RS.Fields("サイズ").Value, vl_St_tmp)
                         vrs_OutLine = vrs_OutLine & vl_St_tmp
+                        If vl_ConvRet <> 0 Then
+                            vrs_ErrMsg = vrs_ErrMsg & vbCrLf & MessageService.GetMsg(2219,
+                                         CStr(vl_RS.Fields("項目名").Value))
+                            pnfs_makeE_ZENtoTXT = 101
+                        End If
                     ElseIf vl_RS.Fields("データ型").Value = "C" Then
                         ' 項目値の切り出し
                         vl_tmp = Mid(vrs_Record,
